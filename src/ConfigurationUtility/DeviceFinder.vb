@@ -1,0 +1,284 @@
+Imports System.Text
+Imports System.Net.Sockets
+Imports System.Net
+
+
+Namespace ConfigurationUtility
+''' <summary>
+''' One discovered device. Port and FirmwareVersion keep these defaults when an announcement does
+''' not carry them.
+''' </summary>
+Public Class ProXRDeviceInfo
+    Public Mac As String
+    Public IP As String
+
+    Public Port As Integer = 2101
+    Public DeviceInfo As String
+    Public FirmwareVersion As String = "1.0"
+
+
+
+
+    Public Shared Function ValidMacAddress(ByVal mac As String) As Boolean
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Order is IP, MAC, info, firmware, the same as ToString; the port is left out.
+    ''' </summary>
+    Public Function GetDescripation() As String()
+        Dim info(3) As String
+        info(0) = IP
+        info(1) = Mac
+        info(2) = DeviceInfo
+        info(3) = FirmwareVersion
+        Return info
+
+    End Function
+
+    ''' <summary>
+    ''' Devices count as the same when only their MAC strings match.
+    ''' </summary>
+    Public Function IsSameDevice(ByVal info As ProXRDeviceInfo) As Boolean
+        If (Mac = info.Mac) Then Return True
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Returns True only for the "---" terminated layout; the five and six field layouts return
+    ''' False even when every field parsed.
+    ''' </summary>
+    Public Function Parse(ByVal data As Byte()) As Boolean
+        Dim ret = False
+        Dim StrData As String
+
+        ' The whole array is decoded, so callers pass only the received bytes.
+        StrData = System.Text.Encoding.UTF8.GetString(data, 0, data.Length)
+
+        Dim SplitStr() As String = StrData.Split(","c)
+        ' Field order here is IP, MAC, port, info, firmware.
+        If (SplitStr.Length = 5) Then
+            Try
+                IP = SplitStr(0)
+                Port = Integer.Parse(SplitStr(2))
+                Mac = SplitStr(1)
+                DeviceInfo = SplitStr(3)
+                FirmwareVersion = SplitStr(4)
+
+            Catch
+                ret = False
+            End Try
+        ElseIf (SplitStr.Length = 6) Then
+            Try
+                IP = SplitStr(0)
+                Port = Integer.Parse(SplitStr(2))
+                Mac = SplitStr(1)
+                DeviceInfo = SplitStr(3)
+                FirmwareVersion = SplitStr(4)
+
+            Catch
+                ret = False
+            End Try
+        Else
+            ' Fewer than five fields throws and is caught, leaving any fields already assigned in
+            ' place.
+            Try
+                IP = SplitStr(0)
+                ' IP keeps the full "address:port" text; only the part after the colon becomes
+                ' Port.
+                If SplitStr(0).Contains(":") Then
+                    Port = Integer.Parse(SplitStr(0).Split(":"c)(1))
+                End If
+                Mac = SplitStr(1)
+                DeviceInfo = SplitStr(2)
+                FirmwareVersion = SplitStr(3)
+                If (SplitStr(4) = "---") Then
+                    ret = True
+                End If
+
+            Catch
+                ret = False
+            End Try
+
+        End If
+        Return ret
+    End Function
+
+    Public Function ToString() As String
+        Dim info As String
+
+        info = IP & "," & Mac & "," & DeviceInfo & "," & FirmwareVersion
+
+        Return info
+    End Function
+End Class
+Public Class WiflyDiscovery
+
+
+    Private mThread As Threading.Thread = Nothing
+    Private mWiflyThread As Threading.Thread = Nothing
+    Private ListenSocket As Sockets.Socket = Nothing
+
+    Public OnGetIpAndMac As UpdateMessageHandler
+
+
+    Public Function IsStart() As Boolean
+        Return (mThread IsNot Nothing)
+    End Function
+
+    Public Function Start() As Boolean
+
+        ' Only the UDP listener thread is started; mThread is never set here.
+        mWiflyThread = New Threading.Thread(New Threading.ThreadStart(AddressOf WiflyFoundThread))
+        mWiflyThread.Start()
+
+
+        Return True
+    End Function
+
+    Public Function [Stop]() As Boolean
+
+
+        Try
+            If (mThread IsNot Nothing) Then
+                mThread.Abort()
+
+            End If
+
+            If (mWiflyThread IsNot Nothing) Then
+                mWiflyThread.Abort()
+            End If
+
+
+        Catch ex As Exception
+        Finally
+
+            mThread = Nothing
+            ListenSocket.Close()
+        End Try
+        Return True
+    End Function
+
+    Private Sub WiflyFoundThread()
+
+        Try
+            ListenSocket = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+
+            ' Binds every local interface, so a second instance fails to bind and ends up in the
+            ' SocketException handler.
+            Dim ListenPort As Integer = 55555
+
+            Dim ListenEndPoint As New System.Net.IPEndPoint(System.Net.IPAddress.Any, ListenPort)
+
+            ListenSocket.Bind(ListenEndPoint)
+
+            Dim mDataBuffer(0 To 1024) As Byte
+
+            While True
+                Threading.Thread.Sleep(100)
+
+                Dim bytesReceived As Integer = 0
+
+                ' ReceiveFrom writes the sender into ListenEndPoint, so IP is the datagram's
+                ' source rather than a payload field.
+                bytesReceived += ListenSocket.ReceiveFrom(mDataBuffer, ListenEndPoint)
+
+                ' Only datagrams of exactly 120 bytes are decoded; any other length is dropped.
+                If bytesReceived = 120 And Not (OnGetIpAndMac Is Nothing) Then
+                    Dim retProXR = New ProXRDeviceInfo()
+                    retProXR.IP = ListenEndPoint.Address.ToString()
+                    Dim temBytes(0 To 26) As Byte
+                    Dim tempStr As String
+                    Array.Copy(mDataBuffer, 32, temBytes, 0, 26)
+
+                    tempStr = System.Text.Encoding.UTF7.GetString(temBytes)
+
+                    Dim tempPort As Integer
+
+                    tempPort = mDataBuffer(8)
+                    ' Big-endian port from bytes 8 and 9, e.g. 8 and 53 give 8*256+53 = 2101.
+                    retProXR.Port = tempPort * 256 + mDataBuffer(9)
+                    Dim temBytesInfo(0 To 32) As Byte
+                    Array.Copy(mDataBuffer, 60, temBytesInfo, 0, 32)
+                    retProXR.DeviceInfo = System.Text.Encoding.UTF7.GetString(temBytesInfo)
+
+                    ' Bytes 110 to 115 become twelve uppercase hex digits with no separators.
+                    retProXR.Mac = String.Format("{0:X2}{1:X2}{2:X2}{3:X2}{4:X2}{5:X2}", mDataBuffer(110), mDataBuffer(111), mDataBuffer(112), mDataBuffer(113), mDataBuffer(114), mDataBuffer(115))
+                    retProXR.FirmwareVersion = tempStr
+                    OnGetIpAndMac.Invoke(retProXR)
+                End If
+
+
+
+            End While
+
+
+        Catch ex As System.Net.Sockets.SocketException
+            ' A socket failure ends the whole application, not just discovery.
+            ListenSocket.Close()
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+            System.Windows.Forms.Application.Exit()
+
+        End Try
+
+
+    End Sub
+
+
+
+    Private Sub StartCommunication(ByRef AcceptSocket As System.Net.Sockets.Socket)
+
+        Try
+            Dim mDataBuffer(0 To 1023) As Byte
+
+            While (True)
+                Threading.Thread.Sleep(2000)
+
+                Dim bytesReceived As Integer = 0
+                Dim preAv As Integer = AcceptSocket.Available
+                Dim CheckTime As DateTime = DateTime.Now.AddSeconds(15)
+                Dim av As Integer = AcceptSocket.Available
+
+                ' Waits up to 15 seconds for data, checking every 100 ms.
+                While (av = 0 And DateTime.Now < CheckTime)
+                    Try
+                        av = AcceptSocket.Available
+
+                    Catch
+                    End Try
+
+                    Threading.Thread.Sleep(100)
+
+                End While
+
+                If (av > 0) Then
+
+                    Dim temp As Integer = 0
+
+                    ' Drains every queued datagram, waiting up to 500 microseconds for each.
+                    While AcceptSocket.Poll(500, SelectMode.SelectRead)
+
+                        Dim ListenEndPoint As System.Net.EndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Any, 13000)
+                        bytesReceived = AcceptSocket.ReceiveFrom(mDataBuffer, ListenEndPoint)
+                        ' Trimmed to the received length so Parse sees no stale buffer bytes.
+                        Dim barray(0 To bytesReceived - 1) As Byte
+                        Array.Copy(mDataBuffer, barray, bytesReceived)
+                        If Not (OnGetIpAndMac Is Nothing) Then
+                            Dim ret = New ProXRDeviceInfo()
+                            ret.Parse(barray)
+                            OnGetIpAndMac.Invoke(ret)
+                        End If
+                    End While
+
+                End If
+
+            End While
+
+        Catch
+
+        End Try
+
+
+    End Sub
+End Class
+End Namespace

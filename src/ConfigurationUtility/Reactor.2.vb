@@ -1,0 +1,12 @@
+Imports System.IO, System.Xml, System.Text, UPnPLib, ALDAVOComponent
+
+Namespace ConfigurationUtility
+Partial Public Class Reactor
+    Inherits System.Windows.Forms.Form
+
+#Region "Form Definition"
+
+#End Region
+
+End Class
+End Namespace
