@@ -226,6 +226,39 @@ Public Class WiflyDiscovery
 
 
 
+End Class
+
+''' <summary>
+''' Listens for the text announcements devices send to UDP port 13000 and hands each one, parsed by
+''' ProXRDeviceInfo.Parse, to OnGetIpAndMac. Stop closes the socket; Start opens a new one.
+''' </summary>
+Public Class UDPNetwork
+
+    Private ListenSocket As Sockets.Socket = Nothing
+
+    Public OnGetIpAndMac As UpdateMessageHandler
+
+    Public Function Start() As Boolean
+        Try
+            ListenSocket = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+            ListenSocket.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
+            ListenSocket.Bind(New IPEndPoint(System.Net.IPAddress.Any, 13000))
+        Catch ex As SocketException
+            Return False
+        End Try
+        Dim listener As Socket = ListenSocket
+        Dim worker As New Threading.Thread(Sub() StartCommunication(listener))
+        worker.IsBackground = True
+        worker.Start()
+        Return True
+    End Function
+
+    Public Function [Stop]() As Boolean
+        If ListenSocket IsNot Nothing Then ListenSocket.Close()
+        ListenSocket = Nothing
+        Return True
+    End Function
+
     Private Sub StartCommunication(ByRef AcceptSocket As System.Net.Sockets.Socket)
 
         Try

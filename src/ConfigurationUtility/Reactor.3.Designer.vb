@@ -354,7 +354,7 @@ Partial Class Reactor
         Me.meterVIO65Input6.LabelValue = "0"
         Me.meterVIO65Input6.Location = New System.Drawing.Point(15, 169)
         Me.meterVIO65Input6.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input6.MeterValue = 0
+        Me.meterVIO65Input6.LevelValue = 0
         Me.meterVIO65Input6.Name = "meterVIO65Input6"
         Me.meterVIO65Input6.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input6.TabIndex = 13
@@ -366,7 +366,7 @@ Partial Class Reactor
         Me.meterVIO65Input5.LabelValue = "0"
         Me.meterVIO65Input5.Location = New System.Drawing.Point(15, 139)
         Me.meterVIO65Input5.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input5.MeterValue = 0
+        Me.meterVIO65Input5.LevelValue = 0
         Me.meterVIO65Input5.Name = "meterVIO65Input5"
         Me.meterVIO65Input5.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input5.TabIndex = 12
@@ -378,7 +378,7 @@ Partial Class Reactor
         Me.meterVIO65Input4.LabelValue = "0"
         Me.meterVIO65Input4.Location = New System.Drawing.Point(15, 109)
         Me.meterVIO65Input4.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input4.MeterValue = 0
+        Me.meterVIO65Input4.LevelValue = 0
         Me.meterVIO65Input4.Name = "meterVIO65Input4"
         Me.meterVIO65Input4.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input4.TabIndex = 11
@@ -390,7 +390,7 @@ Partial Class Reactor
         Me.meterVIO65Input3.LabelValue = "0"
         Me.meterVIO65Input3.Location = New System.Drawing.Point(15, 79)
         Me.meterVIO65Input3.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input3.MeterValue = 0
+        Me.meterVIO65Input3.LevelValue = 0
         Me.meterVIO65Input3.Name = "meterVIO65Input3"
         Me.meterVIO65Input3.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input3.TabIndex = 10
@@ -402,7 +402,7 @@ Partial Class Reactor
         Me.meterVIO65Input2.LabelValue = "0"
         Me.meterVIO65Input2.Location = New System.Drawing.Point(15, 49)
         Me.meterVIO65Input2.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input2.MeterValue = 0
+        Me.meterVIO65Input2.LevelValue = 0
         Me.meterVIO65Input2.Name = "meterVIO65Input2"
         Me.meterVIO65Input2.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input2.TabIndex = 9
@@ -414,7 +414,7 @@ Partial Class Reactor
         Me.meterVIO65Input1.LabelValue = "0"
         Me.meterVIO65Input1.Location = New System.Drawing.Point(15, 19)
         Me.meterVIO65Input1.Margin = New System.Windows.Forms.Padding(4)
-        Me.meterVIO65Input1.MeterValue = 0
+        Me.meterVIO65Input1.LevelValue = 0
         Me.meterVIO65Input1.Name = "meterVIO65Input1"
         Me.meterVIO65Input1.Size = New System.Drawing.Size(456, 24)
         Me.meterVIO65Input1.TabIndex = 8

@@ -339,5 +339,77 @@ Partial Public Class Reactor
 		Narrow_Interface()
 	End Sub
 
+	''' <summary>
+	''' Copies the controls back into the device memory image, the inverse of EEPROM_to_Interface:
+	''' each field goes to the byte offset it is read from there.
+	''' </summary>
+	Public Sub Interface_to_EEPROM()
+		Dim inputs() As InputConfiguration = {InputConfiguration1, InputConfiguration2, InputConfiguration3, InputConfiguration4, InputConfiguration5, InputConfiguration6, InputConfiguration7, InputConfiguration8}
+		Dim timers() As TimerConfiguration = {TimerConfiguration1, TimerConfiguration2, TimerConfiguration3, TimerConfiguration4, TimerConfiguration5, TimerConfiguration6, TimerConfiguration7, TimerConfiguration8}
+		Dim rotations() As RotationConfiguration = {RotationConfiguration1, RotationConfiguration2, RotationConfiguration3, RotationConfiguration4}
+		Dim outputs() As OutputConfiguration = {OutputConfiguration1, OutputConfiguration2, OutputConfiguration3, OutputConfiguration4, OutputConfiguration5, OutputConfiguration6, OutputConfiguration7, OutputConfiguration8, OutputConfiguration9, OutputConfiguration10, OutputConfiguration11, OutputConfiguration12, OutputConfiguration13, OutputConfiguration14, OutputConfiguration15, OutputConfiguration16}
+		Dim multiEvents() As MultiEvent = {MultiEvent1, MultiEvent2, MultiEvent3, MultiEvent4, MultiEvent5, MultiEvent6, MultiEvent7, MultiEvent8}
+		
+		For n As Integer = 0 To 7
+			With inputs(n)
+				EEPROM(n * 6 + 0) = ToByte(.InputType.SelectedIndex)
+				EEPROM(n * 6 + 1) = ToByte(.Triggers.SelectedIndex)
+				EEPROM(n * 6 + 2) = ToByte(.WhenCondition.SelectedIndex)
+				EEPROM(n * 6 + 3) = ToByte(.MIN.Value)
+				EEPROM(n * 6 + 4) = ToByte(.MAX.Value)
+				EEPROM(n * 6 + 5) = ToByte(.SelectEvent.SelectedIndex)
+				EEPROM(164 + n) = ToByte(.SelectEvent2.SelectedIndex)
+			End With
+			With timers(n)
+				EEPROM(48 + n * 3 + 0) = ToByte(.Hours.Value)
+				EEPROM(48 + n * 3 + 1) = ToByte(.Minutes.Value)
+				EEPROM(48 + n * 3 + 2) = ToByte(.Seconds.Value)
+				EEPROM(180 + n) = ToByte(.TimerPipeEvent.SelectedIndex)
+			End With
+			With multiEvents(n)
+				EEPROM(124 + n * 5 + 0) = .GroupA
+				EEPROM(124 + n * 5 + 1) = .GroupB
+				EEPROM(124 + n * 5 + 2) = .GroupC
+				EEPROM(124 + n * 5 + 3) = .GroupD
+				EEPROM(124 + n * 5 + 4) = .GroupE
+			End With
+		Next
+		For n As Integer = 0 To 3
+			With rotations(n)
+				EEPROM(72 + n * 5 + 0) = ToByte(.RotationType.SelectedIndex)
+				EEPROM(72 + n * 5 + 1) = ToByte(.RotationCount.SelectedIndex)
+				EEPROM(72 + n * 5 + 2) = ToByte(.RotationCycle.SelectedIndex)
+				EEPROM(72 + n * 5 + 3) = ToByte(.Stepping.SelectedIndex)
+				EEPROM(72 + n * 5 + 4) = ToByte(.RotationTiming.SelectedIndex)
+				EEPROM(188 + n) = ToByte(.RotationPipeEvent.SelectedIndex)
+			End With
+		Next
+		For n As Integer = 0 To 15
+			EEPROM(92 + n * 2) = ToByte(outputs(n).RelayAssociation.SelectedIndex)
+			EEPROM(93 + n * 2) = ToByte(outputs(n).RelayAssociationB.SelectedIndex)
+		Next
+		
+		' DefSecond is stored low byte first.
+		EEPROM(192) = ToByte(DefSecond.Value)
+		EEPROM(193) = ToByte(DefSecond.Value \ 256)
+		EEPROM(194) = ToByte(IPivot.Value)
+		EEPROM(240) = ToByte(TotalInputs.SelectedIndex)
+		EEPROM(241) = ToByte(TotalRelays.SelectedIndex)
+		EEPROM(242) = ToByte(SetLive.SelectedIndex)
+		EEPROM(243) = ToByte(SetInterface.SelectedIndex)
+		EEPROM(244) = ToByte(SetHardware.SelectedIndex + &H40)
+		EEPROM(245) = ToByte(SetCPU.SelectedIndex)
+		EEPROM(246) = ToByte(CPUSpeed.SelectedIndex)
+		EEPROM(255) = GetChargeLevelValueByIndex(ChargeLevel.SelectedIndex)
+	End Sub
+
+	''' <summary>
+	''' The low byte of a control value; an empty selection (-1) is stored as &amp;HFF, which no list
+	''' takes back.
+	''' </summary>
+	Private Function ToByte(ByVal value As Integer) As Byte
+		Return CByte(value And &HFF)
+	End Function
+
 End Class
 End Namespace

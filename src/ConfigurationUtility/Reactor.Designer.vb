@@ -496,7 +496,7 @@ Partial Public Class Reactor
         Me.Meter16.LabelValue = "0"
         Me.Meter16.Location = New System.Drawing.Point(9, 223)
         Me.Meter16.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter16.a = 0
+        Me.Meter16.LevelValue = 0
         Me.Meter16.Name = "Meter16"
         Me.Meter16.Size = New System.Drawing.Size(463, 24)
         Me.Meter16.TabIndex = 37
@@ -509,7 +509,7 @@ Partial Public Class Reactor
         Me.Meter15.LabelValue = "0"
         Me.Meter15.Location = New System.Drawing.Point(9, 193)
         Me.Meter15.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter15.a = 0
+        Me.Meter15.LevelValue = 0
         Me.Meter15.Name = "Meter15"
         Me.Meter15.Size = New System.Drawing.Size(463, 24)
         Me.Meter15.TabIndex = 36
@@ -522,7 +522,7 @@ Partial Public Class Reactor
         Me.Meter14.LabelValue = "0"
         Me.Meter14.Location = New System.Drawing.Point(9, 163)
         Me.Meter14.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter14.a = 0
+        Me.Meter14.LevelValue = 0
         Me.Meter14.Name = "Meter14"
         Me.Meter14.Size = New System.Drawing.Size(463, 24)
         Me.Meter14.TabIndex = 35
@@ -535,7 +535,7 @@ Partial Public Class Reactor
         Me.Meter13.LabelValue = "0"
         Me.Meter13.Location = New System.Drawing.Point(9, 133)
         Me.Meter13.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter13.a = 0
+        Me.Meter13.LevelValue = 0
         Me.Meter13.Name = "Meter13"
         Me.Meter13.Size = New System.Drawing.Size(463, 24)
         Me.Meter13.TabIndex = 34
@@ -548,7 +548,7 @@ Partial Public Class Reactor
         Me.Meter12.LabelValue = "0"
         Me.Meter12.Location = New System.Drawing.Point(9, 103)
         Me.Meter12.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter12.a = 0
+        Me.Meter12.LevelValue = 0
         Me.Meter12.Name = "Meter12"
         Me.Meter12.Size = New System.Drawing.Size(463, 24)
         Me.Meter12.TabIndex = 33
@@ -561,7 +561,7 @@ Partial Public Class Reactor
         Me.Meter11.LabelValue = "0"
         Me.Meter11.Location = New System.Drawing.Point(9, 75)
         Me.Meter11.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter11.a = 0
+        Me.Meter11.LevelValue = 0
         Me.Meter11.Name = "Meter11"
         Me.Meter11.Size = New System.Drawing.Size(463, 24)
         Me.Meter11.TabIndex = 32
@@ -574,7 +574,7 @@ Partial Public Class Reactor
         Me.Meter10.LabelValue = "0"
         Me.Meter10.Location = New System.Drawing.Point(9, 45)
         Me.Meter10.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter10.a = 0
+        Me.Meter10.LevelValue = 0
         Me.Meter10.Name = "Meter10"
         Me.Meter10.Size = New System.Drawing.Size(463, 24)
         Me.Meter10.TabIndex = 31
@@ -587,7 +587,7 @@ Partial Public Class Reactor
         Me.Meter9.LabelValue = "0"
         Me.Meter9.Location = New System.Drawing.Point(9, 16)
         Me.Meter9.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter9.a = 0
+        Me.Meter9.LevelValue = 0
         Me.Meter9.Name = "Meter9"
         Me.Meter9.Size = New System.Drawing.Size(463, 24)
         Me.Meter9.TabIndex = 30
@@ -647,7 +647,7 @@ Partial Public Class Reactor
         Me.Meter8.LabelValue = "0"
         Me.Meter8.Location = New System.Drawing.Point(9, 235)
         Me.Meter8.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter8.a = 0
+        Me.Meter8.LevelValue = 0
         Me.Meter8.Name = "Meter8"
         Me.Meter8.Size = New System.Drawing.Size(463, 24)
         Me.Meter8.TabIndex = 29
@@ -660,7 +660,7 @@ Partial Public Class Reactor
         Me.Meter7.LabelValue = "0"
         Me.Meter7.Location = New System.Drawing.Point(9, 206)
         Me.Meter7.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter7.a = 0
+        Me.Meter7.LevelValue = 0
         Me.Meter7.Name = "Meter7"
         Me.Meter7.Size = New System.Drawing.Size(463, 24)
         Me.Meter7.TabIndex = 28
@@ -673,7 +673,7 @@ Partial Public Class Reactor
         Me.Meter6.LabelValue = "0"
         Me.Meter6.Location = New System.Drawing.Point(9, 177)
         Me.Meter6.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter6.a = 0
+        Me.Meter6.LevelValue = 0
         Me.Meter6.Name = "Meter6"
         Me.Meter6.Size = New System.Drawing.Size(463, 24)
         Me.Meter6.TabIndex = 27
@@ -686,7 +686,7 @@ Partial Public Class Reactor
         Me.Meter5.LabelValue = "0"
         Me.Meter5.Location = New System.Drawing.Point(9, 148)
         Me.Meter5.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter5.a = 0
+        Me.Meter5.LevelValue = 0
         Me.Meter5.Name = "Meter5"
         Me.Meter5.Size = New System.Drawing.Size(463, 24)
         Me.Meter5.TabIndex = 26
@@ -699,7 +699,7 @@ Partial Public Class Reactor
         Me.Meter4.LabelValue = "0"
         Me.Meter4.Location = New System.Drawing.Point(9, 119)
         Me.Meter4.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter4.a = 0
+        Me.Meter4.LevelValue = 0
         Me.Meter4.Name = "Meter4"
         Me.Meter4.Size = New System.Drawing.Size(463, 24)
         Me.Meter4.TabIndex = 25
@@ -712,7 +712,7 @@ Partial Public Class Reactor
         Me.Meter3.LabelValue = "0"
         Me.Meter3.Location = New System.Drawing.Point(9, 90)
         Me.Meter3.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter3.a = 0
+        Me.Meter3.LevelValue = 0
         Me.Meter3.Name = "Meter3"
         Me.Meter3.Size = New System.Drawing.Size(463, 24)
         Me.Meter3.TabIndex = 24
@@ -725,7 +725,7 @@ Partial Public Class Reactor
         Me.Meter2.LabelValue = "0"
         Me.Meter2.Location = New System.Drawing.Point(9, 61)
         Me.Meter2.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter2.a = 0
+        Me.Meter2.LevelValue = 0
         Me.Meter2.Name = "Meter2"
         Me.Meter2.Size = New System.Drawing.Size(463, 24)
         Me.Meter2.TabIndex = 23
@@ -738,7 +738,7 @@ Partial Public Class Reactor
         Me.Meter1.LabelValue = "0"
         Me.Meter1.Location = New System.Drawing.Point(9, 33)
         Me.Meter1.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter1.a = 0
+        Me.Meter1.LevelValue = 0
         Me.Meter1.Name = "Meter1"
         Me.Meter1.Size = New System.Drawing.Size(463, 24)
         Me.Meter1.TabIndex = 22

@@ -120,7 +120,7 @@ Partial Public Class Reactor
     Public CallFromBase As Boolean
 
     ' Holds the current contents of the EEPROM.
-    Public EEPROM() As Byte
+    Public EEPROM(255) As Byte
 
     Dim hiddenPage As TabPage
 
@@ -128,7 +128,7 @@ Partial Public Class Reactor
     Dim isInputSelected As Boolean
 
     ' For timer events.
-    Dim timerEvents As FrameDataCollection
+    Dim timerEvents As New FrameDataCollection
     ''' <summary>
     ''' This is 0 until it is assigned, so code reading it before any event has been selected sees
     ''' 0.

@@ -275,7 +275,7 @@ Public Class frmSelectConnection
     End Sub
 
     Private Sub btnWiFiSettings_Click(sender As System.Object, e As System.EventArgs) Handles btnWiFiSettings.Click
-        Dim form As New frmWiflyConfigure
+        Dim form As New frmWiFlyMirccConfig
         form.baudrate = Integer.Parse(cmbBaudrate.Text)
         form.PortName = cmbPortName.Text
         ' These fixed TCP values are passed whatever the network fields hold. Only the serial

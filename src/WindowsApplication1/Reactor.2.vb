@@ -2,11 +2,9 @@ Imports ALDAVO
 Imports ALDAVOLib
 Imports ALDAVOLib.DeviceInitialization
 
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
-
-    Friend WithEvents ALDAVO1 As ALDAVO.ALDAVOComponent
 
 #Region "Talk()"
     Function Talk() As Boolean

@@ -1,5 +1,5 @@
 Imports NCD
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
 
@@ -118,6 +118,23 @@ Partial Public Class Reactor
         RotationConfiguration4.RotationCount.SelectedIndex = 0
 
     End Sub
+
+    ''' <summary>
+    ''' The counterpart of Full_Interface: shows the inputs and outputs up to the counts chosen in
+    ''' TotalInputs and TotalRelays and hides the rest.
+    ''' </summary>
+    Sub Narrow_Interface()
+        Dim inputCount As Integer = CInt(Val(TotalInputs.Text))
+        Dim relayCount As Integer = CInt(Val(TotalRelays.Text))
+        Dim inputs() As InputConfiguration = {InputConfiguration1, InputConfiguration2, InputConfiguration3, InputConfiguration4, InputConfiguration5, InputConfiguration6, InputConfiguration7, InputConfiguration8}
+        Dim outputs() As OutputConfiguration = {OutputConfiguration1, OutputConfiguration2, OutputConfiguration3, OutputConfiguration4, OutputConfiguration5, OutputConfiguration6, OutputConfiguration7, OutputConfiguration8, OutputConfiguration9, OutputConfiguration10, OutputConfiguration11, OutputConfiguration12, OutputConfiguration13, OutputConfiguration14, OutputConfiguration15, OutputConfiguration16}
+        For n As Integer = 0 To inputs.Length - 1
+            inputs(n).Visible = n < inputCount
+        Next
+        For n As Integer = 0 To outputs.Length - 1
+            outputs(n).Visible = n < relayCount
+        Next
+    End Sub
 #End Region
 #Region "LOAD AND SAVE EEPROM"
     ''' <summary>
@@ -125,7 +142,7 @@ Partial Public Class Reactor
     ''' can show them.
     ''' </summary>
     Private Sub LoadEEPROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadEEPROM.Click
-        Dim thing As New NCDLib.EEPROMIO
+        Dim thing As New ALDAVOLib.EEPROMIO
         If thing.LoadDialog = True Then
             Dim x As Integer = 0
             Do
@@ -154,13 +171,13 @@ Partial Public Class Reactor
     ''' nothing.
     ''' </summary>
     Private Sub SaveEEPROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEEPROM.Click
-        If NCD1.IsOpen = 0 Then
+        If ALDAVO1.IsOpen = 0 Then
             Exit Sub
         End If
         ' The buffer is rebuilt from the controls first, so the file holds what the screen shows,
         ' not the last loaded bytes.
         Call Interface_to_EEPROM()
-        Dim thing As New NCDLib.EEPROMIO
+        Dim thing As New ALDAVOLib.EEPROMIO
         Dim x As Integer = 0
         Do
             thing.EEPROM(x) = EEPROM(x)
@@ -174,12 +191,12 @@ Partial Public Class Reactor
     ''' until all 16 blocks have been sent, so a second click cannot start another write.
     ''' </summary>
     Private Sub SaveEEPROMtoChip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEEPROMtoChip.Click
-        If NCDLib.DeviceInitialization.Test_For_Configuration_Mode(NCD1) = True Then
+        If ALDAVOLib.DeviceInitialization.Test_For_Configuration_Mode(ALDAVO1) = True Then
             SetNew.Enabled = False
             SaveEEPROMtoChip.Enabled = False
             Progress.Visible = True
             Call Interface_to_EEPROM()
-            Dim thing As New NCDLib.EEPROMIO
+            Dim thing As New ALDAVOLib.EEPROMIO
             Dim x As Integer = 0
             Do
                 thing.EEPROM(x) = EEPROM(x)
@@ -189,7 +206,7 @@ Partial Public Class Reactor
             ' the progress bar where it was, and the loop still goes on to the next block.
             Dim y As Byte = 0
             Do
-                If thing.To_Chip(NCD1, y) = True Then
+                If thing.To_Chip(ALDAVO1, y) = True Then
                     Progress.Value = y
                 End If
                 y += 1
@@ -212,12 +229,12 @@ Partial Public Class Reactor
     Public Sub LoadEEPROMfromChip_SUB()
         LoadEEPROMfromChip.Enabled = False
         Progress.Visible = True
-        Dim thing As New NCDLib.EEPROMIO
+        Dim thing As New ALDAVOLib.EEPROMIO
         Dim y As Byte = 0
         Do
             ' A failed block read runs End, which ends the whole application at once; no later
             ' block is read and the buffer is not touched.
-            If thing.From_Chip(NCD1, y) = True Then
+            If thing.From_Chip(ALDAVO1, y) = True Then
                 Progress.Value = y
             Else
                 End
@@ -258,14 +275,14 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub StoreProtected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StoreProtected.Click
         Call Interface_to_EEPROM()
-        Dim thing As New NCDLib.EEPROMIO
+        Dim thing As New ALDAVOLib.EEPROMIO
         Dim x As Integer = 0
         Do
             thing.EEPROM(x) = EEPROM(x)
             x += 1
         Loop While x <= 255
         Dim z As Byte = 15
-        If thing.To_Chip_PROTECTED(NCD1, z) = True Then
+        If thing.To_Chip_PROTECTED(ALDAVO1, z) = True Then
 
 
         End If
@@ -311,7 +328,7 @@ Partial Public Class Reactor
     Private Sub ReturnControlToReactor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AUTO1.Click, AUTO2.Click, _
         AUTO3.Click, AUTO4.Click, AUTO5.Click, AUTO6.Click, AUTO7.Click, AUTO8.Click
         Dim ID As Integer = GetIndexFromTag(sender)
-        Me.NCD1.Purge()
+        Me.ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&H40, &H0, ID})
         Threading.Thread.Sleep(2)
 
@@ -423,14 +440,14 @@ Partial Public Class Reactor
         While isInputSelected
             ' A failed read is swallowed, and the values from the previous pass are shown again.
             Try
-                analog(0) = NCD1.ProXR.AD8.Read8BitsValue(0)
-                analog(1) = NCD1.ProXR.AD8.Read8BitsValue(1)
-                analog(2) = NCD1.ProXR.AD8.Read8BitsValue(2)
-                analog(3) = NCD1.ProXR.AD8.Read8BitsValue(3)
-                analog(4) = NCD1.ProXR.AD8.Read8BitsValue(4)
-                analog(5) = NCD1.ProXR.AD8.Read8BitsValue(5)
-                analog(6) = NCD1.ProXR.AD8.Read8BitsValue(6)
-                analog(7) = NCD1.ProXR.AD8.Read8BitsValue(7)
+                analog(0) = ALDAVO1.ProXR.AD8.Read8BitsValue(0)
+                analog(1) = ALDAVO1.ProXR.AD8.Read8BitsValue(1)
+                analog(2) = ALDAVO1.ProXR.AD8.Read8BitsValue(2)
+                analog(3) = ALDAVO1.ProXR.AD8.Read8BitsValue(3)
+                analog(4) = ALDAVO1.ProXR.AD8.Read8BitsValue(4)
+                analog(5) = ALDAVO1.ProXR.AD8.Read8BitsValue(5)
+                analog(6) = ALDAVO1.ProXR.AD8.Read8BitsValue(6)
+                analog(7) = ALDAVO1.ProXR.AD8.Read8BitsValue(7)
             Catch
 
             End Try
@@ -438,8 +455,8 @@ Partial Public Class Reactor
                 For index As Integer = 0 To 7
                     ' Each pivot is requested with &H96 plus the input index, so input index 3
                     ' sends {&H40, &H99}, and exactly one reply byte is read per request.
-                    NCD1.WriteBytes(New Byte() {&H40, &H96 + index})
-                    pivot(index) = NCD1.ReadByte
+                    ALDAVO1.WriteBytes(New Byte() {&H40, &H96 + index})
+                    pivot(index) = ALDAVO1.ReadByte
                 Next
             Catch
 
@@ -489,7 +506,7 @@ Partial Public Class Reactor
     ''' their current values.
     ''' </summary>
     Private Sub SetNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNew.Click
-        If NCDLib.DeviceInitialization.Test_For_Configuration_Mode(NCD1) = True Then
+        If ALDAVOLib.DeviceInitialization.Test_For_Configuration_Mode(ALDAVO1) = True Then
             Dim thing As Integer = 0
             Do
                 EEPROM(thing) = 0
@@ -518,7 +535,7 @@ Partial Public Class Reactor
             SaveEEPROMtoChip.Enabled = False
             Progress.Visible = True
             Call Interface_to_EEPROM()
-            Dim eepromtosave As New NCDLib.EEPROMIO
+            Dim eepromtosave As New ALDAVOLib.EEPROMIO
             Dim x As Integer = 0
             Do
                 eepromtosave.EEPROM(x) = EEPROM(x)
@@ -526,7 +543,7 @@ Partial Public Class Reactor
             Loop While x <= 255
             Dim y As Byte = 0
             Do
-                If eepromtosave.To_Chip(NCD1, y) = True Then
+                If eepromtosave.To_Chip(ALDAVO1, y) = True Then
                     Progress.Value = y
                 End If
                 y += 1
@@ -547,12 +564,12 @@ Partial Public Class Reactor
     ''' first.
     ''' </summary>
     Private Sub btnReturnAllRelays_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturnAllRelays.Click
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(1, New Byte() {&H40, &H1})
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, 42, &H0})
     End Sub
 
@@ -563,9 +580,9 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetStatusOfAllRelays.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         ' Any reading outside 0 to 255 leaves all labels unchanged.
         If status >= 0 And status <= 255 Then
             If (status And 1) = 1 Then
@@ -640,9 +657,9 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub GetStatus1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetStatus1.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
             If (status And 1) = 1 Then
                 Label7.Text = "ON"
@@ -656,9 +673,9 @@ Partial Public Class Reactor
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 2) = 2 Then
@@ -673,9 +690,9 @@ Partial Public Class Reactor
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 4) = 4 Then
@@ -690,9 +707,9 @@ Partial Public Class Reactor
 
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 8) = 8 Then
@@ -707,9 +724,9 @@ Partial Public Class Reactor
 
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 16) = 16 Then
@@ -724,9 +741,9 @@ Partial Public Class Reactor
 
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 32) = 32 Then
@@ -741,9 +758,9 @@ Partial Public Class Reactor
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 64) = 64 Then
@@ -758,9 +775,9 @@ Partial Public Class Reactor
 
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Dim status As Integer
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})
-        status = NCD1.ReadByte()
+        status = ALDAVO1.ReadByte()
         If status >= 0 And status <= 255 Then
 
             If (status And 128) = 128 Then
@@ -779,7 +796,7 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         NumericUpDown1.Refresh()
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H28, NumericUpDown1.Value})
 
     End Sub
@@ -790,7 +807,7 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If ComboBox1.SelectedIndex >= 0 Then
-            NCD1.Purge()
+            ALDAVO1.Purge()
             Me.WriteBytes(2, New Byte() {&H40, &H2, ComboBox1.SelectedIndex})
         End If
     End Sub

@@ -15,48 +15,48 @@ Imports System.Xml
 Imports System.Xml.Serialization
 
 
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
 
 #Region "Read A/D Inputs!"
     Private Sub ReadADInputs(ByVal sender As Object, ByVal id As Integer) Handles Meter1.ButtonClick, Meter2.ButtonClick, Meter3.ButtonClick, Meter4.ButtonClick, Meter5.ButtonClick, Meter6.ButtonClick, Meter7.ButtonClick, Meter8.ButtonClick
         ' Any stale bytes are discarded first so that the reply read next belongs to this request.
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Try
             If id = 0 Then
                 ' id selects the channel, 0 to 7, and the meter with the same position. Any error
                 ' is swallowed, so the meter keeps its last value.
-                Meter1.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(0)
+                Meter1.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(0)
                 Meter1.LabelValue = Meter1.Level.Value
             End If
             If id = 1 Then
-                Meter2.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(1)
+                Meter2.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(1)
                 Meter2.LabelValue = Meter2.Level.Value
             End If
             If id = 2 Then
-                Meter3.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(2)
+                Meter3.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(2)
                 Meter3.LabelValue = Meter3.Level.Value
             End If
             If id = 3 Then
-                Meter4.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(3)
+                Meter4.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(3)
                 Meter4.LabelValue = Meter4.Level.Value
             End If
 
             If id = 4 Then
-                Meter5.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(4)
+                Meter5.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(4)
                 Meter5.LabelValue = Meter5.Level.Value
             End If
             If id = 5 Then
-                Meter6.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(5)
+                Meter6.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(5)
                 Meter6.LabelValue = Meter6.Level.Value
             End If
             If id = 6 Then
-                Meter7.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(6)
+                Meter7.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(6)
                 Meter7.LabelValue = Meter7.Level.Value
             End If
             If id = 7 Then
-                Meter8.Level.Value = NCD1.ProXR.AD8.Read8BitsValue(7)
+                Meter8.Level.Value = ALDAVO1.ProXR.AD8.Read8BitsValue(7)
                 Meter8.LabelValue = Meter8.Level.Value
             End If
 
@@ -69,49 +69,49 @@ Partial Public Class Reactor
 #Region "Read Pivot Inputs!!"
     Private Sub ReadPivotValues(ByVal sender As Object, ByVal id As Integer) Handles Meter9.ButtonClick, Meter10.ButtonClick, Meter11.ButtonClick, Meter12.ButtonClick _
     , Meter13.ButtonClick, Meter14.ButtonClick, Meter15.ButtonClick, Meter16.ButtonClick
-        NCD1.Purge()
+        ALDAVO1.Purge()
         Try
             If id = 0 Then
                 ' The pivot request is '@' followed by 150 + id (150 to 157), and the reply is a
                 ' single byte.
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 150})
-                Meter9.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 150})
+                Meter9.Level.Value = ALDAVO1.ReadByte()
                 Meter9.LabelValue = Meter9.Level.Value
             End If
             If id = 1 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 151})
-                Meter10.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 151})
+                Meter10.Level.Value = ALDAVO1.ReadByte()
                 Meter10.LabelValue = Meter10.Level.Value
             End If
             If id = 2 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 152})
-                Meter11.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 152})
+                Meter11.Level.Value = ALDAVO1.ReadByte()
                 Meter11.LabelValue = Meter11.Level.Value
             End If
             If id = 3 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 153})
-                Meter12.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 153})
+                Meter12.Level.Value = ALDAVO1.ReadByte()
                 Meter12.LabelValue = Meter12.Level.Value
             End If
 
             If id = 4 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 154})
-                Meter13.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 154})
+                Meter13.Level.Value = ALDAVO1.ReadByte()
                 Meter13.LabelValue = Meter13.Level.Value
             End If
             If id = 5 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 155})
-                Meter14.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 155})
+                Meter14.Level.Value = ALDAVO1.ReadByte()
                 Meter14.LabelValue = Meter14.Level.Value
             End If
             If id = 6 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 156})
-                Meter15.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 156})
+                Meter15.Level.Value = ALDAVO1.ReadByte()
                 Meter15.LabelValue = Meter15.Level.Value
             End If
             If id = 7 Then
-                NCD1.WriteBytes(New Byte() {AscW("@"c), 157})
-                Meter16.Level.Value = NCD1.ReadByte()
+                ALDAVO1.WriteBytes(New Byte() {AscW("@"c), 157})
+                Meter16.Level.Value = ALDAVO1.ReadByte()
                 Meter16.LabelValue = Meter16.Level.Value
             End If
 
@@ -164,7 +164,7 @@ Partial Public Class Reactor
             ' The year byte is BCD and offset from 2009. For example, &H30 decodes to 30, which
             ' gives index 21. A year outside the list makes SelectedIndex throw, so that error is
             ' caught and the year combo keeps its previous value.
-            Dim y As Integer = NCDLib.Math.ConvertFromBCD(frame(2))
+            Dim y As Integer = ALDAVOLib.Math.ConvertFromBCD(frame(2))
             y = y - 9 ' 09 = 2009
 
 
@@ -176,12 +176,12 @@ Partial Public Class Reactor
         ' Month, day and weekday are stored 1-based, and the combo indexes are 0-based. Only the
         ' year is guarded, so these and the bytes below must already fall within their lists'
         ' ranges.
-        cmbMonth.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(3)) - 1
-        cmbDay.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(4)) - 1
-        cmbWeekday.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(5)) - 1
-        cmbHour.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(6))
-        cmbMinute.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(7))
-        cmbSecond.SelectedIndex = NCDLib.Math.ConvertFromBCD(frame(8))
+        cmbMonth.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(3)) - 1
+        cmbDay.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(4)) - 1
+        cmbWeekday.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(5)) - 1
+        cmbHour.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(6))
+        cmbMinute.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(7))
+        cmbSecond.SelectedIndex = ALDAVOLib.Math.ConvertFromBCD(frame(8))
 
         ' Bytes 9 to 12 hold raw combo indexes, not BCD.
         cmbEvent.SelectedIndex = frame(9)
@@ -212,15 +212,15 @@ Partial Public Class Reactor
 
         ' Byte 1 always holds BCD 20 (&H20). Byte 2 stores the year as index + 9, so index 0 is
         ' BCD 09.
-        frame(1) = NCDLib.Math.ConvertToBCD(20)
-        frame(2) = NCDLib.Math.ConvertToBCD(cmbYear.SelectedIndex + 9)
-        frame(3) = NCDLib.Math.ConvertToBCD(cmbMonth.SelectedIndex + 1)
-        frame(4) = NCDLib.Math.ConvertToBCD(cmbDay.SelectedIndex + 1)
-        frame(5) = NCDLib.Math.ConvertToBCD(cmbWeekday.SelectedIndex + 1)
+        frame(1) = ALDAVOLib.Math.ConvertToBCD(20)
+        frame(2) = ALDAVOLib.Math.ConvertToBCD(cmbYear.SelectedIndex + 9)
+        frame(3) = ALDAVOLib.Math.ConvertToBCD(cmbMonth.SelectedIndex + 1)
+        frame(4) = ALDAVOLib.Math.ConvertToBCD(cmbDay.SelectedIndex + 1)
+        frame(5) = ALDAVOLib.Math.ConvertToBCD(cmbWeekday.SelectedIndex + 1)
         ' Hour, minute and second are stored as their 0-based combo index with no offset.
-        frame(6) = NCDLib.Math.ConvertToBCD(cmbHour.SelectedIndex)
-        frame(7) = NCDLib.Math.ConvertToBCD(cmbMinute.SelectedIndex)
-        frame(8) = NCDLib.Math.ConvertToBCD(cmbSecond.SelectedIndex)
+        frame(6) = ALDAVOLib.Math.ConvertToBCD(cmbHour.SelectedIndex)
+        frame(7) = ALDAVOLib.Math.ConvertToBCD(cmbMinute.SelectedIndex)
+        frame(8) = ALDAVOLib.Math.ConvertToBCD(cmbSecond.SelectedIndex)
 
         frame(9) = cmbEvent.SelectedIndex
         frame(10) = cmbBank.SelectedIndex
@@ -239,9 +239,9 @@ Partial Public Class Reactor
     Private Function timerPage_SetBit(ByVal _byte As Byte, ByVal _pos As Byte, ByVal value As Boolean) As Byte
         Dim b As Byte = _byte
         If value Then
-            b = NCDLib.Math.SetBit(b, _pos, 1)
+            b = ALDAVOLib.Math.SetBit(b, _pos, 1)
         Else
-            b = NCDLib.Math.SetBit(b, _pos, 0)
+            b = ALDAVOLib.Math.SetBit(b, _pos, 0)
         End If
         Return b
     End Function
@@ -249,7 +249,7 @@ Partial Public Class Reactor
     ''' Any non-zero result from GetBit counts as set.
     ''' </summary>
     Private Function timerPage_GetBit(ByVal _byte As Byte, ByVal _pos As Byte) As Boolean
-        Dim b As Byte = NCDLib.Math.GetBit(_byte, _pos)
+        Dim b As Byte = ALDAVOLib.Math.GetBit(_byte, _pos)
         If b <> 0 Then
             Return True
         Else

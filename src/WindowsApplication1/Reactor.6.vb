@@ -4,7 +4,7 @@ Imports System.Threading
 Imports System.Math
 Imports ALDAVOLib
 
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
 

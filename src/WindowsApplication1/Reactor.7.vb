@@ -2,13 +2,9 @@ Imports System.Threading
 Imports ALDAVOReader
 Imports ALDAVOComponent
 
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
-
-#Region "variables for VIO65 meter update"
-    Delegate Sub _UpdateAnalogPivotValue(ByVal analogValue() As Byte, ByVal pivotValue() As Byte)
-#End Region
 
     Private Sub Reactor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim myAssemblyInfos As System.Reflection.Assembly = System.Reflection.Assembly.GetEntryAssembly()
@@ -405,7 +401,7 @@ Partial Public Class Reactor
                     ' meter needle is scaled to 0 to 255. For example, h = 2 and l = 0 give 512,
                     ' which shows as Round(127.6) = 128 on the needle and as 5.005 V on the label.
                     d10BitResult = h * 256 + l
-                    obj.Analog = Math.Round(d10BitResult / 1023.0 * 255)
+                    obj.LevelValue = Math.Round(d10BitResult / 1023.0 * 255)
                     If RadioButtonADVoltage.Checked Then
                         obj.LabelValue = d10BitResult * 10 / 1023.0
                     Else
@@ -415,7 +411,7 @@ Partial Public Class Reactor
             Else
                 ALDAVO1.WriteByte(150 + obj.ID)
                 d10BitResult = ALDAVO1.ReadByte()
-                obj.Analog = d10BitResult
+                obj.LevelValue = d10BitResult
                 If RadioButtonADVoltage.Checked Then
                     ' An 8-bit reading from 0 to 255 maps to 0 to 10 V, so 128 shows as about 5.02
                     ' V.
@@ -619,7 +615,4 @@ Partial Public Class Reactor
     End Sub
 
 End Class
-
-Public Delegate Sub UpdateMessageHandler _
-        (ByVal mac As ProXRDeviceInfo)
 End Namespace

@@ -1,4 +1,4 @@
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class SplashScreen1
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,6 @@
 Imports System.Threading
 
-Namespace WindowsApplication1
+Namespace ConfigurationUtility
 Public NotInheritable Class SplashScreen1
 
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
