@@ -10,6 +10,24 @@ Public Module Gui
         Return form.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>Brings a page of the main window to the front, as a click on its tab does.</summary>
+    Public Sub ShowPage(ByVal form As Form, ByVal page As String)
+        Dim pages As TabControl = DirectCast(Find(form, "Config"), TabControl)
+        Dim leavesInputs As Boolean = pages.SelectedTab IsNot Nothing AndAlso pages.SelectedTab.Name = "Inputs" AndAlso page <> "Inputs"
+        pages.SelectedTab = pages.TabPages(page)
+        Application.DoEvents()
+        ' The Inputs page's monitor thread finishes its round (and its last update) before it stops.
+        If leavesInputs Then WaitFor(Function() False, 3)
+    End Sub
+
+    Public Function Num(ByVal parent As Control, ByVal name As String) As NumericUpDown
+        Return DirectCast(Find(parent, name), NumericUpDown)
+    End Function
+
+    Public Function Combo(ByVal parent As Control, ByVal name As String) As ComboBox
+        Return DirectCast(Find(parent, name), ComboBox)
+    End Function
+
     Public Function Field(ByVal owner As Object, ByVal name As String) As Object
         Return owner.GetType().GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(owner)
     End Function
@@ -63,4 +81,61 @@ Public Module Gui
     Public Sub WaitForConnection(ByVal form As Reactor)
         WaitFor(Function() Find(form, "Status1").Text <> "Not Connected" AndAlso Not Application.OpenForms.OfType(Of frmSelectConnection)().Any())
     End Sub
+End Module
+
+''' <summary>A test that runs the program against a controller stand-in on 127.0.0.1:2102.</summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected ReadOnly Opened As New List(Of IDisposable)
+    Protected Device As ControllerDevice
+
+    Protected Function StartDevice(ByVal hardwareType As Integer) As ControllerDevice
+        Device = New ControllerDevice(hardwareType)
+        Device.Start(2102)
+        Return Device
+    End Function
+
+    ''' <summary>Starts the program and connects it over the network to the running stand-in.</summary>
+    Protected Function Connect() As Reactor
+        Opened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
+        Dim form As Reactor = StartProgram()
+        Opened.Add(form)
+        Return form
+    End Function
+
+    ''' <summary>Closes the main window as a user does (declining to save events) and stops the stand-in.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Using AnswerMessages("No", New List(Of String))
+            For Each form As Reactor In Opened.OfType(Of Reactor)()
+                ShowPage(form, "DeviceInfo")
+                form.Close()
+            Next
+        End Using
+        For Each item As IDisposable In Opened
+            item.Dispose()
+        Next
+        If Device IsNot Nothing Then Device.Stop()
+    End Sub
+End Class
+
+Public Module Dialogs
+    ''' <summary>Answers the next file dialog (open or save) with the given path.</summary>
+    Public Function AnswerFileDialog(ByVal path As String) As IDisposable
+        Return Answer(Of Form)(Sub(dialog)
+                                   If Not dialog.GetType().FullName.Contains("CommonDialog") Then Exit Sub
+                                   Dim controls = dialog.Controls.Cast(Of Control)()
+                                   controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                                   controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                               End Sub)
+    End Function
+
+    ''' <summary>Answers every message box with the button of that text and keeps what they said.</summary>
+    Public Function AnswerMessages(ByVal buttonText As String, ByVal said As List(Of String)) As IDisposable
+        Return Answer(Of Form)(Sub(box)
+                                   If Not box.GetType().Name.Contains("MessageBox") Then Exit Sub
+                                   said.Add(CStr(Field(box, "msgbox_text")))
+                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text = buttonText).PerformClick()
+                               End Sub)
+    End Function
 End Module

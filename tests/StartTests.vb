@@ -3,23 +3,7 @@ Imports System.IO
 
 ''' <summary>The program's start: splash, Select Connection dialog, link, identity and pages.</summary>
 Public Class StartTests
-    Implements IDisposable
-
-    Private ReadOnly mOpened As New List(Of IDisposable)
-    Private mDevice As ControllerDevice
-
-    Private Function StartDevice(ByVal hardwareType As Integer) As ControllerDevice
-        mDevice = New ControllerDevice(hardwareType)
-        mDevice.Start(2102)
-        Return mDevice
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each item As IDisposable In mOpened
-            item.Dispose()
-        Next
-        If mDevice IsNot Nothing Then mDevice.Stop()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Function PageNames(ByVal form As Reactor) As String()
         Return DirectCast(Find(form, "Config"), TabControl).TabPages.Cast(Of TabPage)().Select(Function(p) p.Name).ToArray()
@@ -31,9 +15,9 @@ Public Class StartTests
     <InlineData(5, "VIO65", "DeviceInfo,VIO65")>
     Public Sub NetworkConnectShowsIdentityAndThePagesOfTheHardware(ByVal hardwareType As Integer, ByVal model As String, ByVal pages As String)
         StartDevice(hardwareType)
-        mOpened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
+        Opened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
         Dim form As New Reactor()
-        mOpened.Add(form)
+        Opened.Add(form)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         form.Show()
         ' Loading shows the splash for about a second.
@@ -53,13 +37,13 @@ Public Class StartTests
         Dim bridge As Process = Process.Start("socat", "pty,link=" & tty & ",raw,echo=0 tcp:127.0.0.1:2102")
         Try
             Assert.True(WaitFor(Function() File.Exists(tty), 10))
-            mOpened.Add(Answer(Of frmSelectConnection)(Sub(dialog)
+            Opened.Add(Answer(Of frmSelectConnection)(Sub(dialog)
                                                            dialog.UsingSerialPort = True
                                                            dialog.PortName = tty
                                                            DirectCast(Find(dialog, "btnOK"), Button).PerformClick()
                                                        End Sub))
             Dim form As Reactor = StartProgram()
-            mOpened.Add(form)
+            Opened.Add(form)
             Assert.Equal("Connected to Controller", Find(form, "Status1").Text)
             Assert.Equal("Reactor Series", Find(form, "ID1").Text)
         Finally
@@ -69,9 +53,9 @@ Public Class StartTests
 
     <Fact>
     Public Sub WithoutAControllerRetryConnectsOnceItRuns()
-        mOpened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
+        Opened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
         Dim form As Reactor = StartProgram()
-        mOpened.Add(form)
+        Opened.Add(form)
         Assert.Equal("Warning: Unable to Communicate with Controller", Find(form, "Status1").Text)
         Dim retry As Button = Find(form, "Retry")
         Assert.True(retry.Visible)
