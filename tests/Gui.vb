@@ -139,3 +139,20 @@ Public Module Dialogs
                                End Sub)
     End Function
 End Module
+
+Public Module Actions
+    Public Sub Click(ByVal parent As Control, ByVal name As String)
+        DirectCast(Find(parent, name), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Moves a scroll bar as a user drags it: the value changes and Scroll is raised.</summary>
+    Public Sub Drag(ByVal bar As ScrollBar, ByVal value As Integer)
+        bar.Value = value
+        GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, {New ScrollEventArgs(ScrollEventType.EndScroll, value)})
+    End Sub
+
+    ''' <summary>Clicks a label or another control that has no PerformClick.</summary>
+    Public Sub ClickControl(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+    End Sub
+End Module

@@ -12,10 +12,6 @@ Public Class MemoryTests
         Return Find(form, "TimerConfiguration" & n)
     End Function
 
-    Private Shared Sub Click(ByVal form As Reactor, ByVal name As String)
-        DirectCast(Find(form, name), Button).PerformClick()
-    End Sub
-
     <Fact>
     Public Sub ReadFromTheChipShowsEachFieldOnItsPage()
         StartDevice(0)
@@ -87,7 +83,7 @@ Public Class MemoryTests
     Public Sub StoreProtectedWritesBlock15EvenInRunMode()
         StartDevice(0)
         Dim form As Reactor = Connect()
-        Find(form, "Label1").GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Find(form, "Label1"), {EventArgs.Empty})
+        ClickControl(Find(form, "Label1"))
         Assert.True(Find(form, "GroupBox17").Visible)
         Assert.True(Find(form, "TotalInputs").Enabled)
         DirectCast(Find(form, "TotalInputs"), ComboBox).SelectedIndex = 1

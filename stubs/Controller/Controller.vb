@@ -18,6 +18,21 @@ Public Class ControllerDevice
     Public ReadOnly Identity(3) As Byte
     Public RunMode As Boolean
     Public ReadOnly TimerEvents As New Dictionary(Of Integer, Byte())
+    ' Relay bank 1-32: bit i is relay i + 1 (on), and in Computer, taken over by the computer.
+    Public ReadOnly Relays(32) As Byte
+    Public ReadOnly Computer(32) As Byte
+    Public ReadOnly Analog() As Byte = {20, 50, 80, 110, 140, 170, 200, 230}
+    Public ReadOnly Pivot() As Byte = {5, 15, 25, 35, 45, 55, 65, 75}
+    Public LastEvent As Integer = -1
+    Public Reboots As Integer
+    ' VIO65: outputs 0-5, then off time (6) and dwell time (7); Stored is what 45 08 kept.
+    Public ReadOnly Outputs(7) As Byte
+    Public ReadOnly Stored(7) As Byte
+    ' LCD: the four lines, the line the cursor is on, and the last settings sent.
+    Public ReadOnly LcdLines() As String = {"", "", "", ""}
+    Public LcdCursorLine As Integer
+    Public LcdBrightness, LcdContrast, LcdDisplay, LcdHardwareCommand As Integer
+    Public LcdInitialized As Boolean
 
     Private mListener As TcpListener
     Private ReadOnly mLock As New Object
@@ -96,10 +111,136 @@ Public Class ControllerDevice
             Case &HA0
                 LibraryCommand(link)
             Case &HFE
-                Select Case link.Next()
-                    Case &HF6
-                        link.Send(Identity)
-                End Select
+                RelayCommand(link.Next(), link)
+            Case &H40
+                ReactorCommand(link.Next(), link)
+            Case &H45
+                Vio65Command(link.Next(), link)
+            Case &H8
+                LcdCommand(link.Next(), link)
+        End Select
+    End Sub
+
+    ''' <summary>The banks a command names: 1-32, or every bank for 0.</summary>
+    Private Shared Function Banks(ByVal bank As Integer) As Integer()
+        If bank = 0 Then Return Enumerable.Range(1, 32).ToArray()
+        Return New Integer() {Math.Min(bank, 32)}
+    End Function
+
+    Private Shared Function Bit(ByVal value As Byte, ByVal index As Integer, ByVal isSet As Boolean) As Byte
+        If isSet Then Return CByte(value Or (1 << index))
+        Return CByte(value And Not (1 << index) And &HFF)
+    End Function
+
+    ''' <summary>
+    ''' FE commands on relays: the override of bank 1 (0-15, 18, 28), one relay of a bank (100 + i off,
+    ''' 108 + i on, 116 + i status), a whole bank (7C status, 81 off, 82 on) and the A/D inputs.
+    ''' </summary>
+    Private Sub RelayCommand(ByVal code As Integer, ByVal link As Link)
+        Select Case code
+            Case &HF6
+                link.Send(Identity)
+            Case 0 To 15
+                ' 0-7 turn relay n + 1 off, 8-15 on; the computer then has that relay.
+                Relays(1) = Bit(Relays(1), code And 7, code >= 8)
+                Computer(1) = Bit(Computer(1), code And 7, True)
+            Case &H18
+                link.Send(Relays(1))
+            Case &H28
+                Relays(1) = CByte(link.Next())
+            Case 100 To 123, &H7C, &H81, &H82
+                BankCommand(Relays, code, link)
+            Case 150 To 157
+                link.Send(Analog(code - 150))
+            Case 158 To 165
+                Dim value As Integer = Analog(code - 158) * 4
+                link.Send(value >> 8, value And &HFF)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' 40 commands: automatic control back for one relay (00 n) or all (01), trigger an event (02 i),
+    ''' reboot (F6), read a pivot (96-9D), and the control mode of bank relays as in RelayCommand.
+    ''' </summary>
+    Private Sub ReactorCommand(ByVal code As Integer, ByVal link As Link)
+        Select Case code
+            Case 0
+                Computer(1) = Bit(Computer(1), link.Next() And 7, False)
+            Case 1
+                Computer(1) = 0
+            Case 2
+                LastEvent = link.Next()
+            Case &HF6
+                Reboots += 1
+            Case 150 To 157
+                link.Send(Pivot(code - 150))
+            Case 100 To 123, &H7C, &H81, &H82
+                BankCommand(Computer, code, link)
+        End Select
+    End Sub
+
+    Private Sub BankCommand(ByVal state() As Byte, ByVal code As Integer, ByVal link As Link)
+        Dim banksNamed() As Integer = Banks(link.Next())
+        Select Case code
+            Case 100 To 115
+                For Each b As Integer In banksNamed
+                    state(b) = Bit(state(b), (code - 100) And 7, code >= 108)
+                Next
+            Case 116 To 123
+                link.Send((state(banksNamed(0)) >> (code - 116)) And 1)
+            Case &H7C
+                link.Send(state(banksNamed(0)))
+            Case Else
+                For Each b As Integer In banksNamed
+                    state(b) = If(code = &H82, &HFF, 0)
+                Next
+        End Select
+    End Sub
+
+    ''' <summary>45 commands of the VIO65: set output or time (0-7, value), store (08), read stored (09) or current (0A).</summary>
+    Private Sub Vio65Command(ByVal code As Integer, ByVal link As Link)
+        Select Case code
+            Case 0 To 7
+                Outputs(code) = CByte(link.Next())
+            Case 8
+                If RunMode Then
+                    link.Send(85)
+                Else
+                    Array.Copy(Outputs, Stored, Outputs.Length)
+                    link.Send(&H56)
+                End If
+            Case 9, 10
+                Dim settings() As Byte = If(code = 9, Stored, Outputs)
+                link.Send(settings.Skip(1).Take(7).ToArray())
+        End Select
+    End Sub
+
+    ''' <summary>08 commands of the LCD screen: initialise, cursor line, text up to 255, brightness, contrast, display choice, hardware command.</summary>
+    Private Sub LcdCommand(ByVal code As Integer, ByVal link As Link)
+        Select Case code
+            Case 0
+                LcdInitialized = True
+                For i As Integer = 0 To 3
+                    LcdLines(i) = ""
+                Next
+            Case 3 To 6
+                LcdCursorLine = code - 3
+            Case 9
+                Dim text As New System.Text.StringBuilder()
+                Dim c As Integer = link.Next()
+                While c <> 255
+                    text.Append(ChrW(c))
+                    c = link.Next()
+                End While
+                LcdLines(LcdCursorLine) = text.ToString()
+            Case 7
+                LcdBrightness = link.Next()
+            Case 8
+                LcdContrast = link.Next()
+            Case 11
+                LcdDisplay = link.Next()
+            Case 2
+                LcdHardwareCommand = link.Next()
         End Select
     End Sub
 
