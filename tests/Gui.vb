@@ -71,8 +71,8 @@ Public Module Gui
     End Sub
 
     ''' <summary>Starts the main window as the program does and waits until the connection attempt ended.</summary>
-    Public Function StartProgram() As Reactor
-        Dim form As New Reactor()
+    Public Function StartProgram(Optional ByVal form As Reactor = Nothing) As Reactor
+        If form Is Nothing Then form = New Reactor()
         form.Show()
         WaitForConnection(form)
         Return form
@@ -97,16 +97,16 @@ Public MustInherit Class ProgramTest
     End Function
 
     ''' <summary>Starts the program and connects it over the network to the running stand-in.</summary>
-    Protected Function Connect() As Reactor
+    Protected Function Connect(Optional ByVal prepared As Reactor = Nothing) As Reactor
         Opened.Add(Answer(Of frmSelectConnection)(AddressOf ConnectByNetwork))
-        Dim form As Reactor = StartProgram()
+        Dim form As Reactor = StartProgram(prepared)
         Opened.Add(form)
         Return form
     End Function
 
     ''' <summary>Closes the main window as a user does (declining to save events) and stops the stand-in.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Using AnswerMessages("No", New List(Of String))
+        Using AnswerMessages(New List(Of String), "No")
             For Each form As Reactor In Opened.OfType(Of Reactor)()
                 ShowPage(form, "DeviceInfo")
                 form.Close()
@@ -130,12 +130,18 @@ Public Module Dialogs
                                End Sub)
     End Function
 
-    ''' <summary>Answers every message box with the button of that text and keeps what they said.</summary>
-    Public Function AnswerMessages(ByVal buttonText As String, ByVal said As List(Of String)) As IDisposable
+    ''' <summary>
+    ''' Answers the message boxes in turn with the buttons named (the last one for any further box) and
+    ''' keeps what they said.
+    ''' </summary>
+    Public Function AnswerMessages(ByVal said As List(Of String), ByVal ParamArray buttons() As String) As IDisposable
+        Dim count As Integer = 0
         Return Answer(Of Form)(Sub(box)
                                    If Not box.GetType().Name.Contains("MessageBox") Then Exit Sub
                                    said.Add(CStr(Field(box, "msgbox_text")))
-                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text = buttonText).PerformClick()
+                                   Dim text As String = buttons(Math.Min(count, buttons.Length - 1))
+                                   count += 1
+                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
                                End Sub)
     End Function
 End Module

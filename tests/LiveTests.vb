@@ -134,7 +134,7 @@ Public Class LiveTests
 
         Dim said As New List(Of String)
         Device.RunMode = True
-        Using AnswerMessages("OK", said)
+        Using AnswerMessages(said, "OK")
             Click(form, "btnVIO65StoreSettingAll")
         End Using
         Assert.Contains("Running mode", said.Single())

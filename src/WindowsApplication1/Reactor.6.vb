@@ -639,7 +639,7 @@ Partial Public Class Reactor
                 e.Cancel = True
             End If
         End If
-        Me.ALDAVO1.ClosePort()
+        If Not e.Cancel Then Me.ALDAVO1.ClosePort()
     End Sub
 
     Private Sub Reactor_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

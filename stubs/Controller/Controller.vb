@@ -7,6 +7,7 @@
 '              Key Fob + Reactor + TARA, VIO65): memory byte 244 and the first identity byte are &H40 + N
 '   --port P   TCP port to listen on (2102)
 '   --run      start in run mode instead of configuration mode
+'   --lcd      identify as an LCD controller (first identity byte 8), which shows the LCD screen
 ' The library commands (A0 ...) are those written at the top of stubs/ALDAVO/ALDAVO.vb.
 Imports System.IO
 Imports System.Net
@@ -33,8 +34,12 @@ Public Class ControllerDevice
     Public LcdCursorLine As Integer
     Public LcdBrightness, LcdContrast, LcdDisplay, LcdHardwareCommand As Integer
     Public LcdInitialized As Boolean
+    ' TARALIST: the board clock (the PC's time plus ClockOffset), and whether the timer is halted.
+    Public ClockOffset As TimeSpan = TimeSpan.Zero
+    Public Halted As Boolean
 
     Private mListener As TcpListener
+    Private ReadOnly mClients As New List(Of TcpClient)
     Private ReadOnly mLock As New Object
 
     Public Sub New(ByVal hardwareType As Integer)
@@ -72,8 +77,14 @@ Public Class ControllerDevice
         acceptor.Start()
     End Sub
 
+    ''' <summary>Stops listening and drops the connected clients, as a board that is switched off.</summary>
     Public Sub [Stop]()
         mListener.Stop()
+        SyncLock mClients
+            For Each client As TcpClient In mClients
+                client.Close()
+            Next
+        End SyncLock
     End Sub
 
     Private Sub AcceptLoop()
@@ -81,6 +92,9 @@ Public Class ControllerDevice
             Do
                 Dim client As TcpClient = mListener.AcceptTcpClient()
                 client.NoDelay = True
+                SyncLock mClients
+                    mClients.Add(client)
+                End SyncLock
                 Dim worker As New Thread(Sub() Serve(client))
                 worker.IsBackground = True
                 worker.Start()
@@ -102,6 +116,7 @@ Public Class ControllerDevice
                 Loop
             Catch ex As EndOfStreamException
             Catch ex As IOException
+            Catch ex As ObjectDisposedException
             End Try
         End Using
     End Sub
@@ -114,6 +129,8 @@ Public Class ControllerDevice
                 RelayCommand(link.Next(), link)
             Case &H40
                 ReactorCommand(link.Next(), link)
+            Case &H41
+                TimerCommand(link.Next(), link)
             Case &H45
                 Vio65Command(link.Next(), link)
             Case &H8
@@ -194,6 +211,36 @@ Public Class ControllerDevice
                 For Each b As Integer In banksNamed
                     state(b) = If(code = &H82, &HFF, 0)
                 Next
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' 41 commands of the relay timer: halt (F6) and resume (F7) answer &amp;H55; read the clock (63:
+    ''' second, minute, hour, day, month, weekday (Sunday 1) and year as BCD, then their checksum);
+    ''' set the clock (64 and the same seven bytes and checksum; refused in run mode).
+    ''' </summary>
+    Private Sub TimerCommand(ByVal code As Integer, ByVal link As Link)
+        Select Case code
+            Case &HF6, &HF7
+                Halted = code = &HF6
+                link.Send(&H55)
+            Case &H63
+                Dim now As DateTime = DateTime.Now + ClockOffset
+                Dim clock() As Byte = {now.Second, now.Minute, now.Hour, now.Day, now.Month, now.DayOfWeek + 1, now.Year - 2000}
+                For i As Integer = 0 To 6
+                    clock(i) = CByte((clock(i) \ 10) * 16 + clock(i) Mod 10)
+                Next
+                link.Send(clock)
+                link.Send(Checksum(clock, 7))
+            Case &H64
+                Dim clock(6) As Byte
+                For i As Integer = 0 To 6
+                    clock(i) = CByte(link.Next())
+                Next
+                If link.Next() = Checksum(clock, 7) AndAlso Not RunMode Then
+                    Dim v() As Integer = clock.Select(Function(b) (b >> 4) * 10 + (b And 15)).ToArray()
+                    ClockOffset = New DateTime(2000 + v(6), v(4), v(3), v(2), v(1), v(0)) - DateTime.Now
+                End If
         End Select
     End Sub
 
@@ -324,15 +371,18 @@ Module Program
         Dim hardwareType As Integer = 0
         Dim listenPort As Integer = 2102
         Dim runMode As Boolean = False
+        Dim lcd As Boolean = False
         For i As Integer = 0 To args.Length - 1
             Select Case args(i)
                 Case "--type" : i += 1 : hardwareType = Integer.Parse(args(i))
                 Case "--port" : i += 1 : listenPort = Integer.Parse(args(i))
                 Case "--run" : runMode = True
+                Case "--lcd" : lcd = True
             End Select
         Next
         Dim device As New ControllerDevice(hardwareType)
         device.RunMode = runMode
+        If lcd Then device.Identity(0) = 8
         device.Start(listenPort)
         Console.WriteLine("Controller stand-in (type {0}) listening on 127.0.0.1:{1}", hardwareType, device.Port)
         Thread.Sleep(Timeout.Infinite)
