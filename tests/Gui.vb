@@ -105,9 +105,9 @@ Public MustInherit Class ProgramTest
     End Function
 
     ''' <summary>Closes the main window as a user does (declining to save events) and stops the stand-in.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Using AnswerMessages(New List(Of String), "No")
-            For Each form As Reactor In Opened.OfType(Of Reactor)()
+            For Each form As Reactor In Opened.OfType(Of Reactor)().Where(Function(f) Not f.IsDisposed)
                 ShowPage(form, "DeviceInfo")
                 form.Close()
             Next

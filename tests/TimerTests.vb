@@ -46,7 +46,7 @@ Public Class TimerTests
         Next
     End Sub
 
-    Public Overloads Sub Dispose()
+    Public Overrides Sub Dispose()
         MyBase.Dispose()
         If mEventFile IsNot Nothing Then File.Delete(mEventFile)
     End Sub
@@ -160,5 +160,118 @@ Public Class TimerTests
         Finally
             IO.File.Delete(file)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ThePerUserFileLoadsOnConnectAndClosingOffersToSaveIt()
+        Dim events As New FrameDataCollection()
+        events.AddFrame(NewEvent("Saved", 12, 5))
+        Dim form As Reactor = ConnectTimer(events)
+        Assert.Equal("Saved", Names(form))
+        Click(form, "btnAddEvent")
+
+        Dim said As New List(Of String)
+        Using AnswerMessages(said, "Cancel")
+            form.Close()
+        End Using
+        Assert.Equal("Save time event data ?", said.Single())
+        Assert.True(form.Visible)
+        Assert.True(DirectCast(Field(form, "_ALDAVO1"), ALDAVO.ALDAVOComponent).IsOpen)
+
+        Using AnswerMessages(said, "Yes", "OK", "Yes", "No")
+            form.Close()
+        End Using
+        Dim saved As New FrameDataCollection()
+        saved.Load(mEventFile)
+        Assert.Equal("Event 2,Saved", String.Join(",", saved.frames.Cast(Of FrameData)().Select(Function(f) f.Description)))
+    End Sub
+
+    <Fact>
+    Public Sub EventsAreSavedToTheBoard()
+        Dim form As Reactor = ConnectTimer()
+        AddEvents(form, 2)
+        Dim said As New List(Of String)
+        Using AnswerMessages(said, "OK", "No", "Yes")
+            Click(form, "btnTimerSave")
+        End Using
+        Assert.Equal(New Byte() {2, 0}, Device.TimerEvents(0).Take(2).ToArray())
+        Assert.Equal(Events(form).GetFrame(1).Frame, Device.TimerEvents(2))
+        Assert.False(Device.Halted)
+        Assert.Equal(1, Device.Reboots)
+
+        Device.Stop()
+        Using AnswerMessages(said, "OK", "No", "Yes", "OK")
+            Click(form, "btnTimerSave")
+        End Using
+        Assert.Equal("Fail to connect to Device!", said.Last())
+    End Sub
+
+    <Fact>
+    Public Sub TheBoardClockIsShownSetAndSynchronised()
+        Dim form As Reactor = ConnectTimer()
+        Device.ClockOffset = New DateTime(2031, 7, 4, 10, 20, 30) - DateTime.Now
+        Assert.True(WaitFor(Function() Find(form, "lbSetTimeYear").Text = "2031", 5))
+        Assert.Equal("Jul", Find(form, "lbSetTimeMonth").Text)
+        Assert.Equal("10", Find(form, "lbSetTimeHour").Text)
+
+        Find(form, "txtYear").Text = "2030"
+        Combo(form, "cmbSetTimeMonth").SelectedIndex = 1
+        Find(form, "txtDay").Text = "14"
+        Find(form, "txtHour").Text = "8"
+        Find(form, "txtMinute").Text = "5"
+        Find(form, "txtSecond").Text = "0"
+        Click(form, "btnSetTime")
+        Dim board As DateTime = DateTime.Now + Device.ClockOffset
+        Assert.Equal(New DateTime(2030, 2, 14, 8, 5, 0).ToString("yyyyMMddHHmm"), board.ToString("yyyyMMddHHmm"))
+
+        Dim said As New List(Of String)
+        Device.RunMode = True
+        Using AnswerMessages(said, "OK")
+            Click(form, "btnSyncWithPC")
+        End Using
+        Assert.StartsWith("Can't set time in RUN mode", said.Single())
+        Device.RunMode = False
+        Click(form, "btnSyncWithPC")
+        Assert.InRange(Device.ClockOffset.TotalSeconds, -3, 3)
+    End Sub
+
+    <Fact>
+    Public Sub TheMidnightBackupBufferIsEditedAndWritten()
+        Dim form As Reactor = ConnectTimer()
+        Device.Memory(0) = &H5
+        Device.Memory(1) = &H80
+        Opened.Add(Answer(Of frmMidnightBuffer)(Sub(dialog)
+                                                    Assert.True(DirectCast(Find(dialog, "CheckBoxR3"), CheckBox).Checked)
+                                                    Drag(Find(dialog, "scrollSetBank"), 2)
+                                                    Assert.True(DirectCast(Find(dialog, "CheckBoxR8"), CheckBox).Checked)
+                                                    Click(dialog, "btnClearAllMidnightStatus")
+                                                    DirectCast(Find(dialog, "CheckBoxR2"), CheckBox).Checked = True
+                                                    Click(dialog, "btnCheckAllProXRCommandStatus")
+                                                    Click(dialog, "btnApplyToAllBanks")
+                                                    Click(dialog, "btnOK")
+                                                End Sub))
+        Click(form, "btnMidnightBackupBuffer")
+        Assert.True(Device.Memory.Take(32).All(Function(b) b = 2))
+        Assert.True(Device.Memory.Skip(64).Take(32).All(Function(b) b = &HFF))
+        Assert.Equal(1, Device.Reboots)
+    End Sub
+
+    <Fact>
+    Public Sub TimeCompensationShowsAndWritesTheDriftAndDays()
+        Dim form As Reactor = ConnectTimer()
+        Device.Memory(96) = &H41     ' Sunday and Saturday
+        Device.Memory(97) = 133      ' +5 seconds
+        Opened.Add(Answer(Of frmCompensation)(Sub(dialog)
+                                                  Assert.Equal(" +5 Sec", Find(dialog, "lbTimeCompensation").Text)
+                                                  Assert.True(DirectCast(Find(dialog, "CheckBoxSat"), CheckBox).Checked)
+                                                  Assert.False(DirectCast(Find(dialog, "CheckBoxMon"), CheckBox).Checked)
+                                                  Drag(Find(dialog, "HScrollBarTimeCompensation"), 12)
+                                                  Assert.Equal(" -3 Sec", Find(dialog, "lbTimeCompensation").Text)
+                                                  DirectCast(Find(dialog, "CheckBoxMon"), CheckBox).Checked = True
+                                                  Click(dialog, "btnOK")
+                                              End Sub))
+        Click(form, "btnTimeCompensation")
+        Assert.Equal(&H43, Device.Memory(96))
+        Assert.Equal(3, Device.Memory(97))
     End Sub
 End Class
