@@ -63,6 +63,14 @@ Public Module Gui
         Return timer
     End Function
 
+    ''' <summary>Like Answer, and then closes the dialog.</summary>
+    Public Function AnswerAndClose(Of T As Form)(ByVal respond As Action(Of T)) As IDisposable
+        Return Answer(Of T)(Sub(dialog)
+                                respond(dialog)
+                                dialog.Close()
+                            End Sub)
+    End Function
+
     ''' <summary>Chooses Network with the given address in the Select Connection dialog and presses OK.</summary>
     Public Sub ConnectByNetwork(ByVal dialog As frmSelectConnection)
         dialog.UsingSerialPort = False
@@ -104,11 +112,33 @@ Public MustInherit Class ProgramTest
         Return form
     End Function
 
-    ''' <summary>Closes the main window as a user does (declining to save events) and stops the stand-in.</summary>
+    ''' <summary>Closes the windows as a user does (declining to save events) and stops the stand-in.</summary>
+    ''' <summary>A pseudo-terminal bridged to a TCP port on this machine, as a serial port for the program.</summary>
+    Protected Function Bridge(ByVal port As Integer) As String
+        Dim tty As String = IO.Path.Combine(IO.Path.GetTempPath(), "ttyV" & port & "x" & Process.GetCurrentProcess().Id)
+        Dim socat As Process = Process.Start("socat", "pty,link=" & tty & ",raw,echo=0 tcp:127.0.0.1:" & port)
+        Opened.Add(New Disposer(Sub() socat.Kill()))
+        WaitFor(Function() IO.File.Exists(tty), 10)
+        Return tty
+    End Function
+
+    Protected Class Disposer
+        Implements IDisposable
+        Private ReadOnly mAction As Action
+
+        Public Sub New(ByVal action As Action)
+            mAction = action
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            mAction()
+        End Sub
+    End Class
+
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Using AnswerMessages(New List(Of String), "No")
-            For Each form As Reactor In Opened.OfType(Of Reactor)().Where(Function(f) Not f.IsDisposed)
-                ShowPage(form, "DeviceInfo")
+            For Each form As Form In Opened.OfType(Of Form)().Where(Function(f) Not f.IsDisposed)
+                If TypeOf form Is Reactor Then ShowPage(form, "DeviceInfo")
                 form.Close()
             Next
         End Using

@@ -33,22 +33,16 @@ Public Class StartTests
     <Fact>
     Public Sub SerialConnectThroughAPseudoTerminal()
         StartDevice(0)
-        Dim tty As String = Path.Combine(Path.GetTempPath(), "ttyVtest" & Process.GetCurrentProcess().Id)
-        Dim bridge As Process = Process.Start("socat", "pty,link=" & tty & ",raw,echo=0 tcp:127.0.0.1:2102")
-        Try
-            Assert.True(WaitFor(Function() File.Exists(tty), 10))
-            Opened.Add(Answer(Of frmSelectConnection)(Sub(dialog)
-                                                           dialog.UsingSerialPort = True
-                                                           dialog.PortName = tty
-                                                           DirectCast(Find(dialog, "btnOK"), Button).PerformClick()
-                                                       End Sub))
-            Dim form As Reactor = StartProgram()
-            Opened.Add(form)
-            Assert.Equal("Connected to Controller", Find(form, "Status1").Text)
-            Assert.Equal("Reactor Series", Find(form, "ID1").Text)
-        Finally
-            bridge.Kill()
-        End Try
+        Dim tty As String = Bridge(2102)
+        Opened.Add(Answer(Of frmSelectConnection)(Sub(dialog)
+                                                       dialog.UsingSerialPort = True
+                                                       dialog.PortName = tty
+                                                       Click(dialog, "btnOK")
+                                                   End Sub))
+        Dim form As Reactor = StartProgram()
+        Opened.Add(form)
+        Assert.Equal("Connected to Controller", Find(form, "Status1").Text)
+        Assert.Equal("Reactor Series", Find(form, "ID1").Text)
     End Sub
 
     <Fact>

@@ -154,6 +154,7 @@ Public Class WiflyDiscovery
         Finally
 
             mThread = Nothing
+            mWiflyThread = Nothing
             ListenSocket.Close()
         End Try
         Return True
@@ -214,7 +215,9 @@ Public Class WiflyDiscovery
 
 
         Catch ex As System.Net.Sockets.SocketException
-            ' A socket failure ends the whole application, not just discovery.
+            ' A socket closed by Stop ends only discovery; any other socket failure ends the whole
+            ' application.
+            If mWiflyThread Is Nothing Then Return
             ListenSocket.Close()
             System.Windows.Forms.MessageBox.Show(ex.Message)
             System.Windows.Forms.Application.Exit()
@@ -230,34 +233,56 @@ End Class
 
 ''' <summary>
 ''' Listens for the text announcements devices send to UDP port 13000 and hands each one, parsed by
-''' ProXRDeviceInfo.Parse, to OnGetIpAndMac. Stop closes the socket; Start opens a new one.
+''' ProXRDeviceInfo.Parse, to OnGetIpAndMac. The windows that discover at the same time share one
+''' socket, opened by the first Start and closed by the last Stop; Start after Stop listens again.
 ''' </summary>
 Public Class UDPNetwork
 
-    Private ListenSocket As Sockets.Socket = Nothing
+    Private Shared ListenSocket As Sockets.Socket = Nothing
+    Private Shared ReadOnly Listeners As New List(Of UDPNetwork)
 
     Public OnGetIpAndMac As UpdateMessageHandler
 
     Public Function Start() As Boolean
-        Try
-            ListenSocket = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
-            ListenSocket.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
-            ListenSocket.Bind(New IPEndPoint(System.Net.IPAddress.Any, 13000))
-        Catch ex As SocketException
-            Return False
-        End Try
-        Dim listener As Socket = ListenSocket
-        Dim worker As New Threading.Thread(Sub() StartCommunication(listener))
-        worker.IsBackground = True
-        worker.Start()
+        SyncLock Listeners
+            Listeners.Add(Me)
+            If ListenSocket IsNot Nothing Then Return True
+            Try
+                ListenSocket = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+                ListenSocket.Bind(New IPEndPoint(System.Net.IPAddress.Any, 13000))
+            Catch ex As SocketException
+                ListenSocket = Nothing
+                Return False
+            End Try
+            Dim listener As Socket = ListenSocket
+            Dim hub As New UDPNetwork With {.OnGetIpAndMac = AddressOf Dispatch}
+            Dim worker As New Threading.Thread(Sub() hub.StartCommunication(listener))
+            worker.IsBackground = True
+            worker.Start()
+        End SyncLock
         Return True
     End Function
 
     Public Function [Stop]() As Boolean
-        If ListenSocket IsNot Nothing Then ListenSocket.Close()
-        ListenSocket = Nothing
+        SyncLock Listeners
+            Listeners.Remove(Me)
+            If Listeners.Count = 0 AndAlso ListenSocket IsNot Nothing Then
+                ListenSocket.Close()
+                ListenSocket = Nothing
+            End If
+        End SyncLock
         Return True
     End Function
+
+    Private Shared Sub Dispatch(ByVal info As ProXRDeviceInfo)
+        Dim current() As UDPNetwork
+        SyncLock Listeners
+            current = Listeners.ToArray()
+        End SyncLock
+        For Each network As UDPNetwork In current
+            If network.OnGetIpAndMac IsNot Nothing Then network.OnGetIpAndMac.Invoke(info)
+        Next
+    End Sub
 
     Private Sub StartCommunication(ByRef AcceptSocket As System.Net.Sockets.Socket)
 

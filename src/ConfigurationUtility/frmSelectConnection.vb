@@ -314,7 +314,7 @@ Public Class frmSelectConnection
         Dim ps As New Process()
         Dim pis As New ProcessStartInfo()
         pis.FileName = "C:\Users\Public\Documents\Mikroelektronika\mikroProg Suite For PIC\mikroProg Suite for PIC.exe"
-        pis.Arguments = "-w -pPIC30F3012 -v -f""C:\ALDAVO\IOLight\Firmware\P04C1-200HS\P06C1-200HS.hex"""
+        pis.Arguments = "-w -pPIC30F3012 -v -f""C:\ALDAVO\IOLight\Firmware\P04C1-200HS\P04C1-200HS.hex"""
         ps.StartInfo = pis
         ps.Start()
         ps.WaitForExit()

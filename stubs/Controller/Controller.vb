@@ -8,6 +8,8 @@
 '   --port P   TCP port to listen on (2102)
 '   --run      start in run mode instead of configuration mode
 '   --lcd      identify as an LCD controller (first identity byte 8), which shows the LCD screen
+' It announces itself once a second to the utility's device discovery (UDP 13000 and 55555 on
+' 127.0.0.1).
 ' The library commands (A0 ...) are those written at the top of stubs/ALDAVO/ALDAVO.vb.
 Imports System.IO
 Imports System.Net
@@ -40,6 +42,7 @@ Public Class ControllerDevice
 
     Private mListener As TcpListener
     Private ReadOnly mClients As New List(Of TcpClient)
+    Private mAnnouncer As Timer
     Private ReadOnly mLock As New Object
 
     Public Sub New(ByVal hardwareType As Integer)
@@ -77,8 +80,29 @@ Public Class ControllerDevice
         acceptor.Start()
     End Sub
 
+    ''' <summary>
+    ''' Announces the controller once a second to the utility's discovery on this machine: the
+    ''' text "IP,MAC,port,info,firmware" to UDP 13000, and a 120-byte WiFly-style beacon to UDP 55555
+    ''' (port at bytes 8-9, firmware at 32, name at 60, MAC at 110).
+    ''' </summary>
+    Public Sub Announce()
+        Dim udp As New UdpClient()
+        Dim text() As Byte = System.Text.Encoding.ASCII.GetBytes("127.0.0.1,0008DC000001," & Port & ",ProXR Controller,1.0")
+        Dim beacon(119) As Byte
+        beacon(8) = CByte(Port >> 8)
+        beacon(9) = CByte(Port And &HFF)
+        System.Text.Encoding.ASCII.GetBytes("WiFly Ver 4.00").CopyTo(beacon, 32)
+        System.Text.Encoding.ASCII.GetBytes("ProXR WiFi").CopyTo(beacon, 60)
+        beacon(110) = &H0 : beacon(111) = &H6 : beacon(112) = &H66 : beacon(115) = &H1
+        mAnnouncer = New Timer(Sub()
+                                   udp.Send(text, text.Length, "127.0.0.1", 13000)
+                                   udp.Send(beacon, beacon.Length, "127.0.0.1", 55555)
+                               End Sub, Nothing, 0, 1000)
+    End Sub
+
     ''' <summary>Stops listening and drops the connected clients, as a board that is switched off.</summary>
     Public Sub [Stop]()
+        If mAnnouncer IsNot Nothing Then mAnnouncer.Dispose()
         mListener.Stop()
         SyncLock mClients
             For Each client As TcpClient In mClients
@@ -384,6 +408,7 @@ Module Program
         device.RunMode = runMode
         If lcd Then device.Identity(0) = 8
         device.Start(listenPort)
+        device.Announce()
         Console.WriteLine("Controller stand-in (type {0}) listening on 127.0.0.1:{1}", hardwareType, device.Port)
         Thread.Sleep(Timeout.Infinite)
     End Sub
