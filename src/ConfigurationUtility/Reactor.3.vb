@@ -344,10 +344,10 @@ Partial Public Class Reactor
 	''' each field goes to the byte offset it is read from there.
 	''' </summary>
 	Public Sub Interface_to_EEPROM()
-		Dim inputs() As InputConfiguration = {InputConfiguration1, InputConfiguration2, InputConfiguration3, InputConfiguration4, InputConfiguration5, InputConfiguration6, InputConfiguration7, InputConfiguration8}
+		Dim inputs() As InputConfiguration = InputRows()
 		Dim timers() As TimerConfiguration = {TimerConfiguration1, TimerConfiguration2, TimerConfiguration3, TimerConfiguration4, TimerConfiguration5, TimerConfiguration6, TimerConfiguration7, TimerConfiguration8}
 		Dim rotations() As RotationConfiguration = {RotationConfiguration1, RotationConfiguration2, RotationConfiguration3, RotationConfiguration4}
-		Dim outputs() As OutputConfiguration = {OutputConfiguration1, OutputConfiguration2, OutputConfiguration3, OutputConfiguration4, OutputConfiguration5, OutputConfiguration6, OutputConfiguration7, OutputConfiguration8, OutputConfiguration9, OutputConfiguration10, OutputConfiguration11, OutputConfiguration12, OutputConfiguration13, OutputConfiguration14, OutputConfiguration15, OutputConfiguration16}
+		Dim outputs() As OutputConfiguration = OutputRows()
 		Dim multiEvents() As MultiEvent = {MultiEvent1, MultiEvent2, MultiEvent3, MultiEvent4, MultiEvent5, MultiEvent6, MultiEvent7, MultiEvent8}
 		
 		For n As Integer = 0 To 7

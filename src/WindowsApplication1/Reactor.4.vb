@@ -126,8 +126,8 @@ Partial Public Class Reactor
     Sub Narrow_Interface()
         Dim inputCount As Integer = CInt(Val(TotalInputs.Text))
         Dim relayCount As Integer = CInt(Val(TotalRelays.Text))
-        Dim inputs() As InputConfiguration = {InputConfiguration1, InputConfiguration2, InputConfiguration3, InputConfiguration4, InputConfiguration5, InputConfiguration6, InputConfiguration7, InputConfiguration8}
-        Dim outputs() As OutputConfiguration = {OutputConfiguration1, OutputConfiguration2, OutputConfiguration3, OutputConfiguration4, OutputConfiguration5, OutputConfiguration6, OutputConfiguration7, OutputConfiguration8, OutputConfiguration9, OutputConfiguration10, OutputConfiguration11, OutputConfiguration12, OutputConfiguration13, OutputConfiguration14, OutputConfiguration15, OutputConfiguration16}
+        Dim inputs() As InputConfiguration = InputRows()
+        Dim outputs() As OutputConfiguration = OutputRows()
         For n As Integer = 0 To inputs.Length - 1
             inputs(n).Visible = n < inputCount
         Next
@@ -135,6 +135,14 @@ Partial Public Class Reactor
             outputs(n).Visible = n < relayCount
         Next
     End Sub
+
+    Private Function InputRows() As InputConfiguration()
+        Return {InputConfiguration1, InputConfiguration2, InputConfiguration3, InputConfiguration4, InputConfiguration5, InputConfiguration6, InputConfiguration7, InputConfiguration8}
+    End Function
+
+    Private Function OutputRows() As OutputConfiguration()
+        Return {OutputConfiguration1, OutputConfiguration2, OutputConfiguration3, OutputConfiguration4, OutputConfiguration5, OutputConfiguration6, OutputConfiguration7, OutputConfiguration8, OutputConfiguration9, OutputConfiguration10, OutputConfiguration11, OutputConfiguration12, OutputConfiguration13, OutputConfiguration14, OutputConfiguration15, OutputConfiguration16}
+    End Function
 #End Region
 #Region "LOAD AND SAVE EEPROM"
     ''' <summary>
