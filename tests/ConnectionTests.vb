@@ -17,11 +17,16 @@ Public Class ConnectionTests
         Return DirectCast(Find(dialog, "listViewDevices"), ListView)
     End Function
 
-    Private Shared Sub UseSerialPort(ByVal dialog As frmSelectConnection, ByVal tty As String)
+    ''' <summary>Starts a module stand-in and opens the dialog on Com Port, bridged to it through a pseudo-terminal.</summary>
+    Private Function OpenDialogOnSerialModule(ByVal radio As ModuleServer) As frmSelectConnection
+        radio.Start(0)
+        Opened.Add(New Disposer(AddressOf radio.Stop))
+        Dim dialog As frmSelectConnection = OpenDialog()
         dialog.UsingSerialPort = True
-        Combo(dialog, "cmbPortName").Text = tty
+        Combo(dialog, "cmbPortName").Text = Bridge(radio.Port)
         Combo(dialog, "cmbBaudrate").Text = "115200"
-    End Sub
+        Return dialog
+    End Function
 
     <Fact>
     Public Sub BothDialogsListTheSerialPortsOfThisMachine()
@@ -96,10 +101,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub ZigBeeSetupSearchesSelectsSetsAndResets()
         Dim xbee As New XBeeModule()
-        xbee.Start(0)
-        Opened.Add(New Disposer(AddressOf xbee.Stop))
-        Dim dialog As frmSelectConnection = OpenDialog()
-        UseSerialPort(dialog, Bridge(xbee.Port))
+        Dim dialog As frmSelectConnection = OpenDialogOnSerialModule(xbee)
         Dim said As New List(Of String)
         Opened.Add(AnswerMessages(said, "OK"))
         Dim listed As String() = Nothing
@@ -129,10 +131,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub WiFiSetupReadsScansAndSavesTheModule()
         Dim wifly As New WiFlyModule()
-        wifly.Start(0)
-        Opened.Add(New Disposer(AddressOf wifly.Stop))
-        Dim dialog As frmSelectConnection = OpenDialog()
-        UseSerialPort(dialog, Bridge(wifly.Port))
+        Dim dialog As frmSelectConnection = OpenDialogOnSerialModule(wifly)
         Opened.Add(Answer(Of frmWifiScan)(Sub(scan)
                                                Dim list As ListBox = DirectCast(Find(scan, "ListBox1"), ListBox)
                                                Assert.True(WaitFor(Function() Find(scan, "btnSelect").Enabled AndAlso list.Items.Count = 2, 30))
@@ -157,10 +156,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub BluetoothSetupNamesTheModuleAndLogsIt()
         Dim bluetooth As New BluetoothModule()
-        bluetooth.Start(0)
-        Opened.Add(New Disposer(AddressOf bluetooth.Stop))
-        Dim dialog As frmSelectConnection = OpenDialog()
-        UseSerialPort(dialog, Bridge(bluetooth.Port))
+        Dim dialog As frmSelectConnection = OpenDialogOnSerialModule(bluetooth)
         Dim log As String = ""
         Opened.Add(Answer(Of frmBlueToothSetup)(Sub(setup)
                                                      Find(setup, "txtName").Text = "Pump"
