@@ -206,7 +206,7 @@ Public Class ConnectionTests
     End Sub
 
     <Fact>
-    Public Sub PortForwardCommOperatorAndStandInDialogsGetTheDialogsFields()
+    Public Sub PortForwardSettingAsksTheRouterForTheMapping()
         StartDevice(0).Announce()
         Dim dialog As frmSelectConnection = OpenDialog()
         Dim said As New List(Of String)
@@ -214,16 +214,27 @@ Public Class ConnectionTests
         Assert.True(WaitFor(Function() Rows(dialog).Items.Count > 0, 25))
         Rows(dialog).Items(0).Selected = True
         DirectCast(Find(dialog, "rdProXRServer"), RadioButton).Checked = True
-        Dim forwarded As String = Nothing
+        Environment.SetEnvironmentVariable("UPNP_SEARCH_ADDRESS", "127.0.0.1")
+        Dim router As New RouterModule()
         Opened.Add(Answer(Of frmPortForwardSetting)(Sub(forward)
-                                                         forwarded = Find(forward, "txtDeviceIP").Text & ":" & Find(forward, "txtDevicePort").Text
+                                                         Click(forward, "btnSet")
+                                                         router.Start(2114)
+                                                         Opened.Add(New Disposer(AddressOf router.Stop))
+                                                         Click(forward, "btnSet")
+                                                         Find(forward, "txtDeviceIP").Text = "127.0.0.2"
                                                          Click(forward, "btnSet")
                                                          forward.Close()
                                                      End Sub))
         Click(dialog, "btnPortForward")
-        Assert.Equal("127.0.0.1:2101", forwarded)
-        Assert.Equal("Router doesn't support UPNP", said.Last())
+        Assert.Equal({"Router doesn't support UPNP", "Setup port forward for port 2101 successful!", "Setup port forward for port 2101 Fail!"}, said.ToArray())
+        Assert.Equal("127.0.0.1:2101 ALDAVO Base Port Forward", router.Mappings("TCP 2101"))
+    End Sub
 
+    <Fact>
+    Public Sub CommOperatorAndStandInDialogsGetTheDialogsFields()
+        Dim dialog As frmSelectConnection = OpenDialog()
+        Dim said As New List(Of String)
+        Opened.Add(AnswerMessages(said, "OK"))
         dialog.UsingSerialPort = False
         dialog.IPAddress = "127.0.0.1"
         Find(dialog, "txtNetworkPort").Text = "2102"

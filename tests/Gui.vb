@@ -1,4 +1,5 @@
 Imports System.Diagnostics
+Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -37,6 +38,7 @@ Public Module Gui
         Dim watch As Stopwatch = Stopwatch.StartNew()
         While watch.Elapsed.TotalSeconds < seconds
             Application.DoEvents()
+            ThrowAnswerFailure()
             If condition() Then Return True
             Thread.Sleep(20)
         End While
@@ -54,7 +56,13 @@ Public Module Gui
                                    For Each open As Form In Application.OpenForms
                                        If TypeOf open Is T AndAlso open.Visible AndAlso Not seen.Contains(open) Then
                                            seen.Add(open)
-                                           respond(DirectCast(open, T))
+                                           Try
+                                               respond(DirectCast(open, T))
+                                           Catch ex As Exception
+                                               ' Kept for the test, and the dialog closes so that the test goes on to report it.
+                                               If mFailure Is Nothing Then mFailure = ExceptionDispatchInfo.Capture(ex)
+                                               open.Close()
+                                           End Try
                                            Exit For
                                        End If
                                    Next
@@ -62,6 +70,15 @@ Public Module Gui
         timer.Start()
         Return timer
     End Function
+
+    Private mFailure As ExceptionDispatchInfo
+
+    ''' <summary>Throws, as the test's own failure, the first failure inside an answer since the last call.</summary>
+    Public Sub ThrowAnswerFailure()
+        Dim failure As ExceptionDispatchInfo = mFailure
+        mFailure = Nothing
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
 
     ''' <summary>Like Answer, and then closes the dialog.</summary>
     Public Function AnswerAndClose(Of T As Form)(ByVal respond As Action(Of T)) As IDisposable
@@ -112,7 +129,6 @@ Public MustInherit Class ProgramTest
         Return form
     End Function
 
-    ''' <summary>Closes the windows as a user does (declining to save events) and stops the stand-in.</summary>
     ''' <summary>A pseudo-terminal bridged to a TCP port on this machine, as a serial port for the program.</summary>
     Protected Function Bridge(ByVal port As Integer) As String
         Dim tty As String = IO.Path.Combine(IO.Path.GetTempPath(), "ttyV" & port & "x" & Process.GetCurrentProcess().Id)
@@ -135,6 +151,7 @@ Public MustInherit Class ProgramTest
         End Sub
     End Class
 
+    ''' <summary>Closes the windows as a user does (declining to save events) and stops the stand-in.</summary>
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Using AnswerMessages(New List(Of String), "No")
             For Each form As Form In Opened.OfType(Of Form)().Where(Function(f) Not f.IsDisposed)
@@ -146,6 +163,7 @@ Public MustInherit Class ProgramTest
             item.Dispose()
         Next
         If Device IsNot Nothing Then Device.Stop()
+        ThrowAnswerFailure()
     End Sub
 End Class
 
@@ -179,6 +197,7 @@ End Module
 Public Module Actions
     Public Sub Click(ByVal parent As Control, ByVal name As String)
         DirectCast(Find(parent, name), Button).PerformClick()
+        ThrowAnswerFailure()
     End Sub
 
     ''' <summary>Moves a scroll bar as a user drags it: the value changes and Scroll is raised.</summary>

@@ -4,38 +4,11 @@ Namespace ConfigurationUtility
 ''' after OK, IPAddress and Version describe the chosen one.
 ''' </summary>
 Public Class frmDiscoverLantronix
-    Inherits System.Windows.Forms.Form
 
     Public IPAddress As String = ""
     Public Version As String = ""
 
-    Friend WithEvents listModules As New ListView()
-    Friend WithEvents btnOK As New Button()
-    Friend WithEvents btnCancel As New Button()
     Private finder As UDPNetwork
-
-    Public Sub New()
-        listModules.Name = "listModules"
-        listModules.View = View.Details
-        listModules.FullRowSelect = True
-        listModules.MultiSelect = False
-        listModules.Columns.Add("IP Address", 160)
-        listModules.Columns.Add("Version", 100)
-        listModules.SetBounds(12, 12, 300, 150)
-        btnOK.Name = "btnOK"
-        btnOK.Text = "OK"
-        btnOK.DialogResult = DialogResult.OK
-        btnOK.SetBounds(156, 172, 75, 23)
-        btnCancel.Name = "btnCancel"
-        btnCancel.Text = "Cancel"
-        btnCancel.DialogResult = DialogResult.Cancel
-        btnCancel.SetBounds(237, 172, 75, 23)
-        Controls.AddRange(New Control() {listModules, btnOK, btnCancel})
-        ClientSize = New Size(324, 207)
-        FormBorderStyle = FormBorderStyle.FixedDialog
-        StartPosition = FormStartPosition.CenterParent
-        Text = "Search Lantronix Modules"
-    End Sub
 
     Private Sub frmDiscoverLantronix_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         finder = New UDPNetwork()

@@ -39,9 +39,6 @@ Namespace ALDAVO
         Private ReadOnly mInput As New Queue(Of Byte)
         Private mProXR As ProXRCommands
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub

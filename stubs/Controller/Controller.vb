@@ -263,7 +263,11 @@ Public Class ControllerDevice
                 Next
                 If link.Next() = Checksum(clock, 7) AndAlso Not RunMode Then
                     Dim v() As Integer = clock.Select(Function(b) (b >> 4) * 10 + (b And 15)).ToArray()
-                    ClockOffset = New DateTime(2000 + v(6), v(4), v(3), v(2), v(1), v(0)) - DateTime.Now
+                    Try
+                        ClockOffset = New DateTime(2000 + v(6), v(4), v(3), v(2), v(1), v(0)) - DateTime.Now
+                    Catch ex As ArgumentOutOfRangeException
+                        ' An impossible date (month 0, day 31 of a short month) leaves the clock as it was.
+                    End Try
                 End If
         End Select
     End Sub

@@ -2,8 +2,8 @@
 ' (devices, not rebuilt). Each answers what the program's forms send, from its own settings, over
 ' TCP on 127.0.0.1; a serial form reaches it through a pseudo-terminal:
 '   socat pty,link=/tmp/ttyV1,raw,echo=0 tcp:127.0.0.1:PORT
-' Start one with: mono Modules.exe --module xbee|wifly|bluetooth|lantronix [--port P]
-' (default ports: xbee 2111, wifly 2112, bluetooth 2113, lantronix 9999).
+' Start one with: mono Modules.exe --module xbee|wifly|bluetooth|lantronix|router [--port P]
+' (default ports: xbee 2111, wifly 2112, bluetooth 2113, lantronix 9999, router 2114).
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -79,8 +79,6 @@ Public MustInherit Class CommandModeModule
     Private mEscapes As Integer
     Private ReadOnly mLine As New StringBuilder()
     Public InCommandMode As Boolean
-    ''' <summary>Every command received, in order.</summary>
-    Public ReadOnly Commands As New List(Of String)
 
     Protected Sub New(ByVal escape As Char)
         mEscape = escape
@@ -98,7 +96,6 @@ Public MustInherit Class CommandModeModule
         ElseIf c = vbCr Then
             Dim command As String = mLine.ToString()
             mLine.Clear()
-            Commands.Add(command)
             Send(Answer(command))
         ElseIf c <> vbLf Then
             mLine.Append(c)
@@ -133,6 +130,13 @@ Module Program
             If args(i) = "--module" Then name = args(i + 1)
             If args(i) = "--port" Then listenPort = Integer.Parse(args(i + 1))
         Next
+        If name = "router" Then
+            If listenPort = 0 Then listenPort = 2114
+            Dim router As New RouterModule()
+            router.Start(listenPort)
+            Console.WriteLine("router stand-in answering SSDP searches on 127.0.0.1:1900, serving on 127.0.0.1:{0}", listenPort)
+            Thread.Sleep(Timeout.Infinite)
+        End If
         Dim device As ModuleServer
         Select Case name
             Case "wifly" : device = New WiFlyModule() : If listenPort = 0 Then listenPort = 2112
@@ -141,6 +145,7 @@ Module Program
             Case Else : device = New XBeeModule() : If listenPort = 0 Then listenPort = 2111
         End Select
         device.Start(listenPort)
+        If TypeOf device Is LantronixModule Then DirectCast(device, LantronixModule).Announce(listenPort)
         Console.WriteLine("{0} module stand-in listening on 127.0.0.1:{1}", name, listenPort)
         Thread.Sleep(Timeout.Infinite)
     End Sub
