@@ -72,8 +72,10 @@ Public Class ConnectionTests
         sentinel.Show()
         Dim dialog As frmSelectConnection = OpenDialog()
         Assert.True(WaitFor(Function() Rows(dialog).Items.Count = 2, 25))
+        Dim listener As Threading.Thread = DirectCast(Field(Field(dialog, "wiflyObj"), "mWiflyThread"), Threading.Thread)
         dialog.Close()
-        WaitFor(Function() False, 2)
+        Assert.True(WaitFor(Function() Not listener.IsAlive))
+        Application.DoEvents()
         Assert.True(sentinel.Visible)
         Assert.Contains(sentinel, Application.OpenForms.Cast(Of Form)())
     End Sub

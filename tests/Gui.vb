@@ -11,16 +11,6 @@ Public Module Gui
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    ''' <summary>Brings a page of the main window to the front, as a click on its tab does.</summary>
-    Public Sub ShowPage(ByVal form As Form, ByVal page As String)
-        Dim pages As TabControl = DirectCast(Find(form, "Config"), TabControl)
-        Dim leavesInputs As Boolean = pages.SelectedTab IsNot Nothing AndAlso pages.SelectedTab.Name = "Inputs" AndAlso page <> "Inputs"
-        pages.SelectedTab = pages.TabPages(page)
-        Application.DoEvents()
-        ' The Inputs page's monitor thread finishes its round (and its last update) before it stops.
-        If leavesInputs Then WaitFor(Function() False, 3)
-    End Sub
-
     Public Function Num(ByVal parent As Control, ByVal name As String) As NumericUpDown
         Return DirectCast(Find(parent, name), NumericUpDown)
     End Function
@@ -114,6 +104,32 @@ Public MustInherit Class ProgramTest
 
     Protected ReadOnly Opened As New List(Of IDisposable)
     Protected Device As ControllerDevice
+
+    ''' <summary>Brings a page of the main window to the front, as a click on its tab does.</summary>
+    Protected Sub ShowPage(ByVal form As Form, ByVal page As String)
+        Dim pages As TabControl = DirectCast(Find(form, "Config"), TabControl)
+        Dim leavesInputs As Boolean = pages.SelectedTab IsNot Nothing AndAlso pages.SelectedTab.Name = "Inputs" AndAlso page <> "Inputs"
+        pages.SelectedTab = pages.TabPages(page)
+        Application.DoEvents()
+        ' The Inputs page's monitor thread finishes its round (and its last update) before it stops.
+        If leavesInputs AndAlso Device IsNot Nothing Then InputsMonitorStopped()
+    End Sub
+
+    ''' <summary>
+    ''' True once the stand-in has served no A/D or pivot read for longer than the Inputs page
+    ''' monitor's one-second pause between rounds, that is, once no round runs any more.
+    ''' </summary>
+    Protected Function InputsMonitorStopped() As Boolean
+        Dim reads As Integer = -1
+        Dim quiet As New Stopwatch()
+        Return WaitFor(Function()
+                           If Device.AnalogReads <> reads Then
+                               reads = Device.AnalogReads
+                               quiet.Restart()
+                           End If
+                           Return quiet.ElapsedMilliseconds > 1500
+                       End Function)
+    End Function
 
     Protected Function StartDevice(ByVal hardwareType As Integer) As ControllerDevice
         Device = New ControllerDevice(hardwareType)

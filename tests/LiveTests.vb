@@ -15,8 +15,7 @@ Public Class LiveTests
         Click(form, "RON3")
         Click(form, "RON5")
         Click(form, "ROFF5")
-        Assert.True(WaitFor(Function() Device.Relays(1) = &H4))
-        Assert.Equal(&H14, Device.Computer(1))
+        Assert.True(WaitFor(Function() Device.Relays(1) = &H4 AndAlso Device.Computer(1) = &H14))
         Click(form, "AUTO3")
         Assert.True(WaitFor(Function() Device.Computer(1) = &H10))
         Click(form, "btnReturnAllRelays")
@@ -66,7 +65,7 @@ Public Class LiveTests
 
         ShowPage(form, "Outputs")
         Device.Analog(7) = 10
-        WaitFor(Function() False, 2)
+        Assert.True(InputsMonitorStopped())
         Assert.Equal(230, pivot8.AnalogValue)
     End Sub
 

@@ -34,6 +34,7 @@ Namespace ALDAVO
 
         Private mSerial As New SerialPort()
         Private mStream As Stream
+        Private mReadStream As Stream
         Private mClient As TcpClient
         Private mReader As Thread
         Private ReadOnly mInput As New Queue(Of Byte)
@@ -76,8 +77,10 @@ Namespace ALDAVO
                         mStream = mSerial.BaseStream
                     Catch ex As IOException
                         ' A pseudo-terminal refuses the serial line settings; it still reads and
-                        ' writes as a file.
-                        mStream = New FileStream(PortName, FileMode.Open, FileAccess.ReadWrite)
+                        ' writes as a file. Reading and writing get a FileStream each: one
+                        ' FileStream's buffer is not safe for a read and a write at once.
+                        mStream = New FileStream(PortName, FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+                        mReadStream = New FileStream(PortName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     End Try
                 Else
                     mClient = New TcpClient()
@@ -90,7 +93,8 @@ Namespace ALDAVO
                 Return False
             End Try
             Purge()
-            Dim s As Stream = mStream
+            If mReadStream Is Nothing Then mReadStream = mStream
+            Dim s As Stream = mReadStream
             mReader = New Thread(Sub() ReadLoop(s))
             mReader.IsBackground = True
             mReader.Start()
@@ -99,10 +103,13 @@ Namespace ALDAVO
 
         Public Sub ClosePort()
             Dim s As Stream = mStream
+            Dim r As Stream = mReadStream
             mStream = Nothing
+            mReadStream = Nothing
             Try
                 If mSerial.IsOpen Then mSerial.Close()
                 If s IsNot Nothing Then s.Close()
+                If r IsNot Nothing Then r.Close()
                 If mClient IsNot Nothing Then mClient.Close()
             Catch
             End Try
@@ -125,7 +132,7 @@ Namespace ALDAVO
             Catch
             End Try
             ' The other end went away: the link counts as closed.
-            If mStream Is s Then ClosePort()
+            If mReadStream Is s Then ClosePort()
         End Sub
 
         ''' <summary>Drops every byte received and not yet read.</summary>

@@ -27,6 +27,8 @@ Public Class ControllerDevice
     Public ReadOnly Analog() As Byte = {20, 50, 80, 110, 140, 170, 200, 230}
     Public ReadOnly Pivot() As Byte = {5, 15, 25, 35, 45, 55, 65, 75}
     Public LastEvent As Integer = -1
+    ' How many A/D and pivot reads were served.
+    Public AnalogReads As Integer
     Public Reboots As Integer
     ' VIO65: outputs 0-5, then off time (6) and dwell time (7); Stored is what 45 08 kept.
     Public ReadOnly Outputs(7) As Byte
@@ -192,6 +194,7 @@ Public Class ControllerDevice
             Case 100 To 123, &H7C, &H81, &H82
                 BankCommand(Relays, code, link)
             Case 150 To 157
+                AnalogReads += 1
                 link.Send(Analog(code - 150))
             Case 158 To 165
                 Dim value As Integer = Analog(code - 158) * 4
@@ -214,6 +217,7 @@ Public Class ControllerDevice
             Case &HF6
                 Reboots += 1
             Case 150 To 157
+                AnalogReads += 1
                 link.Send(Pivot(code - 150))
             Case 100 To 123, &H7C, &H81, &H82
                 BankCommand(Computer, code, link)

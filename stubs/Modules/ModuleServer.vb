@@ -37,6 +37,7 @@ Public MustInherit Class ModuleServer
         Try
             Do
                 Using client As TcpClient = mListener.AcceptTcpClient()
+                    client.NoDelay = True
                     mStream = client.GetStream()
                     Connected()
                     Try
