@@ -38,6 +38,12 @@ Public Class ConnectionTests
         Opened.Add(older)
         older.Show()
         Assert.Equal(ports, Combo(older, "cmbPortName").Items.Cast(Of String)().ToArray())
+        ' The edit area with nothing selected is drawn as item -1.
+        For Each box As ComboBox In {Combo(dialog, "cmbPortName"), Combo(older, "cmbPortName")}
+            Using canvas As Drawing.Graphics = box.CreateGraphics()
+                GetType(ComboBox).GetMethod("OnDrawItem", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {New DrawItemEventArgs(canvas, box.Font, box.ClientRectangle, -1, DrawItemState.None)})
+            End Using
+        Next
     End Sub
 
     <Fact>
@@ -103,6 +109,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub ZigBeeSetupSearchesSelectsSetsAndResets()
         Dim xbee As New XBeeModule()
+        xbee.Nodes.Add(xbee.Nodes(0))
         Dim dialog As frmSelectConnection = OpenDialogOnSerialModule(xbee)
         Dim said As New List(Of String)
         Opened.Add(AnswerMessages(said, "OK"))
@@ -134,6 +141,8 @@ Public Class ConnectionTests
     Public Sub WiFiSetupReadsScansAndSavesTheModule()
         Dim wifly As New WiFlyModule()
         Dim dialog As frmSelectConnection = OpenDialogOnSerialModule(wifly)
+        Dim said As New List(Of String)
+        Opened.Add(AnswerMessages(said, "OK"))
         Opened.Add(Answer(Of frmWifiScan)(Sub(scan)
                                                Dim list As ListBox = DirectCast(Find(scan, "ListBox1"), ListBox)
                                                Assert.True(WaitFor(Function() Find(scan, "btnSelect").Enabled AndAlso list.Items.Count = 2, 30))
@@ -146,13 +155,63 @@ Public Class ConnectionTests
                                                        Assert.Equal("2101", Find(wifi, "txtLocalPort").Text)
                                                        Click(wifi, "Button1")
                                                        Assert.Equal("Workshop", Find(wifi, "txtSSID").Text.Trim())
+                                                       Find(wifi, "txtTCPServerIP").Text = ""
+                                                       Click(wifi, "btnSaveSetting")
+                                                       Assert.False(Find(wifi, "ProgressBar1").Visible)
+                                                       Find(wifi, "txtTCPServerIP").Text = "10.0.0.9"
+                                                       Click(wifi, "btnSaveSetting")
                                                        Click(wifi, "btnSaveSetting")
                                                        Assert.True(WaitFor(Function() Not Find(wifi, "ProgressBar1").Visible, 60))
                                                        wifi.Close()
                                                    End Sub))
         Click(dialog, "btnWiFiSettings")
+        Assert.Equal({"Please enter a TCP Server IP Address"}, said.ToArray())
         Assert.Equal("Workshop", wifly.Saved("wlan ssid").Trim())
         Assert.Equal("1", wifly.Saved("ip dhcp"))
+        Assert.Equal("10.0.0.9", wifly.Saved("ip host"))
+    End Sub
+
+    ''' <summary>A WiFly that answers nothing, or only "CMD" to "$$$" once AnswersCommandMode is set.</summary>
+    Private Class SilentWiFly
+        Inherits CommandModeModule
+        Public AnswersCommandMode As Boolean
+
+        Public Sub New()
+            MyBase.New("$"c)
+        End Sub
+
+        Protected Overrides Function EnteredCommandMode() As String
+            Return If(AnswersCommandMode, "CMD" & vbCrLf, "")
+        End Function
+
+        Protected Overrides Function Answer(ByVal command As String) As String
+            Return ""
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub WiFiSetupAndScanReportAModuleThatDoesNotAnswer()
+        Dim said As New List(Of String)
+        Opened.Add(AnswerMessages(said, "OK"))
+        Using Answer(Of frmWiFlyMirccConfig)(Sub(wifi)
+                                                  Assert.True(WaitFor(Function() said.Count = 1, 30))
+                                                  wifi.Close()
+                                              End Sub)
+            Click(OpenDialogOnSerialModule(New SilentWiFly()), "btnWiFiSettings")
+        End Using
+        Assert.Equal("The module did not enter command mode. Please make sure the module is connected correctly!", said(0))
+
+        Opened.Add(Answer(Of frmWifiScan)(Sub(scan)
+                                               Assert.True(WaitFor(Function() said.Count = 3 AndAlso Find(scan, "btnScan").Enabled, 30))
+                                               scan.Close()
+                                           End Sub))
+        Opened.Add(Answer(Of frmWiFlyMirccConfig)(Sub(wifi)
+                                                       Assert.True(WaitFor(Function() said.Count = 2, 30))
+                                                       Click(wifi, "Button1")
+                                                       wifi.Close()
+                                                   End Sub))
+        Click(OpenDialogOnSerialModule(New SilentWiFly With {.AnswersCommandMode = True}), "btnWiFiSettings")
+        Assert.Equal({"The module did not answer. Please make sure the module is connected correctly!", "Scan failed: The module did not answer the scan."}, said.Skip(1).ToArray())
     End Sub
 
     <Fact>
@@ -192,6 +251,10 @@ Public Class ConnectionTests
                                                       Assert.Equal("127.0.0.1", Find(config, "txtCurrentIPAddress").Text)
                                                       Assert.Equal("05R", config.ModuleVersion)
                                                       Find(config, "txtPort").Text = "2101"
+                                                      Find(config, "txtCurrentIPAddress").Text = "127.0.0.2"
+                                                      Click(config, "btnChange")
+                                                      Assert.True(Find(config, "btnChange").Enabled)
+                                                      Find(config, "txtCurrentIPAddress").Text = "127.0.0.1"
                                                       Click(config, "btnChange")
                                                       Assert.True(lantronix.UsesDhcp)
                                                       Assert.Equal("2101", lantronix.ChannelPort)
@@ -222,13 +285,16 @@ Public Class ConnectionTests
                                                          Click(forward, "btnSet")
                                                          router.Start(2114)
                                                          Opened.Add(New Disposer(AddressOf router.Stop))
+                                                         Find(forward, "txtExternalPort").Text = ""
+                                                         Click(forward, "btnSet")
+                                                         Find(forward, "txtExternalPort").Text = "2101"
                                                          Click(forward, "btnSet")
                                                          Find(forward, "txtDeviceIP").Text = "127.0.0.2"
                                                          Click(forward, "btnSet")
                                                          forward.Close()
                                                      End Sub))
         Click(dialog, "btnPortForward")
-        Assert.Equal({"Router doesn't support UPNP", "Setup port forward for port 2101 successful!", "Setup port forward for port 2101 Fail!"}, said.ToArray())
+        Assert.Equal({"Router doesn't support UPNP", "Please enter the port numbers", "Setup port forward for port 2101 successful!", "Setup port forward for port 2101 Fail!"}, said.ToArray())
         Assert.Equal("127.0.0.1:2101 ALDAVO Base Port Forward", router.Mappings("TCP 2101"))
     End Sub
 
@@ -250,6 +316,11 @@ Public Class ConnectionTests
         Click(dialog, "btnModemSetup")
         Click(dialog, "btnLightDimmerRecover")
         Assert.Equal({"/tmp/ttyV0", "/tmp/ttyV0"}, ports.ToArray())
+
+        Rows(dialog).Items.Add(New ListViewItem({"127.0.0.1:2103", "0008DC000002", "ProXR", "1.0"})).Selected = True
+        DirectCast(Find(dialog, "rdProXRServer"), RadioButton).Checked = True
+        Click(dialog, "btnCommOperator")
+        Assert.Equal("-ncdtcp 127.0.0.1,2103:-1:254,33,", said.Last())
     End Sub
 
     <Fact>

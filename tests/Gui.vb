@@ -117,9 +117,10 @@ Public MustInherit Class ProgramTest
 
     ''' <summary>
     ''' True once the stand-in has served no A/D or pivot read for longer than the Inputs page
-    ''' monitor's one-second pause between rounds, that is, once no round runs any more.
+    ''' monitor's one-second pause between rounds, that is, once no round runs any more (or for
+    ''' the time given, to catch it within its pause).
     ''' </summary>
-    Protected Function InputsMonitorStopped() As Boolean
+    Protected Function InputsMonitorStopped(Optional ByVal quietMilliseconds As Integer = 1500) As Boolean
         Dim reads As Integer = -1
         Dim quiet As New Stopwatch()
         Return WaitFor(Function()
@@ -127,7 +128,7 @@ Public MustInherit Class ProgramTest
                                reads = Device.AnalogReads
                                quiet.Restart()
                            End If
-                           Return quiet.ElapsedMilliseconds > 1500
+                           Return quiet.ElapsedMilliseconds > quietMilliseconds
                        End Function)
     End Function
 

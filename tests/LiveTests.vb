@@ -63,6 +63,17 @@ Public Class LiveTests
         Assert.Equal(20, DirectCast(Find(form, "AnalogPivot1"), AnalogPivot).AnalogValue)
         Assert.Contains("87.9 Celsius", Find(form, "PivotTempLabel").Text)
 
+        ' Back on the page while the monitor pauses: it goes on alone, so the next 17 reads (more
+        ' than its round of 16) cannot all come before its one-second pause is over.
+        Assert.True(InputsMonitorStopped(300))
+        Dim pages As TabControl = DirectCast(Find(form, "Config"), TabControl)
+        pages.SelectedTab = pages.TabPages("Outputs")
+        pages.SelectedTab = pages.TabPages("Inputs")
+        Dim start As Integer = Device.AnalogReads
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        Assert.True(WaitFor(Function() Device.AnalogReads > start + 16, 10))
+        Assert.InRange(watch.ElapsedMilliseconds, 1000, 10000)
+
         ShowPage(form, "Outputs")
         Device.Analog(7) = 10
         Assert.True(InputsMonitorStopped())
@@ -121,6 +132,15 @@ Public Class LiveTests
         Assert.True(WaitFor(Function() Find(Find(form, "meterVIO65Input1"), "Label").Text = "0", 5))
         DirectCast(Find(form, "ReadAllLoop"), CheckBox).Checked = False
         Assert.Equal("Read All", Find(form, "btnReadAll").Text)
+
+        ' An 8-bit read that gets no reply keeps the last value.
+        DirectCast(Find(form, "RadioButton8Bits"), RadioButton).Checked = True
+        DirectCast(Find(form, "RadioButtonADValue"), RadioButton).Checked = True
+        Click(Find(form, "meterVIO65Input3"), "Button")
+        Assert.Equal("80", Find(Find(form, "meterVIO65Input3"), "Label").Text)
+        Device.Silent = True
+        Click(Find(form, "meterVIO65Input3"), "Button")
+        Assert.Equal("80", Find(Find(form, "meterVIO65Input3"), "Label").Text)
     End Sub
 
     <Fact>

@@ -35,6 +35,15 @@ Public Class MemoryTests
         Click(form, "LoadEEPROMfromChip")
         Assert.Equal(9D, Num(Timer(form, 2), "Hours").Value)
         Assert.False(Find(form, "Progress").Visible)
+
+        Device.Stop()
+        Dim said As New List(Of String)
+        Using AnswerMessages(said, "OK")
+            Click(form, "LoadEEPROMfromChip")
+        End Using
+        Assert.Equal("The configuration could not be read from the controller, please try again.", said.Single())
+        Assert.Equal(9D, Num(Timer(form, 2), "Hours").Value)
+        Assert.True(Find(form, "LoadEEPROMfromChip").Enabled)
     End Sub
 
     <Fact>
@@ -58,6 +67,13 @@ Public Class MemoryTests
         expected(192) = 300 And 255
         expected(193) = 1
         Assert.Equal(expected, Device.Memory)
+
+        Device.RefusesWrites = True
+        Dim said As New List(Of String)
+        Using AnswerMessages(said, "OK")
+            Click(form, "SaveEEPROMtoChip")
+        End Using
+        Assert.Equal("The controller did not take the whole configuration, please save it again.", said.Single())
     End Sub
 
     <Fact>

@@ -182,7 +182,7 @@ Public Class TimerTests
             form.Close()
         End Using
         Dim saved As New FrameDataCollection()
-        saved.Load(mEventFile)
+        Assert.True(saved.Load(mEventFile))
         Assert.Equal("Event 2,Saved", String.Join(",", saved.frames.Cast(Of FrameData)().Select(Function(f) f.Description)))
     End Sub
 

@@ -123,7 +123,7 @@ Public Class WiflyDiscovery
 
 
     Public Function IsStart() As Boolean
-        Return (mThread IsNot Nothing)
+        Return (mThread IsNot Nothing Or mWiflyThread IsNot Nothing)
     End Function
 
     Public Function Start() As Boolean
@@ -155,7 +155,7 @@ Public Class WiflyDiscovery
 
             mThread = Nothing
             mWiflyThread = Nothing
-            ListenSocket.Close()
+            If ListenSocket IsNot Nothing Then ListenSocket.Close()
         End Try
         Return True
     End Function
@@ -188,7 +188,7 @@ Public Class WiflyDiscovery
                 If bytesReceived = 120 And Not (OnGetIpAndMac Is Nothing) Then
                     Dim retProXR = New ProXRDeviceInfo()
                     retProXR.IP = ListenEndPoint.Address.ToString()
-                    Dim temBytes(0 To 26) As Byte
+                    Dim temBytes(0 To 25) As Byte
                     Dim tempStr As String
                     Array.Copy(mDataBuffer, 32, temBytes, 0, 26)
 
@@ -199,7 +199,7 @@ Public Class WiflyDiscovery
                     tempPort = mDataBuffer(8)
                     ' Big-endian port from bytes 8 and 9, e.g. 8 and 53 give 8*256+53 = 2101.
                     retProXR.Port = tempPort * 256 + mDataBuffer(9)
-                    Dim temBytesInfo(0 To 32) As Byte
+                    Dim temBytesInfo(0 To 31) As Byte
                     Array.Copy(mDataBuffer, 60, temBytesInfo, 0, 32)
                     retProXR.DeviceInfo = System.Text.Encoding.UTF7.GetString(temBytesInfo)
 

@@ -57,13 +57,15 @@ Public Class FrameDataCollection
         If File.Exists(filename) Then
             Dim newFrames As FrameDataCollection
             Dim reader As XmlSerializer = New XmlSerializer(GetType(FrameDataCollection))
-            Dim stream As New FileStream(filename, FileMode.Open)
-            ' Prohibit makes a DOCTYPE in the file raise an XmlException instead of being
-            ' processed.
-            newFrames = CType(reader.Deserialize(XmlReader.Create(stream, New XmlReaderSettings() With {.DtdProcessing = DtdProcessing.Prohibit})), FrameDataCollection)
-            frames = newFrames.frames
-            stream.Close()
+            Using stream As New FileStream(filename, FileMode.Open)
+                ' Prohibit makes a DOCTYPE in the file raise an XmlException instead of being
+                ' processed.
+                newFrames = CType(reader.Deserialize(XmlReader.Create(stream, New XmlReaderSettings() With {.DtdProcessing = DtdProcessing.Prohibit})), FrameDataCollection)
+                frames = newFrames.frames
+            End Using
+            Return True
         End If
+        Return False
     End Function
     Public Function Save(ByVal filename As String) As Boolean
         ' StreamWriter overwrites an existing file.
@@ -71,6 +73,7 @@ Public Class FrameDataCollection
         Dim x_serial As New XmlSerializer(GetType(FrameDataCollection))
         x_serial.Serialize(writer, Me)
         writer.Close()
+        Return True
     End Function
 
     Public ReadOnly Property Count() As Integer

@@ -126,6 +126,8 @@ Partial Public Class Reactor
 
     'Variables to identify if the current view is input or output membrane screen.
     Dim isInputSelected As Boolean
+    ' The Inputs page's polling thread, the only one that may poll at a time.
+    Dim inputThread As System.Threading.Thread
 
     ' For timer events.
     Dim timerEvents As New FrameDataCollection

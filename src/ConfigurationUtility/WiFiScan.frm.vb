@@ -26,15 +26,20 @@ Public Class frmWifiScan
     Private Function ReadLine() As String
         Dim value As String = ""
         Dim bytesList As New ArrayList
+        Dim until As DateTime = DateTime.Now.AddSeconds(10)
         While True
             Dim b As Integer = AldavoComponent1.ReadByte
             If b = -1 Then
+                ' A pause in the middle of a line waits for the rest. After ten seconds without a
+                ' line end, or once Cancel was pressed, a part line comes back as it is and no
+                ' line at all fails the scan.
+                If DateTime.Now < until AndAlso Not BackgroundWorker1.CancellationPending Then Continue While
+                If bytesList.Count = 0 Then Throw New TimeoutException("The module did not answer the scan.")
                 Exit While
             End If
 
             bytesList.Add(CByte(b))
-            ' The line feed is kept in the result, and a line cut short by an empty buffer comes
-            ' back without it.
+            ' The line feed is kept in the result.
             If (b = 10) Then Exit While
         End While
 
@@ -70,8 +75,7 @@ Public Class frmWifiScan
         Write("scan" & vbCrLf)
         Dim currentLine As String = ReadLine()
 
-        ' Keeps reading until a line with "<" arrives. ReadLine returns "" when no bytes are
-        ' waiting, so this loop polls rather than blocks.
+        ' Keeps reading until a line with "<" arrives.
         While Not currentLine.ToLower.Contains("<")
             currentLine = ReadLine()
         End While
@@ -84,6 +88,8 @@ Public Class frmWifiScan
             ProcessVer_3()
         ElseIf currentLine = "4" Then
             ProcessVer_4()
+        Else
+            Write("exit" & vbCrLf)
         End If
     End Sub
 
@@ -266,7 +272,8 @@ Public Class frmWifiScan
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' Runs on the UI thread once DoWork has finished, so SsidCollection is no longer being
-        ' changed.
+        ' changed. A scan that failed says so; one cancelled closed with its dialog.
+        If e.Error IsNot Nothing AndAlso Not BackgroundWorker1.CancellationPending Then MsgBox("Scan failed: " & e.Error.Message)
         ListBox1.Items.Clear()
         For index As Integer = 0 To SsidCollection.Count - 1
             ListBox1.Items.Add(SsidCollection(index))

@@ -5,9 +5,10 @@ Public Class _10VOUT
                             ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VOUT.Scroll
 
 
-        Label1.Text = VOUT.Value.ToString
-        ' Scroll fires only on user moves, so setting Value never raises this event.
-        RaiseEvent SliderHScroll(Me, mIndex, VOUT.Value)
+        ' Scroll fires before Value moves, so the new position is read from the event. It fires only
+        ' on user moves, so setting Value never raises this event.
+        Label1.Text = e.NewValue.ToString
+        RaiseEvent SliderHScroll(Me, mIndex, e.NewValue)
 
     End Sub
 

@@ -6,7 +6,7 @@ Public Class frmCompensation
 
     Private Sub HScrollBarTimeCompensation_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBarTimeCompensation.Scroll
         Dim val As Integer
-        val = Me.HScrollBarTimeCompensation.Value - range
+        val = e.NewValue - range
         If val > 0 Then
             Me.lbTimeCompensation.Text = String.Format(" +{0} Sec", val)
         Else

@@ -36,11 +36,17 @@ Public Class frmConfigLantronix
         btnChange.Enabled = False
         txtLog.Text = ""
 
-        If rdDHCP.Checked = True Then
-            UpdateModuleDHCP_04R()
-        Else
-            UpdateModuleStaticIP_04R()
-        End If
+        ' A refused connection or a malformed address is logged, and the connection is closed.
+        Try
+            If rdDHCP.Checked = True Then
+                UpdateModuleDHCP_04R()
+            Else
+                UpdateModuleStaticIP_04R()
+            End If
+        Catch ex As Exception
+            Log(ex.Message)
+            If rs IsNot Nothing Then rs.Close()
+        End Try
         btnChange.Enabled = True
     End Sub
 
@@ -49,11 +55,17 @@ Public Class frmConfigLantronix
         btnChange.Enabled = False
         txtLog.Text = ""
 
-        If rdDHCP.Checked = True Then
-            UpdateModuleDHCP_05R()
-        Else
-            UpdateModuleStaticIP_05R()
-        End If
+        ' A refused connection or a malformed address is logged, and the connection is closed.
+        Try
+            If rdDHCP.Checked = True Then
+                UpdateModuleDHCP_05R()
+            Else
+                UpdateModuleStaticIP_05R()
+            End If
+        Catch ex As Exception
+            Log(ex.Message)
+            If rs IsNot Nothing Then rs.Close()
+        End Try
         btnChange.Enabled = True
     End Sub
 

@@ -8,9 +8,13 @@ Public Class frmPortForwardSetting
     Public Port As Integer
 
     Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSet.Click
+        Dim devicePort, externalPort As Integer
+        If Not Integer.TryParse(txtDevicePort.Text, devicePort) OrElse Not Integer.TryParse(txtExternalPort.Text, externalPort) Then
+            MsgBox("Please enter the port numbers")
+            Return
+        End If
         If UPnP.NAT.Discover() Then
-            ' Integer.Parse throws on blank or non-numeric port text.
-            If UPnP.NAT.ForwardPort(Integer.Parse(txtDevicePort.Text), Integer.Parse(txtExternalPort.Text), txtDeviceIP.Text, System.Net.Sockets.ProtocolType.Tcp, "ALDAVO Base Port Forward") Then
+            If UPnP.NAT.ForwardPort(devicePort, externalPort, txtDeviceIP.Text, System.Net.Sockets.ProtocolType.Tcp, "ALDAVO Base Port Forward") Then
                 MsgBox("Setup port forward for port " & txtDevicePort.Text & " successful!")
             Else
                 MsgBox("Setup port forward for port " & txtDevicePort.Text & " Fail!")

@@ -235,7 +235,8 @@ Public Class frmSelectConnection
     ''' </summary>
     Private Sub cmbPortName_DrawItem(sender As Object, e As DrawItemEventArgs) Handles cmbPortName.DrawItem
         e.DrawBackground()
-        e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, Brushes.Black, e.Bounds)
+        ' The edit area with no item selected is drawn with index -1 and gets no text.
+        If e.Index >= 0 Then e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, Brushes.Black, e.Bounds)
         e.DrawFocusRectangle()
     End Sub
 
@@ -426,7 +427,9 @@ Public Class frmSelectConnection
                 Exit Sub
             End If
             If rdProXRServer.Checked And (listViewDevices.SelectedIndices.Count = 1) Then
-                IPAddress = listViewDevices.SelectedItems(0).Text
+                ' A row of "address:port" gives both, as btnOK_Click takes them.
+                IPAddress = listViewDevices.SelectedItems(0).Text.Split(CChar(":"))(0)
+                If listViewDevices.SelectedItems(0).Text.Contains(":") Then PortNumber = Integer.Parse(listViewDevices.SelectedItems(0).Text.Split(CChar(":"))(1))
                 UsingSerialPort = False
                 param = "-ncdtcp " + IPAddress + "," + txtNetworkPort.Text
             Else

@@ -85,8 +85,10 @@ Public Class frmSelectZigBee
         While (ret)
 
             dumpZigbeeInfo(zbinfo)
+            Dim known As Integer = DeviceList.Count
             AddDevice(zbinfo)
-            BackgroundWorkerRefresh.ReportProgress(0, zbinfo)
+            ' A node that answers twice is listed once, so the list box keeps DeviceList's positions.
+            If DeviceList.Count > known Then BackgroundWorkerRefresh.ReportProgress(0, zbinfo)
             zbinfo = GetZigBeeInfo()
             ret = IsValidZigBeeInfo(zbinfo)
 

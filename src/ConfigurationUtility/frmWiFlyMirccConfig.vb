@@ -90,15 +90,20 @@ Public Class frmWiFlyMirccConfig
     End Function
 
     ''' <summary>
-    ''' Stops after a LF (byte 10) and keeps that LF in the result. It returns an empty string when
-    ''' no byte arrives.
+    ''' Stops after a LF (byte 10) and keeps that LF in the result. When no byte arrives for five
+    ''' seconds it throws, so that a reply the module never sends cannot keep a reader waiting.
     ''' </summary>
     Private Function ReadLine() As String
         Dim s As String = ""
         Dim bytes As New ArrayList
+        Dim until As DateTime = DateTime.Now.AddSeconds(5)
         Do
             Dim b As Integer = AldavoComponent1.ReadByte()
-            If b = -1 Then Exit Do
+            If b = -1 Then
+                If bytes.Count > 0 Then Exit Do
+                If DateTime.Now > until Then Throw New TimeoutException("The module did not answer.")
+                Continue Do
+            End If
             bytes.Add(CByte(b))
             If b = 10 Then Exit Do
         Loop
@@ -169,8 +174,8 @@ Public Class frmWiFlyMirccConfig
             ' every field into the controls, including fields not yet read.
             BackgroundWorkerRead.ReportProgress(0)
             s = ReadLine()
-            ' The loop ends only on a line starting with "SSID=". Earlier lines are copied to the
-            ' log and skipped.
+            ' The loop ends on a line starting with "SSID=", or when ReadLine times out. Earlier
+            ' lines are copied to the log and skipped.
             Do Until s.StartsWith("SSID=")
                 AddText(s & vbCrLf)
                 s = ReadLine()
@@ -421,16 +426,20 @@ Public Class frmWiFlyMirccConfig
         If rdTCP.Checked Then
             If txtTCPServerIP.Text = "" Then
                 MessageBox.Show("Please enter a TCP Server IP Address")
+                Return
             End If
             If txtTCPServerPort.Text = "" Then
                 MessageBox.Show("Please enter a TCP Server Port Number")
+                Return
             End If
         Else
             If txtUDPServerIP.Text = "" Then
                 MessageBox.Show("Please enter a UDP Server IP Address")
+                Return
             End If
             If txtUDPServerPort.Text = "" Then
                 MessageBox.Show("Please enter a UDP Server Port Number")
+                Return
             End If
         End If
 
@@ -463,7 +472,9 @@ Public Class frmWiFlyMirccConfig
     Private Sub OneClickSetup()
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
-        ' RunWorkerAsync throws InvalidOperationException if a previous save is still running.
+        ' RunWorkerAsync throws InvalidOperationException if a previous save is still running, so
+        ' Save stays off until the store worker has finished.
+        btnSaveSetting.Enabled = False
         BackgroundWorkerStore.RunWorkerAsync()
     End Sub
 
@@ -514,11 +525,11 @@ Public Class frmWiFlyMirccConfig
 
     Private Sub BackgroundWorkerRead_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerRead.DoWork
         ' If the first attempt fails, the port is reopened at 9600 and command mode is tried once
-        ' more.
+        ' more. If that fails too, no get command is sent.
         If EnterCommandMode() Then
         Else
             SwitchTo9600()
-            EnterCommandMode()
+            If Not EnterCommandMode() Then Throw New TimeoutException("The module did not enter command mode.")
         End If
 
 
@@ -553,6 +564,7 @@ Public Class frmWiFlyMirccConfig
 
     Private Sub BackgroundWorkerRead_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerRead.RunWorkerCompleted
         ProgressBar1.Visible = False
+        If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message & " Please make sure the module is connected correctly!")
         showRecData = True
     End Sub
 
@@ -662,6 +674,7 @@ Public Class frmWiFlyMirccConfig
 
     Private Sub BackgroundWorkerStore_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerStore.RunWorkerCompleted
         ProgressBar1.Visible = False
+        btnSaveSetting.Enabled = True
         showRecData = True
     End Sub
 

@@ -211,15 +211,20 @@ Partial Public Class Reactor
                 x += 1
             Loop While x <= 255
             ' Blocks 0 to 15 are sent in order. A block whose To_Chip call returns False leaves
-            ' the progress bar where it was, and the loop still goes on to the next block.
+            ' the progress bar where it was, and the loop still goes on to the next block; the
+            ' user is told at the end.
+            Dim failed As Boolean = False
             Dim y As Byte = 0
             Do
                 If thing.To_Chip(ALDAVO1, y) = True Then
                     Progress.Value = y
+                Else
+                    failed = True
                 End If
                 y += 1
             Loop While y <= 15
             Progress.Visible = False
+            If failed Then MsgBox("The controller did not take the whole configuration, please save it again.")
             SaveEEPROMtoChip.Enabled = True
             SetNew.Enabled = True
 
@@ -240,12 +245,15 @@ Partial Public Class Reactor
         Dim thing As New ALDAVOLib.EEPROMIO
         Dim y As Byte = 0
         Do
-            ' A failed block read runs End, which ends the whole application at once; no later
-            ' block is read and the buffer is not touched.
+            ' A failed block read stops the load with a message; no later block is read and the
+            ' buffer is not touched.
             If thing.From_Chip(ALDAVO1, y) = True Then
                 Progress.Value = y
             Else
-                End
+                MsgBox("The configuration could not be read from the controller, please try again.")
+                Progress.Visible = False
+                LoadEEPROMfromChip.Enabled = True
+                Exit Sub
             End If
             y += 1
         Loop While y <= 15
@@ -493,12 +501,15 @@ Partial Public Class Reactor
         End If
 
 
-        ' Every switch to the Inputs tab starts a new polling thread. Leaving the tab clears the
-        ' flag that ends the loop.
+        ' A switch to the Inputs tab starts a polling thread unless the last one is still running;
+        ' setting the flag again keeps that one polling. Leaving the tab clears the flag that ends
+        ' the loop.
         If Config.SelectedTab Is Inputs Then
             isInputSelected = True
-            Dim e2 As New System.Threading.Thread(AddressOf UpdateAnalogPivotThread)
-            e2.Start()
+            If inputThread Is Nothing OrElse Not inputThread.IsAlive Then
+                inputThread = New System.Threading.Thread(AddressOf UpdateAnalogPivotThread)
+                inputThread.Start()
+            End If
         Else
             isInputSelected = False
         End If

@@ -294,7 +294,7 @@ Partial Public Class Reactor
 
         Dim Checksum As Integer = Nothing
         ' CByte throws OverflowException for values outside 0 to 255, such as a year before 2000.
-        ' The caller catches it, so nothing is sent.
+        ' The caller catches it and says so, so nothing is sent.
         Dim dataSec As Byte = ALDAVOLib.Math.ConvertToBCD(CByte(second))
         Checksum = Checksum + dataSec
         Dim datamin As Byte = ALDAVOLib.Math.ConvertToBCD(CByte(minute))
@@ -457,7 +457,9 @@ Partial Public Class Reactor
             Dim _year As Integer = Integer.Parse(txtYear.Text) - 2000
             SetTimeToChip(_year, _month, _day, _dayOfWeek, _hour, _minute, _sec)
         Catch ex As Exception
-
+            ' SetTimeToChip may have stopped the clock polling before the value failed.
+            If Config.SelectedTab Is RelayTimerConfig Then timerUpdateTimer.Enabled = True
+            MessageBox.Show("Please enter a valid date and time.")
         End Try
 
     End Sub
@@ -468,14 +470,9 @@ Partial Public Class Reactor
 
     Private Sub SyncWithPCTime()
 
-        Dim dt = System.DateTime.Now()
+        ' One second is added to cover the time needed to send; at 59 it carries into the minute.
+        Dim dt = System.DateTime.Now().AddSeconds(1)
         Dim tmpSec As Integer = dt.Second
-        ' One second is added to cover the time needed to send. 59 wraps to 0 without carrying
-        ' into the minute.
-        tmpSec = tmpSec + 1
-        If (tmpSec > 59) Then
-            tmpSec = 0
-        End If
 
         txtSecond.Text = tmpSec.ToString()
         txtMinute.Text = dt.Minute.ToString()

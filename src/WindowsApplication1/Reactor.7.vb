@@ -411,13 +411,16 @@ Partial Public Class Reactor
             Else
                 ALDAVO1.WriteByte(150 + obj.ID)
                 d10BitResult = ALDAVO1.ReadByte()
-                obj.LevelValue = d10BitResult
-                If RadioButtonADVoltage.Checked Then
-                    ' An 8-bit reading from 0 to 255 maps to 0 to 10 V, so 128 shows as about 5.02
-                    ' V.
-                    obj.LabelValue = d10BitResult * 10 / 255
-                Else
-                    obj.LabelValue = d10BitResult
+                ' Without a reply the meter keeps its last value, as in 10-bit mode.
+                If d10BitResult <> -1 Then
+                    obj.LevelValue = d10BitResult
+                    If RadioButtonADVoltage.Checked Then
+                        ' An 8-bit reading from 0 to 255 maps to 0 to 10 V, so 128 shows as about
+                        ' 5.02 V.
+                        obj.LabelValue = d10BitResult * 10 / 255
+                    Else
+                        obj.LabelValue = d10BitResult
+                    End If
                 End If
             End If
         End If

@@ -146,7 +146,8 @@ Public Class frmSelectConnection
 
     Private Sub cmbPortName_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cmbPortName.DrawItem
         e.DrawBackground()
-        e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, System.Drawing.Brushes.Black, CType(e.Bounds, System.Drawing.RectangleF))
+        ' The edit area with no item selected is drawn with index -1 and gets no text.
+        If e.Index >= 0 Then e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, System.Drawing.Brushes.Black, CType(e.Bounds, System.Drawing.RectangleF))
         e.DrawFocusRectangle()
     End Sub
 

@@ -41,6 +41,10 @@ Public Class ControllerDevice
     ' TARALIST: the board clock (the PC's time plus ClockOffset), and whether the timer is halted.
     Public ClockOffset As TimeSpan = TimeSpan.Zero
     Public Halted As Boolean
+    ' While set, block writes are refused as a memory that cannot be written.
+    Public RefusesWrites As Boolean
+    ' While set, every byte is taken and nothing is answered.
+    Public Silent As Boolean
 
     Private mListener As TcpListener
     Private ReadOnly mClients As New List(Of TcpClient)
@@ -136,6 +140,7 @@ Public Class ControllerDevice
             Try
                 Do
                     Dim command As Integer = link.Next()
+                    If Silent Then Continue Do
                     SyncLock mLock
                         Answer(command, link)
                     End SyncLock
@@ -339,7 +344,7 @@ Public Class ControllerDevice
                 Dim isProtected As Boolean = link.Last = &H12
                 Dim block As Integer = link.Next() And 15
                 Dim data() As Byte = link.Block()
-                If data Is Nothing OrElse (RunMode And Not isProtected) Then
+                If data Is Nothing OrElse RefusesWrites OrElse (RunMode And Not isProtected) Then
                     link.Send(&HEE)
                 Else
                     Array.Copy(data, 0, Memory, block * 16, 16)
