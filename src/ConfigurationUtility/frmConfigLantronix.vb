@@ -23,11 +23,19 @@ Public Class frmConfigLantronix
     Private Sub btnChange_Click(sender As System.Object, e As System.EventArgs) Handles btnChange.Click
         ' Only the exact, case-sensitive text "05R" takes the 05R path; any other version,
         ' including an empty one, runs the 04R sequence.
-        If (ModuleVersion = "05R") Then
-            Update_05R()
-        Else
-            Update_04R()
-        End If
+        ' A refused connection or a malformed address is logged, the connection is closed and the
+        ' button is given back.
+        Try
+            If (ModuleVersion = "05R") Then
+                Update_05R()
+            Else
+                Update_04R()
+            End If
+        Catch ex As Exception
+            Log(ex.Message)
+            If rs IsNot Nothing Then rs.Close()
+            btnChange.Enabled = True
+        End Try
     End Sub
 
     Private Sub Update_04R()
@@ -36,17 +44,11 @@ Public Class frmConfigLantronix
         btnChange.Enabled = False
         txtLog.Text = ""
 
-        ' A refused connection or a malformed address is logged, and the connection is closed.
-        Try
-            If rdDHCP.Checked = True Then
-                UpdateModuleDHCP_04R()
-            Else
-                UpdateModuleStaticIP_04R()
-            End If
-        Catch ex As Exception
-            Log(ex.Message)
-            If rs IsNot Nothing Then rs.Close()
-        End Try
+        If rdDHCP.Checked = True Then
+            UpdateModuleDHCP_04R()
+        Else
+            UpdateModuleStaticIP_04R()
+        End If
         btnChange.Enabled = True
     End Sub
 
@@ -55,17 +57,11 @@ Public Class frmConfigLantronix
         btnChange.Enabled = False
         txtLog.Text = ""
 
-        ' A refused connection or a malformed address is logged, and the connection is closed.
-        Try
-            If rdDHCP.Checked = True Then
-                UpdateModuleDHCP_05R()
-            Else
-                UpdateModuleStaticIP_05R()
-            End If
-        Catch ex As Exception
-            Log(ex.Message)
-            If rs IsNot Nothing Then rs.Close()
-        End Try
+        If rdDHCP.Checked = True Then
+            UpdateModuleDHCP_05R()
+        Else
+            UpdateModuleStaticIP_05R()
+        End If
         btnChange.Enabled = True
     End Sub
 
