@@ -2,1112 +2,956 @@ Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
 
-    <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
-        '
-        'InputConfiguration4
-        '
-        Me.InputConfiguration4.InputName = "Input 4"
-        Me.InputConfiguration4.Location = New System.Drawing.Point(5, 88)
-        Me.InputConfiguration4.Margin = New System.Windows.Forms.Padding(4)
-        Me.InputConfiguration4.MinimumSize = New System.Drawing.Size(786, 28)
-        Me.InputConfiguration4.Name = "InputConfiguration4"
-        Me.InputConfiguration4.Size = New System.Drawing.Size(988, 28)
-        Me.InputConfiguration4.TabIndex = 3
-        Me.InputConfiguration4.Tag = "3"
-        '
-        'InputConfiguration3
-        '
-        Me.InputConfiguration3.InputName = "Input 3"
-        Me.InputConfiguration3.Location = New System.Drawing.Point(5, 63)
-        Me.InputConfiguration3.Margin = New System.Windows.Forms.Padding(4)
-        Me.InputConfiguration3.MinimumSize = New System.Drawing.Size(786, 28)
-        Me.InputConfiguration3.Name = "InputConfiguration3"
-        Me.InputConfiguration3.Size = New System.Drawing.Size(988, 28)
-        Me.InputConfiguration3.TabIndex = 2
-        Me.InputConfiguration3.Tag = "2"
-        '
-        'InputConfiguration2
-        '
-        Me.InputConfiguration2.InputName = "Input 2"
-        Me.InputConfiguration2.Location = New System.Drawing.Point(5, 38)
-        Me.InputConfiguration2.Margin = New System.Windows.Forms.Padding(4)
-        Me.InputConfiguration2.MinimumSize = New System.Drawing.Size(786, 28)
-        Me.InputConfiguration2.Name = "InputConfiguration2"
-        Me.InputConfiguration2.Size = New System.Drawing.Size(988, 28)
-        Me.InputConfiguration2.TabIndex = 1
-        Me.InputConfiguration2.Tag = "1"
-        '
-        'InputConfiguration1
-        '
-        Me.InputConfiguration1.InputName = "Input 1"
-        Me.InputConfiguration1.Location = New System.Drawing.Point(5, 13)
-        Me.InputConfiguration1.Margin = New System.Windows.Forms.Padding(4)
-        Me.InputConfiguration1.MinimumSize = New System.Drawing.Size(786, 28)
-        Me.InputConfiguration1.Name = "InputConfiguration1"
-        Me.InputConfiguration1.Size = New System.Drawing.Size(988, 28)
-        Me.InputConfiguration1.TabIndex = 0
-        Me.InputConfiguration1.Tag = "0"
-        '
-        'Outputs
-        '
-        Me.Outputs.Controls.Add(Me.OutputConfiguration16)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration15)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration14)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration13)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration12)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration11)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration10)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration9)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration8)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration7)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration6)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration5)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration4)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration3)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration2)
-        Me.Outputs.Controls.Add(Me.OutputConfiguration1)
-        Me.Outputs.Location = New System.Drawing.Point(4, 22)
-        Me.Outputs.Name = "Outputs"
-        Me.Outputs.Size = New System.Drawing.Size(1007, 553)
-        Me.Outputs.TabIndex = 2
-        Me.Outputs.Text = "Output Configuration"
-        Me.Outputs.UseVisualStyleBackColor = True
-        '
-        'OutputConfiguration16
-        '
-        Me.OutputConfiguration16.Location = New System.Drawing.Point(18, 351)
-        Me.OutputConfiguration16.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration16.Name = "OutputConfiguration16"
-        Me.OutputConfiguration16.RelayName = "Relay 16"
-        Me.OutputConfiguration16.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration16.TabIndex = 15
-        '
-        'OutputConfiguration15
-        '
-        Me.OutputConfiguration15.Location = New System.Drawing.Point(18, 328)
-        Me.OutputConfiguration15.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration15.Name = "OutputConfiguration15"
-        Me.OutputConfiguration15.RelayName = "Relay 15"
-        Me.OutputConfiguration15.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration15.TabIndex = 14
-        '
-        'OutputConfiguration14
-        '
-        Me.OutputConfiguration14.Location = New System.Drawing.Point(18, 305)
-        Me.OutputConfiguration14.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration14.Name = "OutputConfiguration14"
-        Me.OutputConfiguration14.RelayName = "Relay 14"
-        Me.OutputConfiguration14.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration14.TabIndex = 13
-        '
-        'OutputConfiguration13
-        '
-        Me.OutputConfiguration13.Location = New System.Drawing.Point(18, 282)
-        Me.OutputConfiguration13.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration13.Name = "OutputConfiguration13"
-        Me.OutputConfiguration13.RelayName = "Relay 13"
-        Me.OutputConfiguration13.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration13.TabIndex = 12
-        '
-        'OutputConfiguration12
-        '
-        Me.OutputConfiguration12.Location = New System.Drawing.Point(18, 259)
-        Me.OutputConfiguration12.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration12.Name = "OutputConfiguration12"
-        Me.OutputConfiguration12.RelayName = "Relay 12"
-        Me.OutputConfiguration12.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration12.TabIndex = 11
-        '
-        'OutputConfiguration11
-        '
-        Me.OutputConfiguration11.Location = New System.Drawing.Point(18, 236)
-        Me.OutputConfiguration11.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration11.Name = "OutputConfiguration11"
-        Me.OutputConfiguration11.RelayName = "Relay 11"
-        Me.OutputConfiguration11.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration11.TabIndex = 10
-        '
-        'OutputConfiguration10
-        '
-        Me.OutputConfiguration10.Location = New System.Drawing.Point(18, 213)
-        Me.OutputConfiguration10.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration10.Name = "OutputConfiguration10"
-        Me.OutputConfiguration10.RelayName = "Relay 10"
-        Me.OutputConfiguration10.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration10.TabIndex = 9
-        '
-        'OutputConfiguration9
-        '
-        Me.OutputConfiguration9.Location = New System.Drawing.Point(18, 190)
-        Me.OutputConfiguration9.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration9.Name = "OutputConfiguration9"
-        Me.OutputConfiguration9.RelayName = "Relay 9"
-        Me.OutputConfiguration9.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration9.TabIndex = 8
-        '
-        'OutputConfiguration8
-        '
-        Me.OutputConfiguration8.Location = New System.Drawing.Point(18, 167)
-        Me.OutputConfiguration8.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration8.Name = "OutputConfiguration8"
-        Me.OutputConfiguration8.RelayName = "Relay 8"
-        Me.OutputConfiguration8.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration8.TabIndex = 7
-        '
-        'OutputConfiguration7
-        '
-        Me.OutputConfiguration7.Location = New System.Drawing.Point(18, 144)
-        Me.OutputConfiguration7.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration7.Name = "OutputConfiguration7"
-        Me.OutputConfiguration7.RelayName = "Relay 7"
-        Me.OutputConfiguration7.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration7.TabIndex = 6
-        '
-        'OutputConfiguration6
-        '
-        Me.OutputConfiguration6.Location = New System.Drawing.Point(18, 121)
-        Me.OutputConfiguration6.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration6.Name = "OutputConfiguration6"
-        Me.OutputConfiguration6.RelayName = "Relay 6"
-        Me.OutputConfiguration6.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration6.TabIndex = 5
-        '
-        'OutputConfiguration5
-        '
-        Me.OutputConfiguration5.Location = New System.Drawing.Point(18, 98)
-        Me.OutputConfiguration5.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration5.Name = "OutputConfiguration5"
-        Me.OutputConfiguration5.RelayName = "Relay 5"
-        Me.OutputConfiguration5.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration5.TabIndex = 4
-        '
-        'OutputConfiguration4
-        '
-        Me.OutputConfiguration4.Location = New System.Drawing.Point(18, 75)
-        Me.OutputConfiguration4.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration4.Name = "OutputConfiguration4"
-        Me.OutputConfiguration4.RelayName = "Relay 4"
-        Me.OutputConfiguration4.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration4.TabIndex = 3
-        '
-        'OutputConfiguration3
-        '
-        Me.OutputConfiguration3.Location = New System.Drawing.Point(18, 52)
-        Me.OutputConfiguration3.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration3.Name = "OutputConfiguration3"
-        Me.OutputConfiguration3.RelayName = "Relay 3"
-        Me.OutputConfiguration3.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration3.TabIndex = 2
-        '
-        'OutputConfiguration2
-        '
-        Me.OutputConfiguration2.Location = New System.Drawing.Point(18, 29)
-        Me.OutputConfiguration2.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration2.Name = "OutputConfiguration2"
-        Me.OutputConfiguration2.RelayName = "Relay 2"
-        Me.OutputConfiguration2.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration2.TabIndex = 1
-        '
-        'OutputConfiguration1
-        '
-        Me.OutputConfiguration1.Location = New System.Drawing.Point(18, 6)
-        Me.OutputConfiguration1.Margin = New System.Windows.Forms.Padding(4)
-        Me.OutputConfiguration1.Name = "OutputConfiguration1"
-        Me.OutputConfiguration1.RelayName = "Relay 1"
-        Me.OutputConfiguration1.Size = New System.Drawing.Size(958, 27)
-        Me.OutputConfiguration1.TabIndex = 0
-        '
-        'EventDetails
-        '
-        Me.EventDetails.Controls.Add(Me.Label6)
-        Me.EventDetails.Controls.Add(Me.GroupBox9)
-        Me.EventDetails.Controls.Add(Me.GroupBox4)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration5)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration6)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration7)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration8)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration1)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration2)
-        Me.EventDetails.Controls.Add(Me.RotationConfiguration3)
-        Me.EventDetails.Controls.Add(Me.RotationConfiguration2)
-        Me.EventDetails.Controls.Add(Me.RotationConfiguration4)
-        Me.EventDetails.Controls.Add(Me.RotationConfiguration1)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration3)
-        Me.EventDetails.Controls.Add(Me.TimerConfiguration4)
-        Me.EventDetails.Location = New System.Drawing.Point(4, 22)
-        Me.EventDetails.Name = "EventDetails"
-        Me.EventDetails.Size = New System.Drawing.Size(1007, 553)
-        Me.EventDetails.TabIndex = 4
-        Me.EventDetails.Text = "Reactor Event Configuration"
-        Me.EventDetails.UseVisualStyleBackColor = True
-        '
-        'Label6
-        '
-        Me.Label6.Location = New System.Drawing.Point(3, 187)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(919, 18)
-        Me.Label6.TabIndex = 8
-        Me.Label6.Text = "Notice:  Do not use a timer to trigger itself.  Ex: Do not Set Timer 1 to Trigger " & _
-    "1 when Finished.  Timers should always trigger different timers or other events." & _
-    ""
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
 
-        '
-        'GroupBox9
-        '
-        Me.GroupBox9.Controls.Add(Me.Label16)
-        Me.GroupBox9.Controls.Add(Me.DefSecond)
-        Me.GroupBox9.Controls.Add(Me.Button11)
-        Me.GroupBox9.Location = New System.Drawing.Point(6, 214)
-        Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(262, 86)
-        Me.GroupBox9.TabIndex = 28
-        Me.GroupBox9.TabStop = False
-        Me.GroupBox9.Text = "Define Length of a Second"
-        '
-        'Label16
-        '
-        Me.Label16.ImageAlign = System.Drawing.ContentAlignment.TopRight
-        Me.Label16.Location = New System.Drawing.Point(84, 16)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(172, 34)
-        Me.Label16.TabIndex = 23
-        Me.Label16.Text = "Smaller Values = Shorter Seconds  Value Affects All Timing Operations"
-        Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        '
-        'DefSecond
-        '
-        Me.DefSecond.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.DefSecond.Location = New System.Drawing.Point(12, 27)
-        Me.DefSecond.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
-        Me.DefSecond.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
-        Me.DefSecond.Name = "DefSecond"
-        Me.DefSecond.Size = New System.Drawing.Size(66, 20)
-        Me.DefSecond.TabIndex = 22
-        Me.DefSecond.Value = New Decimal(New Integer() {363, 0, 0, 0})
-        '
-        'Button11
-        '
-        Me.Button11.Location = New System.Drawing.Point(7, 53)
-        Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(249, 23)
-        Me.Button11.TabIndex = 13
-        Me.Button11.Text = "Restore Default"
-        Me.Button11.UseVisualStyleBackColor = True
-        '
-        'GroupBox4
-        '
-        Me.GroupBox4.Controls.Add(Me.CheckBox1)
-        Me.GroupBox4.Location = New System.Drawing.Point(6, 497)
-        Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(405, 48)
-        Me.GroupBox4.TabIndex = 26
-        Me.GroupBox4.TabStop = False
-        Me.GroupBox4.Text = "How Should Cancelled Rotations be Handled?"
-        Me.GroupBox4.Visible = False
-        '
-        'CheckBox1
-        '
-        Me.CheckBox1.Location = New System.Drawing.Point(6, 19)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(387, 20)
-        Me.CheckBox1.TabIndex = 26
-        Me.CheckBox1.Text = "Turn Off Relays Associated with Rotation when Clear Function is Triggerd."
-        Me.CheckBox1.UseVisualStyleBackColor = True
-        '
-        'TimerConfiguration5
-        '
-        Me.TimerConfiguration5.Location = New System.Drawing.Point(513, -1)
-        Me.TimerConfiguration5.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration5.Name = "TimerConfiguration5"
-        Me.TimerConfiguration5.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration5.TabIndex = 4
-        Me.TimerConfiguration5.TimerName = "Timer 5:"
-        '
-        'TimerConfiguration6
-        '
-        Me.TimerConfiguration6.Location = New System.Drawing.Point(513, 44)
-        Me.TimerConfiguration6.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration6.Name = "TimerConfiguration6"
-        Me.TimerConfiguration6.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration6.TabIndex = 5
-        Me.TimerConfiguration6.TimerName = "Timer 6:"
-        '
-        'TimerConfiguration7
-        '
-        Me.TimerConfiguration7.Location = New System.Drawing.Point(513, 89)
-        Me.TimerConfiguration7.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration7.Name = "TimerConfiguration7"
-        Me.TimerConfiguration7.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration7.TabIndex = 6
-        Me.TimerConfiguration7.TimerName = "Timer 7:"
-        '
-        'TimerConfiguration8
-        '
-        Me.TimerConfiguration8.Location = New System.Drawing.Point(512, 134)
-        Me.TimerConfiguration8.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration8.Name = "TimerConfiguration8"
-        Me.TimerConfiguration8.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration8.TabIndex = 7
-        Me.TimerConfiguration8.TimerName = "Timer 8:"
-        '
-        'TimerConfiguration1
-        '
-        Me.TimerConfiguration1.Location = New System.Drawing.Point(5, -1)
-        Me.TimerConfiguration1.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration1.Name = "TimerConfiguration1"
-        Me.TimerConfiguration1.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration1.TabIndex = 0
-        Me.TimerConfiguration1.TimerName = "Timer 1:"
-        '
-        'TimerConfiguration2
-        '
-        Me.TimerConfiguration2.Location = New System.Drawing.Point(5, 44)
-        Me.TimerConfiguration2.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration2.Name = "TimerConfiguration2"
-        Me.TimerConfiguration2.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration2.TabIndex = 1
-        Me.TimerConfiguration2.TimerName = "Timer 2:"
-        '
-        'RotationConfiguration3
-        '
-        Me.RotationConfiguration3.AutoSize = True
-        Me.RotationConfiguration3.Location = New System.Drawing.Point(3, 405)
-        Me.RotationConfiguration3.Margin = New System.Windows.Forms.Padding(4)
-        Me.RotationConfiguration3.Name = "RotationConfiguration3"
-        Me.RotationConfiguration3.RelayName = "Rotation C Configuration"
-        Me.RotationConfiguration3.Size = New System.Drawing.Size(1322, 48)
-        Me.RotationConfiguration3.TabIndex = 1
-        '
-        'RotationConfiguration2
-        '
-        Me.RotationConfiguration2.AutoSize = True
-        Me.RotationConfiguration2.Location = New System.Drawing.Point(3, 359)
-        Me.RotationConfiguration2.Margin = New System.Windows.Forms.Padding(4)
-        Me.RotationConfiguration2.Name = "RotationConfiguration2"
-        Me.RotationConfiguration2.RelayName = "Rotation B Configuration"
-        Me.RotationConfiguration2.Size = New System.Drawing.Size(1322, 48)
-        Me.RotationConfiguration2.TabIndex = 1
-        '
-        'RotationConfiguration4
-        '
-        Me.RotationConfiguration4.AutoSize = True
-        Me.RotationConfiguration4.Location = New System.Drawing.Point(3, 451)
-        Me.RotationConfiguration4.Margin = New System.Windows.Forms.Padding(4)
-        Me.RotationConfiguration4.Name = "RotationConfiguration4"
-        Me.RotationConfiguration4.RelayName = "Rotation D Configuration"
-        Me.RotationConfiguration4.Size = New System.Drawing.Size(1322, 48)
-        Me.RotationConfiguration4.TabIndex = 1
-        '
-        'RotationConfiguration1
-        '
-        Me.RotationConfiguration1.AutoSize = True
-        Me.RotationConfiguration1.Location = New System.Drawing.Point(3, 313)
-        Me.RotationConfiguration1.Margin = New System.Windows.Forms.Padding(4)
-        Me.RotationConfiguration1.Name = "RotationConfiguration1"
-        Me.RotationConfiguration1.RelayName = "Rotation A Configuration"
-        Me.RotationConfiguration1.Size = New System.Drawing.Size(1322, 48)
-        Me.RotationConfiguration1.TabIndex = 1
-        '
-        'TimerConfiguration3
-        '
-        Me.TimerConfiguration3.Location = New System.Drawing.Point(5, 89)
-        Me.TimerConfiguration3.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration3.Name = "TimerConfiguration3"
-        Me.TimerConfiguration3.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration3.TabIndex = 2
-        Me.TimerConfiguration3.TimerName = "Timer 3:"
-        '
-        'TimerConfiguration4
-        '
-        Me.TimerConfiguration4.Location = New System.Drawing.Point(5, 134)
-        Me.TimerConfiguration4.Margin = New System.Windows.Forms.Padding(4)
-        Me.TimerConfiguration4.Name = "TimerConfiguration4"
-        Me.TimerConfiguration4.Size = New System.Drawing.Size(423, 50)
-        Me.TimerConfiguration4.TabIndex = 3
-        Me.TimerConfiguration4.TimerName = "Timer 4:"
-        '
-        'Override
-        '
-        Me.Override.Controls.Add(Me.GroupBox10)
-        Me.Override.Controls.Add(Me.GroupBox8)
-        Me.Override.Controls.Add(Me.GroupBox3)
-        Me.Override.Controls.Add(Me.GroupBox1)
-        Me.Override.Controls.Add(Me.GroupBox2)
-        Me.Override.Controls.Add(Me.GroupBox7)
-        Me.Override.Controls.Add(Me.GroupBox6)
-        Me.Override.Location = New System.Drawing.Point(4, 22)
-        Me.Override.Name = "Override"
-        Me.Override.Size = New System.Drawing.Size(1007, 553)
-        Me.Override.TabIndex = 3
-        Me.Override.Text = "Override Reactor Logic"
-        Me.Override.UseVisualStyleBackColor = True
-        '
-        'GroupBox10
-        '
-        Me.GroupBox10.Controls.Add(Me.IPivot)
-        Me.GroupBox10.Controls.Add(Me.Label18)
-        Me.GroupBox10.Location = New System.Drawing.Point(3, 304)
-        Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(231, 63)
-        Me.GroupBox10.TabIndex = 17
-        Me.GroupBox10.TabStop = False
-        Me.GroupBox10.Text = "Define Initial Value of All Pivots"
-        '
-        'IPivot
-        '
-        Me.IPivot.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.IPivot.Location = New System.Drawing.Point(10, 23)
-        Me.IPivot.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
-        Me.IPivot.Name = "IPivot"
-        Me.IPivot.Size = New System.Drawing.Size(66, 20)
-        Me.IPivot.TabIndex = 23
-        Me.IPivot.Value = New Decimal(New Integer() {255, 0, 0, 0})
-        '
-        'Label18
-        '
-        Me.Label18.Location = New System.Drawing.Point(84, 19)
-        Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(141, 33)
-        Me.Label18.TabIndex = 0
-        Me.Label18.Text = "Values other than 255 May Trigger Events on Powerup"
-        '
-        'GroupBox8
-        '
-        Me.GroupBox8.Controls.Add(Me.Meter16)
-        Me.GroupBox8.Controls.Add(Me.Meter15)
-        Me.GroupBox8.Controls.Add(Me.Meter14)
-        Me.GroupBox8.Controls.Add(Me.Meter13)
-        Me.GroupBox8.Controls.Add(Me.Meter12)
-        Me.GroupBox8.Controls.Add(Me.Meter11)
-        Me.GroupBox8.Controls.Add(Me.Meter10)
-        Me.GroupBox8.Controls.Add(Me.Meter9)
-        Me.GroupBox8.Location = New System.Drawing.Point(526, 298)
-        Me.GroupBox8.Name = "GroupBox8"
-        Me.GroupBox8.Size = New System.Drawing.Size(478, 256)
-        Me.GroupBox8.TabIndex = 27
-        Me.GroupBox8.TabStop = False
-        Me.GroupBox8.Text = "Reactor Commands:  Events are Triggered by Pivots"
-        '
-        'Meter16
-        '
-        Me.Meter16.ButtonName = "Read Pivot 8"
-        Me.Meter16.ID = 7
-        Me.Meter16.LabelValue = "0"
-        Me.Meter16.Location = New System.Drawing.Point(9, 223)
-        Me.Meter16.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter16.LevelValue = 0
-        Me.Meter16.Name = "Meter16"
-        Me.Meter16.Size = New System.Drawing.Size(463, 24)
-        Me.Meter16.TabIndex = 37
-        Me.Meter16.Tag = "7"
-        '
-        'Meter15
-        '
-        Me.Meter15.ButtonName = "Read Pivot 7"
-        Me.Meter15.ID = 6
-        Me.Meter15.LabelValue = "0"
-        Me.Meter15.Location = New System.Drawing.Point(9, 193)
-        Me.Meter15.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter15.LevelValue = 0
-        Me.Meter15.Name = "Meter15"
-        Me.Meter15.Size = New System.Drawing.Size(463, 24)
-        Me.Meter15.TabIndex = 36
-        Me.Meter15.Tag = "6"
-        '
-        'Meter14
-        '
-        Me.Meter14.ButtonName = "Read Pivot 6"
-        Me.Meter14.ID = 5
-        Me.Meter14.LabelValue = "0"
-        Me.Meter14.Location = New System.Drawing.Point(9, 163)
-        Me.Meter14.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter14.LevelValue = 0
-        Me.Meter14.Name = "Meter14"
-        Me.Meter14.Size = New System.Drawing.Size(463, 24)
-        Me.Meter14.TabIndex = 35
-        Me.Meter14.Tag = "5"
-        '
-        'Meter13
-        '
-        Me.Meter13.ButtonName = "Read Pivot 5"
-        Me.Meter13.ID = 4
-        Me.Meter13.LabelValue = "0"
-        Me.Meter13.Location = New System.Drawing.Point(9, 133)
-        Me.Meter13.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter13.LevelValue = 0
-        Me.Meter13.Name = "Meter13"
-        Me.Meter13.Size = New System.Drawing.Size(463, 24)
-        Me.Meter13.TabIndex = 34
-        Me.Meter13.Tag = "4"
-        '
-        'Meter12
-        '
-        Me.Meter12.ButtonName = "Read Pivot 4"
-        Me.Meter12.ID = 3
-        Me.Meter12.LabelValue = "0"
-        Me.Meter12.Location = New System.Drawing.Point(9, 103)
-        Me.Meter12.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter12.LevelValue = 0
-        Me.Meter12.Name = "Meter12"
-        Me.Meter12.Size = New System.Drawing.Size(463, 24)
-        Me.Meter12.TabIndex = 33
-        Me.Meter12.Tag = "3"
-        '
-        'Meter11
-        '
-        Me.Meter11.ButtonName = "Read Pivot 3"
-        Me.Meter11.ID = 2
-        Me.Meter11.LabelValue = "0"
-        Me.Meter11.Location = New System.Drawing.Point(9, 75)
-        Me.Meter11.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter11.LevelValue = 0
-        Me.Meter11.Name = "Meter11"
-        Me.Meter11.Size = New System.Drawing.Size(463, 24)
-        Me.Meter11.TabIndex = 32
-        Me.Meter11.Tag = "2"
-        '
-        'Meter10
-        '
-        Me.Meter10.ButtonName = "Read Pivot 2"
-        Me.Meter10.ID = 1
-        Me.Meter10.LabelValue = "0"
-        Me.Meter10.Location = New System.Drawing.Point(9, 45)
-        Me.Meter10.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter10.LevelValue = 0
-        Me.Meter10.Name = "Meter10"
-        Me.Meter10.Size = New System.Drawing.Size(463, 24)
-        Me.Meter10.TabIndex = 31
-        Me.Meter10.Tag = "1"
-        '
-        'Meter9
-        '
-        Me.Meter9.ButtonName = "Read Pivot 1"
-        Me.Meter9.ID = 0
-        Me.Meter9.LabelValue = "0"
-        Me.Meter9.Location = New System.Drawing.Point(9, 16)
-        Me.Meter9.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter9.LevelValue = 0
-        Me.Meter9.Name = "Meter9"
-        Me.Meter9.Size = New System.Drawing.Size(463, 24)
-        Me.Meter9.TabIndex = 30
-        Me.Meter9.Tag = "0"
-        '
-        'GroupBox3
-        '
-        Me.GroupBox3.Controls.Add(Me.Button30)
-        Me.GroupBox3.Controls.Add(Me.ComboBox1)
-        Me.GroupBox3.Location = New System.Drawing.Point(3, 507)
-        Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(517, 43)
-        Me.GroupBox3.TabIndex = 24
-        Me.GroupBox3.TabStop = False
-        Me.GroupBox3.Text = "Select a Reactor Event to Trigger Manually"
-        '
-        'Button30
-        '
-        Me.Button30.Location = New System.Drawing.Point(260, 15)
-        Me.Button30.Name = "Button30"
-        Me.Button30.Size = New System.Drawing.Size(250, 23)
-        Me.Button30.TabIndex = 30
-        Me.Button30.Text = "Trigger Reactor Event"
-        Me.Button30.UseVisualStyleBackColor = True
-        '
-        'ComboBox1
-        '
-        Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Items.AddRange(New Object() {"Activate Timer 1", "Activate Timer 2", "Activate Timer 3", "Activate Timer 4", "Activate Timer 5", "Activate Timer 6", "Activate Timer 7", "Activate Timer 8", "Cancel Timer 1", "Cancel Timer 2", "Cancel Timer 3", "Cancel Timer 4", "Cancel Timer 5", "Cancel Timer 6", "Cancel Timer 7", "Cancel Timer 8", "Increase Rotation A", "Increase Rotation B", "Increase Rotation C", "Increase Rotation D", "Decrease Rotation A", "Decrease Rotation B", "Decrease Rotation C", "Decrease Rotation D", "Trigger Autorotation A", "Trigger Autorotation B", "Trigger Autorotation C", "Trigger Autorotation D", "Clear Rotation A", "Clear Rotation B", "Clear Rotation C", "Clear Rotation D", "Clear Rotations A & B", "Clear Rotations C & D", "Clear All Rotations"})
-        Me.ComboBox1.Location = New System.Drawing.Point(6, 15)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(250, 21)
-        Me.ComboBox1.TabIndex = 23
-        Me.ComboBox1.Text = "Select Event to Trigger"
-        '
-        'GroupBox1
-        '
-        Me.GroupBox1.Controls.Add(Me.Meter8)
-        Me.GroupBox1.Controls.Add(Me.Meter7)
-        Me.GroupBox1.Controls.Add(Me.Meter6)
-        Me.GroupBox1.Controls.Add(Me.Meter5)
-        Me.GroupBox1.Controls.Add(Me.Meter4)
-        Me.GroupBox1.Controls.Add(Me.Meter3)
-        Me.GroupBox1.Controls.Add(Me.Meter2)
-        Me.GroupBox1.Controls.Add(Me.Meter1)
-        Me.GroupBox1.Location = New System.Drawing.Point(526, 3)
-        Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(478, 270)
-        Me.GroupBox1.TabIndex = 22
-        Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = "Other Supported ProXR Commands"
-        '
-        'Meter8
-        '
-        Me.Meter8.ButtonName = "Read AD 8"
-        Me.Meter8.ID = 7
-        Me.Meter8.LabelValue = "0"
-        Me.Meter8.Location = New System.Drawing.Point(9, 235)
-        Me.Meter8.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter8.LevelValue = 0
-        Me.Meter8.Name = "Meter8"
-        Me.Meter8.Size = New System.Drawing.Size(463, 24)
-        Me.Meter8.TabIndex = 29
-        Me.Meter8.Tag = "7"
-        '
-        'Meter7
-        '
-        Me.Meter7.ButtonName = "Read AD 7"
-        Me.Meter7.ID = 6
-        Me.Meter7.LabelValue = "0"
-        Me.Meter7.Location = New System.Drawing.Point(9, 206)
-        Me.Meter7.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter7.LevelValue = 0
-        Me.Meter7.Name = "Meter7"
-        Me.Meter7.Size = New System.Drawing.Size(463, 24)
-        Me.Meter7.TabIndex = 28
-        Me.Meter7.Tag = "6"
-        '
-        'Meter6
-        '
-        Me.Meter6.ButtonName = "Read AD 6"
-        Me.Meter6.ID = 5
-        Me.Meter6.LabelValue = "0"
-        Me.Meter6.Location = New System.Drawing.Point(9, 177)
-        Me.Meter6.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter6.LevelValue = 0
-        Me.Meter6.Name = "Meter6"
-        Me.Meter6.Size = New System.Drawing.Size(463, 24)
-        Me.Meter6.TabIndex = 27
-        Me.Meter6.Tag = "5"
-        '
-        'Meter5
-        '
-        Me.Meter5.ButtonName = "Read AD 5"
-        Me.Meter5.ID = 4
-        Me.Meter5.LabelValue = "0"
-        Me.Meter5.Location = New System.Drawing.Point(9, 148)
-        Me.Meter5.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter5.LevelValue = 0
-        Me.Meter5.Name = "Meter5"
-        Me.Meter5.Size = New System.Drawing.Size(463, 24)
-        Me.Meter5.TabIndex = 26
-        Me.Meter5.Tag = "4"
-        '
-        'Meter4
-        '
-        Me.Meter4.ButtonName = "Read AD 4"
-        Me.Meter4.ID = 3
-        Me.Meter4.LabelValue = "0"
-        Me.Meter4.Location = New System.Drawing.Point(9, 119)
-        Me.Meter4.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter4.LevelValue = 0
-        Me.Meter4.Name = "Meter4"
-        Me.Meter4.Size = New System.Drawing.Size(463, 24)
-        Me.Meter4.TabIndex = 25
-        Me.Meter4.Tag = "3"
-        '
-        'Meter3
-        '
-        Me.Meter3.ButtonName = "Read AD 3"
-        Me.Meter3.ID = 2
-        Me.Meter3.LabelValue = "0"
-        Me.Meter3.Location = New System.Drawing.Point(9, 90)
-        Me.Meter3.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter3.LevelValue = 0
-        Me.Meter3.Name = "Meter3"
-        Me.Meter3.Size = New System.Drawing.Size(463, 24)
-        Me.Meter3.TabIndex = 24
-        Me.Meter3.Tag = "2"
-        '
-        'Meter2
-        '
-        Me.Meter2.ButtonName = "Read AD 2"
-        Me.Meter2.ID = 1
-        Me.Meter2.LabelValue = "0"
-        Me.Meter2.Location = New System.Drawing.Point(9, 61)
-        Me.Meter2.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter2.LevelValue = 0
-        Me.Meter2.Name = "Meter2"
-        Me.Meter2.Size = New System.Drawing.Size(463, 24)
-        Me.Meter2.TabIndex = 23
-        Me.Meter2.Tag = "1"
-        '
-        'Meter1
-        '
-        Me.Meter1.ButtonName = "Read AD 1"
-        Me.Meter1.ID = 0
-        Me.Meter1.LabelValue = "0"
-        Me.Meter1.Location = New System.Drawing.Point(9, 33)
-        Me.Meter1.Margin = New System.Windows.Forms.Padding(4)
-        Me.Meter1.LevelValue = 0
-        Me.Meter1.Name = "Meter1"
-        Me.Meter1.Size = New System.Drawing.Size(463, 24)
-        Me.Meter1.TabIndex = 22
-        Me.Meter1.Tag = "0"
-        '
-        'GroupBox2
-        '
-        Me.GroupBox2.Controls.Add(Me.btnGetStatusOfAllRelays)
-        Me.GroupBox2.Controls.Add(Me.Label14)
-        Me.GroupBox2.Controls.Add(Me.Label13)
-        Me.GroupBox2.Controls.Add(Me.Label12)
-        Me.GroupBox2.Controls.Add(Me.Label11)
-        Me.GroupBox2.Controls.Add(Me.Label10)
-        Me.GroupBox2.Controls.Add(Me.Label9)
-        Me.GroupBox2.Controls.Add(Me.Label8)
-        Me.GroupBox2.Controls.Add(Me.Label7)
-        Me.GroupBox2.Controls.Add(Me.Button19)
-        Me.GroupBox2.Controls.Add(Me.Button18)
-        Me.GroupBox2.Controls.Add(Me.Button17)
-        Me.GroupBox2.Controls.Add(Me.Button16)
-        Me.GroupBox2.Controls.Add(Me.Button15)
-        Me.GroupBox2.Controls.Add(Me.Button14)
-        Me.GroupBox2.Controls.Add(Me.Button13)
-        Me.GroupBox2.Controls.Add(Me.GetStatus1)
-        Me.GroupBox2.Location = New System.Drawing.Point(316, 3)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(204, 295)
-        Me.GroupBox2.TabIndex = 20
-        Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "Read the Status of Each Relay"
-        '
-        'btnGetStatusOfAllRelays
-        '
-        Me.btnGetStatusOfAllRelays.Location = New System.Drawing.Point(7, 264)
-        Me.btnGetStatusOfAllRelays.Name = "btnGetStatusOfAllRelays"
-        Me.btnGetStatusOfAllRelays.Size = New System.Drawing.Size(190, 23)
-        Me.btnGetStatusOfAllRelays.TabIndex = 29
-        Me.btnGetStatusOfAllRelays.Text = "Get Status of All Relays"
-        Me.btnGetStatusOfAllRelays.UseVisualStyleBackColor = True
-        '
-        'Label14
-        '
-        Me.Label14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label14.Location = New System.Drawing.Point(140, 235)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(57, 23)
-        Me.Label14.TabIndex = 28
-        Me.Label14.Text = "???"
-        Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label13
-        '
-        Me.Label13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label13.Location = New System.Drawing.Point(140, 206)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(57, 23)
-        Me.Label13.TabIndex = 27
-        Me.Label13.Text = "???"
-        Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label12
-        '
-        Me.Label12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label12.Location = New System.Drawing.Point(140, 177)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(57, 23)
-        Me.Label12.TabIndex = 26
-        Me.Label12.Text = "???"
-        Me.Label12.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label11
-        '
-        Me.Label11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label11.Location = New System.Drawing.Point(140, 148)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(57, 23)
-        Me.Label11.TabIndex = 25
-        Me.Label11.Text = "???"
-        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label10
-        '
-        Me.Label10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label10.Location = New System.Drawing.Point(140, 119)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(57, 23)
-        Me.Label10.TabIndex = 24
-        Me.Label10.Text = "???"
-        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label9
-        '
-        Me.Label9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label9.Location = New System.Drawing.Point(140, 90)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(57, 23)
-        Me.Label9.TabIndex = 23
-        Me.Label9.Text = "???"
-        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label8
-        '
-        Me.Label8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.Location = New System.Drawing.Point(141, 61)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(57, 23)
-        Me.Label8.TabIndex = 22
-        Me.Label8.Text = "???"
-        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Label7
-        '
-        Me.Label7.BackColor = System.Drawing.Color.Transparent
-        Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.Location = New System.Drawing.Point(141, 32)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(57, 23)
-        Me.Label7.TabIndex = 21
-        Me.Label7.Text = "???"
-        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'Button19
-        '
-        Me.Button19.Location = New System.Drawing.Point(7, 235)
-        Me.Button19.Name = "Button19"
-        Me.Button19.Size = New System.Drawing.Size(128, 21)
-        Me.Button19.TabIndex = 7
-        Me.Button19.Text = "Get Status of Relay 8"
-        Me.Button19.UseVisualStyleBackColor = True
-        '
-        'Button18
-        '
-        Me.Button18.Location = New System.Drawing.Point(7, 206)
-        Me.Button18.Name = "Button18"
-        Me.Button18.Size = New System.Drawing.Size(128, 21)
-        Me.Button18.TabIndex = 6
-        Me.Button18.Text = "Get Status of Relay 7"
-        Me.Button18.UseVisualStyleBackColor = True
-        '
-        'Button17
-        '
-        Me.Button17.Location = New System.Drawing.Point(7, 177)
-        Me.Button17.Name = "Button17"
-        Me.Button17.Size = New System.Drawing.Size(128, 21)
-        Me.Button17.TabIndex = 5
-        Me.Button17.Text = "Get Status of Relay 6"
-        Me.Button17.UseVisualStyleBackColor = True
-        '
-        'Button16
-        '
-        Me.Button16.Location = New System.Drawing.Point(7, 148)
-        Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(128, 21)
-        Me.Button16.TabIndex = 4
-        Me.Button16.Text = "Get Status of Relay 5"
-        Me.Button16.UseVisualStyleBackColor = True
-        '
-        'Button15
-        '
-        Me.Button15.Location = New System.Drawing.Point(7, 119)
-        Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(128, 21)
-        Me.Button15.TabIndex = 3
-        Me.Button15.Text = "Get Status of Relay 4"
-        Me.Button15.UseVisualStyleBackColor = True
-        '
-        'Button14
-        '
-        Me.Button14.Location = New System.Drawing.Point(7, 90)
-        Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(128, 21)
-        Me.Button14.TabIndex = 2
-        Me.Button14.Text = "Get Status of Relay 3"
-        Me.Button14.UseVisualStyleBackColor = True
-        '
-        'Button13
-        '
-        Me.Button13.Location = New System.Drawing.Point(7, 61)
-        Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(128, 21)
-        Me.Button13.TabIndex = 1
-        Me.Button13.Text = "Get Status of Relay 2"
-        Me.Button13.UseVisualStyleBackColor = True
-        '
-        'GetStatus1
-        '
-        Me.GetStatus1.Location = New System.Drawing.Point(7, 32)
-        Me.GetStatus1.Name = "GetStatus1"
-        Me.GetStatus1.Size = New System.Drawing.Size(128, 21)
-        Me.GetStatus1.TabIndex = 0
-        Me.GetStatus1.Text = "Get Status of Relay 1"
-        Me.GetStatus1.UseVisualStyleBackColor = True
-        '
-        'GroupBox7
-        '
-        Me.GroupBox7.Controls.Add(Me.btnReturnAllRelays)
-        Me.GroupBox7.Controls.Add(Me.AUTO8)
-        Me.GroupBox7.Controls.Add(Me.AUTO7)
-        Me.GroupBox7.Controls.Add(Me.AUTO6)
-        Me.GroupBox7.Controls.Add(Me.AUTO5)
-        Me.GroupBox7.Controls.Add(Me.AUTO4)
-        Me.GroupBox7.Controls.Add(Me.AUTO3)
-        Me.GroupBox7.Controls.Add(Me.AUTO2)
-        Me.GroupBox7.Controls.Add(Me.AUTO1)
-        Me.GroupBox7.Location = New System.Drawing.Point(177, 3)
-        Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(133, 295)
-        Me.GroupBox7.TabIndex = 0
-        Me.GroupBox7.TabStop = False
-        Me.GroupBox7.Text = "Return Control of Relay to Reactor Logic"
-        '
-        'btnReturnAllRelays
-        '
-        Me.btnReturnAllRelays.Location = New System.Drawing.Point(6, 264)
-        Me.btnReturnAllRelays.Name = "btnReturnAllRelays"
-        Me.btnReturnAllRelays.Size = New System.Drawing.Size(121, 21)
-        Me.btnReturnAllRelays.TabIndex = 24
-        Me.btnReturnAllRelays.Tag = "7"
-        Me.btnReturnAllRelays.Text = "Return All Relays"
-        Me.btnReturnAllRelays.UseVisualStyleBackColor = True
-        '
-        'AUTO8
-        '
-        Me.AUTO8.Location = New System.Drawing.Point(6, 235)
-        Me.AUTO8.Name = "AUTO8"
-        Me.AUTO8.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO8.TabIndex = 23
-        Me.AUTO8.Tag = "7"
-        Me.AUTO8.Text = "Return Relay 8"
-        Me.AUTO8.UseVisualStyleBackColor = True
-        '
-        'AUTO7
-        '
-        Me.AUTO7.Location = New System.Drawing.Point(6, 206)
-        Me.AUTO7.Name = "AUTO7"
-        Me.AUTO7.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO7.TabIndex = 22
-        Me.AUTO7.Tag = "6"
-        Me.AUTO7.Text = "Return Relay 7"
-        Me.AUTO7.UseVisualStyleBackColor = True
-        '
-        'AUTO6
-        '
-        Me.AUTO6.Location = New System.Drawing.Point(6, 177)
-        Me.AUTO6.Name = "AUTO6"
-        Me.AUTO6.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO6.TabIndex = 21
-        Me.AUTO6.Tag = "5"
-        Me.AUTO6.Text = "Return Relay 6"
-        Me.AUTO6.UseVisualStyleBackColor = True
-        '
-        'AUTO5
-        '
-        Me.AUTO5.Location = New System.Drawing.Point(6, 148)
-        Me.AUTO5.Name = "AUTO5"
-        Me.AUTO5.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO5.TabIndex = 20
-        Me.AUTO5.Tag = "4"
-        Me.AUTO5.Text = "Return Relay 5"
-        Me.AUTO5.UseVisualStyleBackColor = True
-        '
-        'AUTO4
-        '
-        Me.AUTO4.Location = New System.Drawing.Point(6, 119)
-        Me.AUTO4.Name = "AUTO4"
-        Me.AUTO4.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO4.TabIndex = 19
-        Me.AUTO4.Tag = "3"
-        Me.AUTO4.Text = "Return Relay 4"
-        Me.AUTO4.UseVisualStyleBackColor = True
-        '
-        'AUTO3
-        '
-        Me.AUTO3.Location = New System.Drawing.Point(6, 90)
-        Me.AUTO3.Name = "AUTO3"
-        Me.AUTO3.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO3.TabIndex = 18
-        Me.AUTO3.Tag = "2"
-        Me.AUTO3.Text = "Return Relay 3"
-        Me.AUTO3.UseVisualStyleBackColor = True
-        '
-        'AUTO2
-        '
-        Me.AUTO2.Location = New System.Drawing.Point(6, 61)
-        Me.AUTO2.Name = "AUTO2"
-        Me.AUTO2.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO2.TabIndex = 17
-        Me.AUTO2.Tag = "1"
-        Me.AUTO2.Text = "Return Relay 2"
-        Me.AUTO2.UseVisualStyleBackColor = True
-        '
-        'AUTO1
-        '
-        Me.AUTO1.Location = New System.Drawing.Point(6, 32)
-        Me.AUTO1.Name = "AUTO1"
-        Me.AUTO1.Size = New System.Drawing.Size(121, 21)
-        Me.AUTO1.TabIndex = 16
-        Me.AUTO1.Tag = "0"
-        Me.AUTO1.Text = "Return Relay 1"
-        Me.AUTO1.UseVisualStyleBackColor = True
-        '
-        'GroupBox6
-        '
-        Me.GroupBox6.Controls.Add(Me.RON1)
-        Me.GroupBox6.Controls.Add(Me.RON2)
-        Me.GroupBox6.Controls.Add(Me.ROFF8)
-        Me.GroupBox6.Controls.Add(Me.RON3)
-        Me.GroupBox6.Controls.Add(Me.ROFF7)
-        Me.GroupBox6.Controls.Add(Me.RON4)
-        Me.GroupBox6.Controls.Add(Me.ROFF6)
-        Me.GroupBox6.Controls.Add(Me.RON5)
-        Me.GroupBox6.Controls.Add(Me.Label15)
-        Me.GroupBox6.Controls.Add(Me.NumericUpDown1)
-        Me.GroupBox6.Controls.Add(Me.ROFF5)
-        Me.GroupBox6.Controls.Add(Me.RON6)
-        Me.GroupBox6.Controls.Add(Me.ROFF4)
-        Me.GroupBox6.Controls.Add(Me.RON7)
-        Me.GroupBox6.Controls.Add(Me.ROFF3)
-        Me.GroupBox6.Controls.Add(Me.RON8)
-        Me.GroupBox6.Controls.Add(Me.ROFF2)
-        Me.GroupBox6.Controls.Add(Me.ROFF1)
-        Me.GroupBox6.Location = New System.Drawing.Point(3, 3)
-        Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(168, 295)
-        Me.GroupBox6.TabIndex = 17
-        Me.GroupBox6.TabStop = False
-        Me.GroupBox6.Text = "Manually Override Control of Relays"
-        '
-        'RON1
-        '
-        Me.RON1.Location = New System.Drawing.Point(6, 32)
-        Me.RON1.Name = "RON1"
-        Me.RON1.Size = New System.Drawing.Size(75, 21)
-        Me.RON1.TabIndex = 0
-        Me.RON1.Tag = "0"
-        Me.RON1.Text = "Relay 1 On"
-        Me.RON1.UseVisualStyleBackColor = True
-        '
-        'RON2
-        '
-        Me.RON2.Location = New System.Drawing.Point(6, 61)
-        Me.RON2.Name = "RON2"
-        Me.RON2.Size = New System.Drawing.Size(75, 21)
-        Me.RON2.TabIndex = 1
-        Me.RON2.Tag = "1"
-        Me.RON2.Text = "Relay 2 On"
-        Me.RON2.UseVisualStyleBackColor = True
-        '
-        'ROFF8
-        '
-        Me.ROFF8.Location = New System.Drawing.Point(87, 235)
-        Me.ROFF8.Name = "ROFF8"
-        Me.ROFF8.Size = New System.Drawing.Size(75, 21)
-        Me.ROFF8.TabIndex = 15
-        Me.ROFF8.Tag = "7"
-        Me.ROFF8.Text = "Relay 8 Off"
-        Me.ROFF8.UseVisualStyleBackColor = True
-        '
-        'RON3
-        '
-        Me.RON3.Location = New System.Drawing.Point(6, 90)
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Config = New System.Windows.Forms.TabControl()
+        Me.Inputs = New System.Windows.Forms.TabPage()
+        Me.Outputs = New System.Windows.Forms.TabPage()
+        Me.[Override] = New System.Windows.Forms.TabPage()
+        Me.EventDetails = New System.Windows.Forms.TabPage()
+        Me.TimerConfiguration8 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration7 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration6 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration5 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration4 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration3 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration2 = New ConfigurationUtility.TimerConfiguration()
+        Me.TimerConfiguration1 = New ConfigurationUtility.TimerConfiguration()
+        Me.RotationConfiguration4 = New ConfigurationUtility.RotationConfiguration()
+        Me.RotationConfiguration3 = New ConfigurationUtility.RotationConfiguration()
+        Me.RotationConfiguration2 = New ConfigurationUtility.RotationConfiguration()
+        Me.RotationConfiguration1 = New ConfigurationUtility.RotationConfiguration()
+        Me.OutputConfiguration1 = New ConfigurationUtility.OutputConfiguration()
+        Me.DeviceInfo = New System.Windows.Forms.TabPage()
+        Me.OutputConfiguration8 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration7 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration6 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration5 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration4 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration3 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration2 = New ConfigurationUtility.OutputConfiguration()
+        Me.SaveEEPROM = New System.Windows.Forms.Button()
+        Me.LoadEEPROM = New System.Windows.Forms.Button()
+        Me.SaveEEPROMtoChip = New System.Windows.Forms.Button()
+        Me.Progress = New System.Windows.Forms.ProgressBar()
+        Me.LoadEEPROMfromChip = New System.Windows.Forms.Button()
+        Me.ADVANCED = New System.Windows.Forms.TabPage()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TotalInputs = New System.Windows.Forms.ComboBox()
+        Me.TotalRelays = New System.Windows.Forms.ComboBox()
+        Me.StoreProtected = New System.Windows.Forms.Button()
+        Me.SetLive = New System.Windows.Forms.ComboBox()
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox()
+        Me.ID1 = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.ID4 = New System.Windows.Forms.TextBox()
+        Me.ID3 = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.ID2 = New System.Windows.Forms.TextBox()
+        Me.ROFF8 = New System.Windows.Forms.Button()
+        Me.ROFF7 = New System.Windows.Forms.Button()
+        Me.ROFF6 = New System.Windows.Forms.Button()
+        Me.ROFF5 = New System.Windows.Forms.Button()
+        Me.ROFF4 = New System.Windows.Forms.Button()
+        Me.ROFF3 = New System.Windows.Forms.Button()
+        Me.ROFF2 = New System.Windows.Forms.Button()
+        Me.ROFF1 = New System.Windows.Forms.Button()
+        Me.RON8 = New System.Windows.Forms.Button()
+        Me.RON7 = New System.Windows.Forms.Button()
+        Me.RON6 = New System.Windows.Forms.Button()
+        Me.RON5 = New System.Windows.Forms.Button()
+        Me.RON4 = New System.Windows.Forms.Button()
+        Me.RON3 = New System.Windows.Forms.Button()
+        Me.RON2 = New System.Windows.Forms.Button()
+        Me.RON1 = New System.Windows.Forms.Button()
+        Me.AUTO1 = New System.Windows.Forms.Button()
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox()
+        Me.AUTO8 = New System.Windows.Forms.Button()
+        Me.AUTO7 = New System.Windows.Forms.Button()
+        Me.AUTO6 = New System.Windows.Forms.Button()
+        Me.AUTO5 = New System.Windows.Forms.Button()
+        Me.AUTO4 = New System.Windows.Forms.Button()
+        Me.AUTO3 = New System.Windows.Forms.Button()
+        Me.AUTO2 = New System.Windows.Forms.Button()
+        Me.MultiEvent7 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent6 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent5 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent4 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent3 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent2 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent1 = New ConfigurationUtility.MultiEvent()
+        Me.MultiEvent8 = New ConfigurationUtility.MultiEvent()
+        Me.lbMatching = New System.Windows.Forms.Label()
+        Me.btnSortEvent = New System.Windows.Forms.Button()
+        Me.CheckBoxReboot = New System.Windows.Forms.CheckBox()
+        Me.btnLCDScreen = New System.Windows.Forms.Button()
+        Me.CPUSpeed = New System.Windows.Forms.ComboBox()
+        Me.GroupBox16 = New System.Windows.Forms.GroupBox()
+        Me.ReactorRecovery = New System.Windows.Forms.Button()
+        Me.TaralistRecovery = New System.Windows.Forms.Button()
+        Me.ALDAVO1 = New ALDAVO.ALDAVOComponent(Me.components)
+        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
+        Me.InputConfiguration8 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration7 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration6 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration5 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration4 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration3 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration2 = New ConfigurationUtility.InputConfiguration()
+        Me.InputConfiguration1 = New ConfigurationUtility.InputConfiguration()
+        Me.OutputConfiguration16 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration15 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration14 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration13 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration12 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration11 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration10 = New ConfigurationUtility.OutputConfiguration()
+        Me.OutputConfiguration9 = New ConfigurationUtility.OutputConfiguration()
+        Me.Button12 = New System.Windows.Forms.Button()
+        Me.SetNew = New System.Windows.Forms.Button()
+        Me.AnalogPivot1 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot8 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot7 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot6 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot5 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot4 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot3 = New ConfigurationUtility.AnalogPivot()
+        Me.AnalogPivot2 = New ConfigurationUtility.AnalogPivot()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.PivotTempLabel = New System.Windows.Forms.Label()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Button19 = New System.Windows.Forms.Button()
+        Me.Button18 = New System.Windows.Forms.Button()
+        Me.Button17 = New System.Windows.Forms.Button()
+        Me.Button16 = New System.Windows.Forms.Button()
+        Me.Button15 = New System.Windows.Forms.Button()
+        Me.Button14 = New System.Windows.Forms.Button()
+        Me.Button13 = New System.Windows.Forms.Button()
+        Me.GetStatus1 = New System.Windows.Forms.Button()
+        Me.btnGetStatusOfAllRelays = New System.Windows.Forms.Button()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.btnReturnAllRelays = New System.Windows.Forms.Button()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.NumericUpDown1 = New System.Windows.Forms.NumericUpDown()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox()
+        Me.Button30 = New System.Windows.Forms.Button()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox()
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.DefSecond = New System.Windows.Forms.NumericUpDown()
+        Me.Button11 = New System.Windows.Forms.Button()
+        Me.Meter8 = New ConfigurationUtility.Meter()
+        Me.Meter7 = New ConfigurationUtility.Meter()
+        Me.Meter6 = New ConfigurationUtility.Meter()
+        Me.Meter5 = New ConfigurationUtility.Meter()
+        Me.Meter4 = New ConfigurationUtility.Meter()
+        Me.Meter3 = New ConfigurationUtility.Meter()
+        Me.Meter2 = New ConfigurationUtility.Meter()
+        Me.Meter1 = New ConfigurationUtility.Meter()
+        Me.Meter16 = New ConfigurationUtility.Meter()
+        Me.Meter15 = New ConfigurationUtility.Meter()
+        Me.Meter14 = New ConfigurationUtility.Meter()
+        Me.Meter13 = New ConfigurationUtility.Meter()
+        Me.Meter12 = New ConfigurationUtility.Meter()
+        Me.Meter11 = New ConfigurationUtility.Meter()
+        Me.Meter10 = New ConfigurationUtility.Meter()
+        Me.Meter9 = New ConfigurationUtility.Meter()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.IPivot = New System.Windows.Forms.NumericUpDown()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.RelayTimerConfig = New System.Windows.Forms.TabPage()
+        Me.GroupBox11 = New System.Windows.Forms.GroupBox()
+        Me.btnDeleteEvent = New System.Windows.Forms.Button()
+        Me.btnAddEvent = New System.Windows.Forms.Button()
+        Me.groupCurrentEvent = New System.Windows.Forms.GroupBox()
+        Me.chkEventActive = New System.Windows.Forms.CheckBox()
+        Me.btnCopyEvent = New System.Windows.Forms.Button()
+        Me.txtEventDescription = New System.Windows.Forms.TextBox()
+        Me.lbEventNumber = New System.Windows.Forms.Label()
+        Me.groupSelectTimerEvent = New System.Windows.Forms.GroupBox()
+        Me.groupEventToTrigger = New System.Windows.Forms.GroupBox()
+        Me.chkYear = New System.Windows.Forms.CheckBox()
+        Me.chkWeekday = New System.Windows.Forms.CheckBox()
+        Me.chkDay = New System.Windows.Forms.CheckBox()
+        Me.chkMonth = New System.Windows.Forms.CheckBox()
+        Me.chkSecond = New System.Windows.Forms.CheckBox()
+        Me.chkMinute = New System.Windows.Forms.CheckBox()
+        Me.chkHour = New System.Windows.Forms.CheckBox()
+        Me.cmbYear = New System.Windows.Forms.ComboBox()
+        Me.cmbDay = New System.Windows.Forms.ComboBox()
+        Me.cmbMonth = New System.Windows.Forms.ComboBox()
+        Me.cmbSecond = New System.Windows.Forms.ComboBox()
+        Me.cmbMinute = New System.Windows.Forms.ComboBox()
+        Me.cmbHour = New System.Windows.Forms.ComboBox()
+        Me.cmbWeekday = New System.Windows.Forms.ComboBox()
+        Me.GroupBox15 = New System.Windows.Forms.GroupBox()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.txtYear = New System.Windows.Forms.TextBox()
+        Me.txtDay = New System.Windows.Forms.TextBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.btnSetTime = New System.Windows.Forms.Button()
+        Me.lbSetTimeSecond = New System.Windows.Forms.Label()
+        Me.lbSetTimeMinute = New System.Windows.Forms.Label()
+        Me.lbSetTimeHour = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.txtSecond = New System.Windows.Forms.TextBox()
+        Me.txtMinute = New System.Windows.Forms.TextBox()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.txtHour = New System.Windows.Forms.TextBox()
+        Me.lbSetTimeDayOfWeek = New System.Windows.Forms.Label()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.lbSetTimeYear = New System.Windows.Forms.Label()
+        Me.lbSetTimeDayOfMonth = New System.Windows.Forms.Label()
+        Me.lbSetTimeMonth = New System.Windows.Forms.Label()
+        Me.cmbEvent = New System.Windows.Forms.ComboBox()
+        Me.cmbBank = New System.Windows.Forms.ComboBox()
+        Me.btnTimerSave = New System.Windows.Forms.Button()
+        Me.btnTimerLoad = New System.Windows.Forms.Button()
+        Me.GroupBox17 = New System.Windows.Forms.GroupBox()
+        Me.SetInterface = New System.Windows.Forms.ComboBox()
+        Me.SetHardware = New System.Windows.Forms.ComboBox()
+        Me.SetCPU = New System.Windows.Forms.ComboBox()
+        Me.Status = New System.Windows.Forms.GroupBox()
+        Me.Status1 = New System.Windows.Forms.Label()
+        Me.Retry = New System.Windows.Forms.Button()
+        Me.VIO65 = New System.Windows.Forms.TabPage()
+        Me.GroupBox23 = New System.Windows.Forms.GroupBox()
+        Me._10VOUT5 = New ConfigurationUtility._10VOUT()
+        Me._10VOUT1 = New ConfigurationUtility._10VOUT()
+        Me._10VOUT2 = New ConfigurationUtility._10VOUT()
+        Me._10VOUT4 = New ConfigurationUtility._10VOUT()
+        Me._10VOUT3 = New ConfigurationUtility._10VOUT()
+        Me.GroupBox22 = New System.Windows.Forms.GroupBox()
+        Me.ScrollDwellTime = New ConfigurationUtility._10VOUT()
+        Me.GroupBox21 = New System.Windows.Forms.GroupBox()
+        Me.ScrollSetOffTime = New ConfigurationUtility._10VOUT()
+        Me.GroupBox24 = New System.Windows.Forms.GroupBox()
+        Me.meterVIO65Input6 = New ConfigurationUtility.Meter()
+        Me.meterVIO65Input5 = New ConfigurationUtility.Meter()
+        Me.meterVIO65Input4 = New ConfigurationUtility.Meter()
+        Me.meterVIO65Input3 = New ConfigurationUtility.Meter()
+        Me.meterVIO65Input2 = New ConfigurationUtility.Meter()
+        Me.meterVIO65Input1 = New ConfigurationUtility.Meter()
+        Me.GroupBox25 = New System.Windows.Forms.GroupBox()
+        Me._10VOUT0 = New ConfigurationUtility._10VOUT()
+        Me.btnVIO65StoreSettingAll = New System.Windows.Forms.Button()
+        Me.GroupBox26 = New System.Windows.Forms.GroupBox()
+        Me.RadioButton10Bits = New System.Windows.Forms.RadioButton()
+        Me.RadioButton8Bits = New System.Windows.Forms.RadioButton()
+        Me.GroupBox27 = New System.Windows.Forms.GroupBox()
+        Me.RadioButtonADVoltage = New System.Windows.Forms.RadioButton()
+        Me.RadioButtonADValue = New System.Windows.Forms.RadioButton()
+        Me.timerUpdateTimer = New System.Windows.Forms.Timer(Me.components)
+        Me.btnSyncWithPC = New System.Windows.Forms.Button()
+        Me.cmbSetTimeWeekDay = New System.Windows.Forms.ComboBox()
+        Me.cmbSetTimeMonth = New System.Windows.Forms.ComboBox()
+        Me.btnMoveDown = New System.Windows.Forms.Button()
+        Me.btnMoveUp = New System.Windows.Forms.Button()
+        Me.ChargeLevel = New System.Windows.Forms.ComboBox()
+        Me.AddDST = New System.Windows.Forms.Button()
+        Me.MoveToTop = New System.Windows.Forms.Button()
+        Me.MoveToBottom = New System.Windows.Forms.Button()
+        Me.SaveBar = New System.Windows.Forms.ProgressBar()
+        Me.lstTimerEvent = New System.Windows.Forms.ListView()
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader()
+        Me.btnClearEvents = New System.Windows.Forms.Button()
+        Me.DSTClear = New System.Windows.Forms.Button()
+        Me.ReadAllLoop = New System.Windows.Forms.CheckBox()
+        Me.btnReadAll = New System.Windows.Forms.Button()
+        Me.timerVIO65 = New System.Windows.Forms.Timer(Me.components)
+        Me.btnVio65ReadSettingFromMemory = New System.Windows.Forms.Button()
+        Me.btnVio65ReadCurrentSettings = New System.Windows.Forms.Button()
+        Me.labelEventCount = New System.Windows.Forms.Label()
+        Me.cmbRelay = New System.Windows.Forms.ComboBox()
+        Me.ProXRCommandSet = New System.Windows.Forms.TabPage()
+        Me.GroupBox12 = New System.Windows.Forms.GroupBox()
+        Me.scrollSetBank = New System.Windows.Forms.HScrollBar()
+        Me.GroupBox14 = New System.Windows.Forms.GroupBox()
+        Me.lbProXRLiteStatusR1 = New System.Windows.Forms.Label()
+        Me.btnProXRLiteReadRelay8 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay7 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay6 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay5 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay4 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay3 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay2 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteReadRelay1 = New System.Windows.Forms.Button()
+        Me.GroupBox13 = New System.Windows.Forms.GroupBox()
+        Me.btnProXRLiteTurnRelay8 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay7 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay6 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay5 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay4 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay3 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay2 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnRelay1 = New System.Windows.Forms.Button()
+        Me.GroupBox18 = New System.Windows.Forms.GroupBox()
+        Me.lbProXRLiteControlR8 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR7 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR6 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR5 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR4 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR3 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR2 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteControlR1 = New System.Windows.Forms.Label()
+        Me.btnProXRLiteQueryR1 = New System.Windows.Forms.Button()
+        Me.lbProXRLiteStatusR8 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR7 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR6 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR5 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR4 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR3 = New System.Windows.Forms.Label()
+        Me.lbProXRLiteStatusR2 = New System.Windows.Forms.Label()
+        Me.btnProXRLiteReadAllRelays = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnOffAllRelays = New System.Windows.Forms.Button()
+        Me.btnProXRLiteTurnOnAllRelays = New System.Windows.Forms.Button()
+        Me.GroupBox19 = New System.Windows.Forms.GroupBox()
+        Me.btnProXRLiteDeviceControlR3 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR3 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR2 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR2 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR1 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR1 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryAll = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR8 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR7 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR6 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR5 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR4 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR3 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteQueryR2 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlAll = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlAll = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR8 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR8 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR7 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR7 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR6 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR6 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR5 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR5 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteDeviceControlR4 = New System.Windows.Forms.Button()
+        Me.btnProXRLiteComputerControlR4 = New System.Windows.Forms.Button()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.btnMidnightBackupBuffer = New System.Windows.Forms.Button()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.lbSelectBank = New System.Windows.Forms.Label()
+        Me.lbSelectRelay = New System.Windows.Forms.Label()
+        Me.lbCurrentTime = New System.Windows.Forms.Label()
+        Me.btnTimeCompensation = New System.Windows.Forms.Button()
+        Me.cmbMatching = New System.Windows.Forms.ComboBox()
+        Me.Config.SuspendLayout()
+        Me.DeviceInfo.SuspendLayout()
+        Me.GroupBox16.SuspendLayout()
+        Me.Status.SuspendLayout()
+        Me.GroupBox17.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        Me.Inputs.SuspendLayout()
+        Me.Outputs.SuspendLayout()
+        Me.EventDetails.SuspendLayout()
+        Me.GroupBox9.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        Me.Override.SuspendLayout()
+        Me.GroupBox10.SuspendLayout()
+        Me.GroupBox8.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.GroupBox7.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.ADVANCED.SuspendLayout()
+        Me.RelayTimerConfig.SuspendLayout()
+        Me.GroupBox15.SuspendLayout()
+        Me.groupEventToTrigger.SuspendLayout()
+        Me.groupSelectTimerEvent.SuspendLayout()
+        Me.groupCurrentEvent.SuspendLayout()
+        Me.GroupBox11.SuspendLayout()
+        Me.VIO65.SuspendLayout()
+        Me.GroupBox25.SuspendLayout()
+        Me.GroupBox24.SuspendLayout()
+        Me.GroupBox27.SuspendLayout()
+        Me.GroupBox26.SuspendLayout()
+        Me.GroupBox23.SuspendLayout()
+        Me.GroupBox22.SuspendLayout()
+        Me.GroupBox21.SuspendLayout()
+        Me.ProXRCommandSet.SuspendLayout()
+        Me.GroupBox19.SuspendLayout()
+        Me.GroupBox18.SuspendLayout()
+        Me.GroupBox14.SuspendLayout()
+        Me.GroupBox13.SuspendLayout()
+        Me.GroupBox12.SuspendLayout()
+        CType(Me.DefSecond, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.IPivot, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Config
+        '
+        Me.Config.Controls.Add(Me.DeviceInfo)
+        Me.Config.Controls.Add(Me.Inputs)
+        Me.Config.Controls.Add(Me.Outputs)
+        Me.Config.Controls.Add(Me.EventDetails)
+        Me.Config.Controls.Add(Me.[Override])
+        Me.Config.Controls.Add(Me.ADVANCED)
+        Me.Config.Controls.Add(Me.RelayTimerConfig)
+        Me.Config.Controls.Add(Me.VIO65)
+        Me.Config.Controls.Add(Me.ProXRCommandSet)
+        Me.Config.Location = New System.Drawing.Point(5, 5)
+        Me.Config.Name = "Config"
+        Me.Config.SelectedIndex = 0
+        Me.Config.Size = New System.Drawing.Size(1015, 579)
+        Me.Config.TabIndex = 0
+        '
+        'DeviceInfo
+        '
+        Me.DeviceInfo.Controls.Add(Me.GroupBox5)
+        Me.DeviceInfo.Controls.Add(Me.Status)
+        Me.DeviceInfo.Controls.Add(Me.Label1)
+        Me.DeviceInfo.Controls.Add(Me.GroupBox17)
+        Me.DeviceInfo.Controls.Add(Me.GroupBox16)
+        Me.DeviceInfo.Controls.Add(Me.Progress)
+        Me.DeviceInfo.Location = New System.Drawing.Point(4, 22)
+        Me.DeviceInfo.Name = "DeviceInfo"
+        Me.DeviceInfo.Size = New System.Drawing.Size(1007, 553)
+        Me.DeviceInfo.TabIndex = 0
+        Me.DeviceInfo.Text = "Device Info"
+        Me.DeviceInfo.UseVisualStyleBackColor = True
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.Label2)
+        Me.GroupBox5.Controls.Add(Me.ID1)
+        Me.GroupBox5.Controls.Add(Me.Label3)
+        Me.GroupBox5.Controls.Add(Me.ID2)
+        Me.GroupBox5.Controls.Add(Me.Label4)
+        Me.GroupBox5.Controls.Add(Me.ID3)
+        Me.GroupBox5.Controls.Add(Me.Label5)
+        Me.GroupBox5.Controls.Add(Me.ID4)
+        Me.GroupBox5.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.Size = New System.Drawing.Size(340, 130)
+        Me.GroupBox5.TabIndex = 0
+        Me.GroupBox5.TabStop = False
+        Me.GroupBox5.Text = "Controller Identification"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(10, 22)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(110, 20)
+        Me.Label2.TabIndex = 0
+        Me.Label2.Text = "Model:"
+        '
+        'ID1
+        '
+        Me.ID1.Location = New System.Drawing.Point(125, 20)
+        Me.ID1.Name = "ID1"
+        Me.ID1.ReadOnly = True
+        Me.ID1.Size = New System.Drawing.Size(200, 20)
+        Me.ID1.TabIndex = 1
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(10, 48)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(110, 20)
+        Me.Label3.TabIndex = 2
+        Me.Label3.Text = "Interface:"
+        '
+        'ID2
+        '
+        Me.ID2.Location = New System.Drawing.Point(125, 46)
+        Me.ID2.Name = "ID2"
+        Me.ID2.ReadOnly = True
+        Me.ID2.Size = New System.Drawing.Size(200, 20)
+        Me.ID2.TabIndex = 3
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(10, 74)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(110, 20)
+        Me.Label4.TabIndex = 4
+        Me.Label4.Text = "Year:"
+        '
+        'ID3
+        '
+        Me.ID3.Location = New System.Drawing.Point(125, 72)
+        Me.ID3.Name = "ID3"
+        Me.ID3.ReadOnly = True
+        Me.ID3.Size = New System.Drawing.Size(200, 20)
+        Me.ID3.TabIndex = 5
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(10, 100)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(110, 20)
+        Me.Label5.TabIndex = 6
+        Me.Label5.Text = "Firmware Version:"
+        '
+        'ID4
+        '
+        Me.ID4.Location = New System.Drawing.Point(125, 98)
+        Me.ID4.Name = "ID4"
+        Me.ID4.ReadOnly = True
+        Me.ID4.Size = New System.Drawing.Size(200, 20)
+        Me.ID4.TabIndex = 7
+        '
+        'Status
+        '
+        Me.Status.Controls.Add(Me.Status1)
+        Me.Status.Controls.Add(Me.Retry)
+        Me.Status.Location = New System.Drawing.Point(6, 142)
+        Me.Status.Name = "Status"
+        Me.Status.Size = New System.Drawing.Size(340, 80)
+        Me.Status.TabIndex = 1
+        Me.Status.TabStop = False
+        Me.Status.Text = "Status"
+        '
+        'Status1
+        '
+        Me.Status1.Location = New System.Drawing.Point(10, 22)
+        Me.Status1.Name = "Status1"
+        Me.Status1.Size = New System.Drawing.Size(320, 20)
+        Me.Status1.TabIndex = 0
+        Me.Status1.Text = "Not Connected"
+        '
+        'Retry
+        '
+        Me.Retry.Location = New System.Drawing.Point(10, 46)
+        Me.Retry.Name = "Retry"
+        Me.Retry.Size = New System.Drawing.Size(100, 23)
+        Me.Retry.TabIndex = 1
+        Me.Retry.Text = "Retry"
+        Me.Retry.UseVisualStyleBackColor = True
+        Me.Retry.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(352, 6)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(330, 20)
+        Me.Label1.TabIndex = 2
+        Me.Label1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label1.Text = "Hardware Settings (click here to unlock)"
+        '
+        'GroupBox17
+        '
+        Me.GroupBox17.Controls.Add(Me.TotalInputs)
+        Me.GroupBox17.Controls.Add(Me.TotalRelays)
+        Me.GroupBox17.Controls.Add(Me.SetLive)
+        Me.GroupBox17.Controls.Add(Me.SetInterface)
+        Me.GroupBox17.Controls.Add(Me.SetHardware)
+        Me.GroupBox17.Controls.Add(Me.SetCPU)
+        Me.GroupBox17.Controls.Add(Me.CPUSpeed)
+        Me.GroupBox17.Controls.Add(Me.ChargeLevel)
+        Me.GroupBox17.Controls.Add(Me.StoreProtected)
+        Me.GroupBox17.Location = New System.Drawing.Point(352, 28)
+        Me.GroupBox17.Name = "GroupBox17"
+        Me.GroupBox17.Size = New System.Drawing.Size(330, 265)
+        Me.GroupBox17.TabIndex = 3
+        Me.GroupBox17.TabStop = False
+        Me.GroupBox17.Text = "Hardware Settings"
+        Me.GroupBox17.Visible = False
+        '
+        'TotalInputs
+        '
+        Me.TotalInputs.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.TotalInputs.FormattingEnabled = True
+        Me.TotalInputs.Items.AddRange(New Object() {"2 Inputs", "4 Inputs", "8 Inputs"})
+        Me.TotalInputs.Location = New System.Drawing.Point(10, 20)
+        Me.TotalInputs.Name = "TotalInputs"
+        Me.TotalInputs.Size = New System.Drawing.Size(310, 21)
+        Me.TotalInputs.TabIndex = 0
+        Me.ToolTip1.SetToolTip(Me.TotalInputs, "Number of inputs in use")
+        '
+        'TotalRelays
+        '
+        Me.TotalRelays.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.TotalRelays.FormattingEnabled = True
+        Me.TotalRelays.Items.AddRange(New Object() {"2 Relays", "4 Relays", "8 Relays", "16 Relays"})
+        Me.TotalRelays.Location = New System.Drawing.Point(10, 46)
+        Me.TotalRelays.Name = "TotalRelays"
+        Me.TotalRelays.Size = New System.Drawing.Size(310, 21)
+        Me.TotalRelays.TabIndex = 1
+        Me.ToolTip1.SetToolTip(Me.TotalRelays, "Number of relays in use")
+        '
+        'SetLive
+        '
+        Me.SetLive.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SetLive.FormattingEnabled = True
+        Me.SetLive.Items.AddRange(New Object() {"0", "1"})
+        Me.SetLive.Location = New System.Drawing.Point(10, 72)
+        Me.SetLive.Name = "SetLive"
+        Me.SetLive.Size = New System.Drawing.Size(310, 21)
+        Me.SetLive.TabIndex = 2
+        Me.ToolTip1.SetToolTip(Me.SetLive, "Live setting (byte 242)")
+        '
+        'SetInterface
+        '
+        Me.SetInterface.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SetInterface.FormattingEnabled = True
+        Me.SetInterface.Items.AddRange(New Object() {"RS-232 115.2K Baud", "USB", "ZigBee", "Ethernet", "802.11b Wi-Fi", "Bluetooth", "Fiber Optic", "ZB Mesh", "XSC 57.6K Baud", "DigiMesh", "Satellite", "RS-232 9600 Baud"})
+        Me.SetInterface.Location = New System.Drawing.Point(10, 98)
+        Me.SetInterface.Name = "SetInterface"
+        Me.SetInterface.Size = New System.Drawing.Size(310, 21)
+        Me.SetInterface.TabIndex = 3
+        Me.ToolTip1.SetToolTip(Me.SetInterface, "Interface")
+        '
+        'SetHardware
+        '
+        Me.SetHardware.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SetHardware.FormattingEnabled = True
+        Me.SetHardware.Items.AddRange(New Object() {"Reactor Series", "TARALIST", "Reactor + TARALIST", "Key Fob + Reactor", "Key Fob + Reactor + TARA", "VIO65"})
+        Me.SetHardware.Location = New System.Drawing.Point(10, 124)
+        Me.SetHardware.Name = "SetHardware"
+        Me.SetHardware.Size = New System.Drawing.Size(310, 21)
+        Me.SetHardware.TabIndex = 4
+        Me.ToolTip1.SetToolTip(Me.SetHardware, "Hardware type")
+        '
+        'SetCPU
+        '
+        Me.SetCPU.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SetCPU.FormattingEnabled = True
+        Me.SetCPU.Items.AddRange(New Object() {"0", "1"})
+        Me.SetCPU.Location = New System.Drawing.Point(10, 150)
+        Me.SetCPU.Name = "SetCPU"
+        Me.SetCPU.Size = New System.Drawing.Size(310, 21)
+        Me.SetCPU.TabIndex = 5
+        Me.ToolTip1.SetToolTip(Me.SetCPU, "CPU setting (byte 245)")
+        '
+        'CPUSpeed
+        '
+        Me.CPUSpeed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CPUSpeed.FormattingEnabled = True
+        Me.CPUSpeed.Items.AddRange(New Object() {"0", "1"})
+        Me.CPUSpeed.Location = New System.Drawing.Point(10, 176)
+        Me.CPUSpeed.Name = "CPUSpeed"
+        Me.CPUSpeed.Size = New System.Drawing.Size(310, 21)
+        Me.CPUSpeed.TabIndex = 6
+        Me.ToolTip1.SetToolTip(Me.CPUSpeed, "CPU speed setting (byte 246)")
+        '
+        'ChargeLevel
+        '
+        Me.ChargeLevel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ChargeLevel.FormattingEnabled = True
+        Me.ChargeLevel.Items.AddRange(New Object() {"5C", "AB", "AA", "A9", "A7", "A6", "A5"})
+        Me.ChargeLevel.Location = New System.Drawing.Point(10, 202)
+        Me.ChargeLevel.Name = "ChargeLevel"
+        Me.ChargeLevel.Size = New System.Drawing.Size(310, 21)
+        Me.ChargeLevel.TabIndex = 7
+        Me.ToolTip1.SetToolTip(Me.ChargeLevel, "Charge level")
+        '
+        'StoreProtected
+        '
+        Me.StoreProtected.Location = New System.Drawing.Point(10, 230)
+        Me.StoreProtected.Name = "StoreProtected"
+        Me.StoreProtected.Size = New System.Drawing.Size(310, 23)
+        Me.StoreProtected.TabIndex = 8
+        Me.StoreProtected.Text = "Store Protected Settings"
+        Me.StoreProtected.UseVisualStyleBackColor = True
+        '
+        'GroupBox16
+        '
+        Me.GroupBox16.Controls.Add(Me.LoadEEPROMfromChip)
+        Me.GroupBox16.Controls.Add(Me.SaveEEPROMtoChip)
+        Me.GroupBox16.Controls.Add(Me.LoadEEPROM)
+        Me.GroupBox16.Controls.Add(Me.SaveEEPROM)
+        Me.GroupBox16.Controls.Add(Me.SetNew)
+        Me.GroupBox16.Controls.Add(Me.btnLCDScreen)
+        Me.GroupBox16.Controls.Add(Me.ReactorRecovery)
+        Me.GroupBox16.Controls.Add(Me.TaralistRecovery)
+        Me.GroupBox16.Location = New System.Drawing.Point(6, 228)
+        Me.GroupBox16.Name = "GroupBox16"
+        Me.GroupBox16.Size = New System.Drawing.Size(340, 200)
+        Me.GroupBox16.TabIndex = 4
+        Me.GroupBox16.TabStop = False
+        Me.GroupBox16.Text = "Configuration Memory"
+        '
+        'LoadEEPROMfromChip
+        '
+        Me.LoadEEPROMfromChip.Location = New System.Drawing.Point(10, 20)
+        Me.LoadEEPROMfromChip.Name = "LoadEEPROMfromChip"
+        Me.LoadEEPROMfromChip.Size = New System.Drawing.Size(320, 23)
+        Me.LoadEEPROMfromChip.TabIndex = 0
+        Me.LoadEEPROMfromChip.Text = "Load Configuration from Controller"
+        Me.LoadEEPROMfromChip.UseVisualStyleBackColor = True
+        '
+        'SaveEEPROMtoChip
+        '
+        Me.SaveEEPROMtoChip.Location = New System.Drawing.Point(10, 48)
+        Me.SaveEEPROMtoChip.Name = "SaveEEPROMtoChip"
+        Me.SaveEEPROMtoChip.Size = New System.Drawing.Size(320, 23)
+        Me.SaveEEPROMtoChip.TabIndex = 1
+        Me.SaveEEPROMtoChip.Text = "Save Configuration to Controller"
+        Me.SaveEEPROMtoChip.UseVisualStyleBackColor = True
+        '
+        'LoadEEPROM
+        '
+        Me.LoadEEPROM.Location = New System.Drawing.Point(10, 76)
+        Me.LoadEEPROM.Name = "LoadEEPROM"
+        Me.LoadEEPROM.Size = New System.Drawing.Size(320, 23)
+        Me.LoadEEPROM.TabIndex = 2
+        Me.LoadEEPROM.Text = "Load Configuration from File"
+        Me.LoadEEPROM.UseVisualStyleBackColor = True
+        '
+        'SaveEEPROM
+        '
+        Me.SaveEEPROM.Location = New System.Drawing.Point(10, 104)
+        Me.SaveEEPROM.Name = "SaveEEPROM"
+        Me.SaveEEPROM.Size = New System.Drawing.Size(320, 23)
+        Me.SaveEEPROM.TabIndex = 3
+        Me.SaveEEPROM.Text = "Save Configuration to File"
+        Me.SaveEEPROM.UseVisualStyleBackColor = True
+        '
+        'SetNew
+        '
+        Me.SetNew.Location = New System.Drawing.Point(10, 132)
+        Me.SetNew.Name = "SetNew"
+        Me.SetNew.Size = New System.Drawing.Size(320, 23)
+        Me.SetNew.TabIndex = 4
+        Me.SetNew.Text = "Restore Factory Defaults"
+        Me.SetNew.UseVisualStyleBackColor = True
+        '
+        'btnLCDScreen
+        '
+        Me.btnLCDScreen.Location = New System.Drawing.Point(10, 160)
+        Me.btnLCDScreen.Name = "btnLCDScreen"
+        Me.btnLCDScreen.Size = New System.Drawing.Size(100, 23)
+        Me.btnLCDScreen.TabIndex = 5
+        Me.btnLCDScreen.Text = "LCD Screen"
+        Me.btnLCDScreen.UseVisualStyleBackColor = True
+        Me.btnLCDScreen.Visible = False
+        '
+        'ReactorRecovery
+        '
+        Me.ReactorRecovery.Location = New System.Drawing.Point(115, 160)
+        Me.ReactorRecovery.Name = "ReactorRecovery"
+        Me.ReactorRecovery.Size = New System.Drawing.Size(100, 23)
+        Me.ReactorRecovery.TabIndex = 6
+        Me.ReactorRecovery.Text = "Reactor Recovery"
+        Me.ReactorRecovery.UseVisualStyleBackColor = True
+        '
+        'TaralistRecovery
+        '
+        Me.TaralistRecovery.Location = New System.Drawing.Point(220, 160)
+        Me.TaralistRecovery.Name = "TaralistRecovery"
+        Me.TaralistRecovery.Size = New System.Drawing.Size(110, 23)
+        Me.TaralistRecovery.TabIndex = 7
+        Me.TaralistRecovery.Text = "Taralist Recovery"
+        Me.TaralistRecovery.UseVisualStyleBackColor = True
+        '
+        'Progress
+        '
+        Me.Progress.Location = New System.Drawing.Point(6, 434)
+        Me.Progress.Maximum = 15
+        Me.Progress.Name = "Progress"
+        Me.Progress.Size = New System.Drawing.Size(340, 20)
+        Me.Progress.TabIndex = 5
+        Me.Progress.Visible = False
+        '
+        'Inputs
+        '
+        Me.Inputs.Controls.Add(Me.InputConfiguration8)
+        Me.Inputs.Controls.Add(Me.InputConfiguration7)
+        Me.Inputs.Controls.Add(Me.InputConfiguration6)
+        Me.Inputs.Controls.Add(Me.InputConfiguration5)
+        Me.Inputs.Controls.Add(Me.InputConfiguration4)
+        Me.Inputs.Controls.Add(Me.InputConfiguration3)
+        Me.Inputs.Controls.Add(Me.InputConfiguration2)
+        Me.Inputs.Controls.Add(Me.InputConfiguration1)
+        Me.Inputs.Controls.Add(Me.AnalogPivot8)
+        Me.Inputs.Controls.Add(Me.AnalogPivot7)
+        Me.Inputs.Controls.Add(Me.AnalogPivot6)
+        Me.Inputs.Controls.Add(Me.AnalogPivot5)
+        Me.Inputs.Controls.Add(Me.AnalogPivot4)
+        Me.Inputs.Controls.Add(Me.AnalogPivot3)
+        Me.Inputs.Controls.Add(Me.AnalogPivot2)
+        Me.Inputs.Controls.Add(Me.AnalogPivot1)
+        Me.Inputs.Controls.Add(Me.PivotTempLabel)
+        Me.Inputs.Location = New System.Drawing.Point(4, 22)
+        Me.Inputs.Name = "Inputs"
+        Me.Inputs.Size = New System.Drawing.Size(1007, 553)
+        Me.Inputs.TabIndex = 1
+        Me.Inputs.Text = "Input Configuration"
+        Me.Inputs.UseVisualStyleBackColor = True
+        '
+        'InputConfiguration8
+        '
+        Me.InputConfiguration8.InputName = "Input 8"
+        Me.InputConfiguration8.Location = New System.Drawing.Point(5, 188)
+        Me.InputConfiguration8.Margin = New System.Windows.Forms.Padding(4)
+        Me.InputConfiguration8.MinimumSize = New System.Drawing.Size(786, 28)
+        Me.InputConfiguration8.Name = "InputConfiguration8"
+        Me.InputConfiguration8.Size = New System.Drawing.Size(988, 28)
+        Me.InputConfiguration8.TabIndex = 7
+        Me.InputConfiguration8.Tag = "7"
+        '
+        'InputConfiguration7
+        '
+        Me.InputConfiguration7.InputName = "Input 7"
+        Me.InputConfiguration7.Location = New System.Drawing.Point(5, 163)
+        Me.InputConfiguration7.Margin = New System.Windows.Forms.Padding(4)
+        Me.InputConfiguration7.MinimumSize = New System.Drawing.Size(786, 28)
+        Me.InputConfiguration7.Name = "InputConfiguration7"
+        Me.InputConfiguration7.Size = New System.Drawing.Size(988, 28)
+        Me.InputConfiguration7.TabIndex = 6
+        Me.InputConfiguration7.Tag = "6"
+        '
+        'InputConfiguration6
+        '
+        Me.InputConfiguration6.InputName = "Input 6"
+        Me.InputConfiguration6.Location = New System.Drawing.Point(5, 138)
+        Me.InputConfiguration6.Margin = New System.Windows.Forms.Padding(4)
+        Me.InputConfiguration6.MinimumSize = New System.Drawing.Size(786, 28)
+        Me.InputConfiguration6.Name = "InputConfiguration6"
+        Me.InputConfiguration6.Size = New System.Drawing.Size(988, 28)
+        Me.InputConfiguration6.TabIndex = 5
+        Me.InputConfiguration6.Tag = "5"
+        '
+        'InputConfiguration5
+        '
+        Me.InputConfiguration5.InputName = "Input 5"
+        Me.InputConfiguration5.Location = New System.Drawing.Point(5, 113)
+        Me.InputConfiguration5.Margin = New System.Windows.Forms.Padding(4)
+        Me.InputConfiguration5.MinimumSize = New System.Drawing.Size(786, 28)
+        Me.InputConfiguration5.Name = "InputConfiguration5"
+        Me.InputConfiguration5.Size = New System.Drawing.Size(988, 28)
+        Me.InputConfiguration5.TabIndex = 4
+        Me.InputConfiguration5.Tag = "4"
+        '
+        'AnalogPivot8
+        '
+        Me.AnalogPivot8.AnalogLabelName = "Analog 8"
+        Me.AnalogPivot8.Location = New System.Drawing.Point(5, 435)
+        Me.AnalogPivot8.Name = "AnalogPivot8"
+        Me.AnalogPivot8.PivotLabelName = "Pivot 8"
+        Me.AnalogPivot8.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot8.TabIndex = 15
+        '
+        'AnalogPivot7
+        '
+        Me.AnalogPivot7.AnalogLabelName = "Analog 7"
+        Me.AnalogPivot7.Location = New System.Drawing.Point(5, 405)
+        Me.AnalogPivot7.Name = "AnalogPivot7"
+        Me.AnalogPivot7.PivotLabelName = "Pivot 7"
+        Me.AnalogPivot7.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot7.TabIndex = 14
+        '
+        'AnalogPivot6
+        '
+        Me.AnalogPivot6.AnalogLabelName = "Analog 6"
+        Me.AnalogPivot6.Location = New System.Drawing.Point(5, 375)
+        Me.AnalogPivot6.Name = "AnalogPivot6"
+        Me.AnalogPivot6.PivotLabelName = "Pivot 6"
+        Me.AnalogPivot6.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot6.TabIndex = 13
+        '
+        'AnalogPivot5
+        '
+        Me.AnalogPivot5.AnalogLabelName = "Analog 5"
+        Me.AnalogPivot5.Location = New System.Drawing.Point(5, 345)
+        Me.AnalogPivot5.Name = "AnalogPivot5"
+        Me.AnalogPivot5.PivotLabelName = "Pivot 5"
+        Me.AnalogPivot5.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot5.TabIndex = 12
+        '
+        'AnalogPivot4
+        '
+        Me.AnalogPivot4.AnalogLabelName = "Analog 4"
+        Me.AnalogPivot4.Location = New System.Drawing.Point(5, 315)
+        Me.AnalogPivot4.Name = "AnalogPivot4"
+        Me.AnalogPivot4.PivotLabelName = "Pivot 4"
+        Me.AnalogPivot4.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot4.TabIndex = 11
+        '
+        'AnalogPivot3
+        '
+        Me.AnalogPivot3.AnalogLabelName = "Analog 3"
+        Me.AnalogPivot3.Location = New System.Drawing.Point(5, 285)
+        Me.AnalogPivot3.Name = "AnalogPivot3"
+        Me.AnalogPivot3.PivotLabelName = "Pivot 3"
+        Me.AnalogPivot3.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot3.TabIndex = 10
+        '
+        'AnalogPivot2
+        '
+        Me.AnalogPivot2.AnalogLabelName = "Analog 2"
+        Me.AnalogPivot2.Location = New System.Drawing.Point(5, 255)
+        Me.AnalogPivot2.Name = "AnalogPivot2"
+        Me.AnalogPivot2.PivotLabelName = "Pivot 2"
+        Me.AnalogPivot2.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot2.TabIndex = 9
+        '
+        'AnalogPivot1
+        '
+        Me.AnalogPivot1.AnalogLabelName = "Analog 1"
+        Me.AnalogPivot1.Location = New System.Drawing.Point(5, 225)
+        Me.AnalogPivot1.Name = "AnalogPivot1"
+        Me.AnalogPivot1.PivotLabelName = "Pivot 1"
+        Me.AnalogPivot1.Size = New System.Drawing.Size(991, 29)
+        Me.AnalogPivot1.TabIndex = 8
+        '
+        'PivotTempLabel
+        '
+        Me.PivotTempLabel.Location = New System.Drawing.Point(5, 470)
+        Me.PivotTempLabel.Name = "PivotTempLabel"
+        Me.PivotTempLabel.Size = New System.Drawing.Size(991, 20)
+        Me.PivotTempLabel.TabIndex = 16
+        '
+        'Button12
+        '
+        Me.[Override].Controls.Add(Me.Button12)
+        Me.Button12.Location = New System.Drawing.Point(240, 320)
+        Me.Button12.Name = "Button12"
+        Me.Button12.Size = New System.Drawing.Size(150, 23)
+        Me.Button12.TabIndex = 18
+        Me.Button12.Text = "Reboot Controller"
+        Me.Button12.UseVisualStyleBackColor = True
+        InitializeComponentPart2()
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+        InitializeComponentPart5()
     End Sub
 
 End Class
