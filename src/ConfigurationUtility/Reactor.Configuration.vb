@@ -1,4 +1,3 @@
-Imports NCD
 Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form
@@ -150,11 +149,11 @@ Partial Public Class Reactor
     ''' can show them.
     ''' </summary>
     Private Sub LoadEEPROM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadEEPROM.Click
-        Dim thing As New ALDAVOLib.EEPROMIO
-        If thing.LoadDialog = True Then
+        Dim eepromCopy As New ALDAVOLib.EEPROMIO
+        If eepromCopy.LoadDialog = True Then
             Dim x As Integer = 0
             Do
-                EEPROM(x) = thing.EEPROM(x)
+                EEPROM(x) = eepromCopy.EEPROM(x)
                 x += 1
             Loop While x <= 255
             ' If the bytes cannot be shown, the buffer is zeroed and shown again, so the controls
@@ -185,13 +184,13 @@ Partial Public Class Reactor
         ' The buffer is rebuilt from the controls first, so the file holds what the screen shows,
         ' not the last loaded bytes.
         Call Interface_to_EEPROM()
-        Dim thing As New ALDAVOLib.EEPROMIO
+        Dim eepromCopy As New ALDAVOLib.EEPROMIO
         Dim x As Integer = 0
         Do
-            thing.EEPROM(x) = EEPROM(x)
+            eepromCopy.EEPROM(x) = EEPROM(x)
             x += 1
         Loop While x <= 255
-        thing.SaveDialog()
+        eepromCopy.SaveDialog()
     End Sub
 
     ''' <summary>
@@ -204,10 +203,10 @@ Partial Public Class Reactor
             SaveEEPROMtoChip.Enabled = False
             Progress.Visible = True
             Call Interface_to_EEPROM()
-            Dim thing As New ALDAVOLib.EEPROMIO
+            Dim eepromCopy As New ALDAVOLib.EEPROMIO
             Dim x As Integer = 0
             Do
-                thing.EEPROM(x) = EEPROM(x)
+                eepromCopy.EEPROM(x) = EEPROM(x)
                 x += 1
             Loop While x <= 255
             ' Blocks 0 to 15 are sent in order. A block whose To_Chip call returns False leaves
@@ -216,7 +215,7 @@ Partial Public Class Reactor
             Dim failed As Boolean = False
             Dim y As Byte = 0
             Do
-                If thing.To_Chip(ALDAVO1, y) = True Then
+                If eepromCopy.To_Chip(ALDAVO1, y) = True Then
                     Progress.Value = y
                 Else
                     failed = True
@@ -242,12 +241,12 @@ Partial Public Class Reactor
     Public Sub LoadEEPROMfromChip_SUB()
         LoadEEPROMfromChip.Enabled = False
         Progress.Visible = True
-        Dim thing As New ALDAVOLib.EEPROMIO
+        Dim eepromCopy As New ALDAVOLib.EEPROMIO
         Dim y As Byte = 0
         Do
             ' A failed block read stops the load with a message; no later block is read and the
             ' buffer is not touched.
-            If thing.From_Chip(ALDAVO1, y) = True Then
+            If eepromCopy.From_Chip(ALDAVO1, y) = True Then
                 Progress.Value = y
             Else
                 MsgBox("The configuration could not be read from the controller, please try again.")
@@ -259,7 +258,7 @@ Partial Public Class Reactor
         Loop While y <= 15
         Dim x As Integer = 0
         Do
-            EEPROM(x) = thing.EEPROM(x)
+            EEPROM(x) = eepromCopy.EEPROM(x)
             x += 1
         Loop While x <= 255
         Progress.Visible = False
@@ -275,7 +274,7 @@ Partial Public Class Reactor
     End Sub
 #End Region
 #Region "Full Interface"
-    Private Sub NCDOnly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADVANCED.Click
+    Private Sub ADVANCED_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADVANCED.Click
     End Sub
 #End Region
 #Region "INPUT STORAGE NUMBER"
@@ -291,14 +290,13 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub StoreProtected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StoreProtected.Click
         Call Interface_to_EEPROM()
-        Dim thing As New ALDAVOLib.EEPROMIO
+        Dim eepromCopy As New ALDAVOLib.EEPROMIO
         Dim x As Integer = 0
         Do
-            thing.EEPROM(x) = EEPROM(x)
+            eepromCopy.EEPROM(x) = EEPROM(x)
             x += 1
         Loop While x <= 255
-        Dim z As Byte = 15
-        If thing.To_Chip_PROTECTED(ALDAVO1, z) = True Then
+        If eepromCopy.To_Chip_PROTECTED(ALDAVO1, 15) = True Then
 
 
         End If
@@ -526,11 +524,11 @@ Partial Public Class Reactor
     ''' </summary>
     Private Sub SetNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNew.Click
         If ALDAVOLib.DeviceInitialization.Test_For_Configuration_Mode(ALDAVO1) = True Then
-            Dim thing As Integer = 0
+            Dim address As Integer = 0
             Do
-                EEPROM(thing) = 0
-                thing += 1
-            Loop While thing <= 239
+                EEPROM(address) = 0
+                address += 1
+            Loop While address <= 239
 
 
             ' Starting at byte 3 with a stride of 6, each pass writes a pair of bytes. The pairs
@@ -597,7 +595,7 @@ Partial Public Class Reactor
     ''' Reads one status byte in which bit n drives Label(7+n). For example, 5 sets bits 0 and 2, so
     ''' Label7 and Label9 show ON and the rest show OFF.
     ''' </summary>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetStatusOfAllRelays.Click
+    Private Sub btnGetStatusOfAllRelays_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetStatusOfAllRelays.Click
         Dim status As Integer
         ALDAVO1.Purge()
         Me.WriteBytes(2, New Byte() {&HFE, &H18})

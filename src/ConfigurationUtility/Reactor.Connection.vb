@@ -10,12 +10,10 @@ Partial Public Class Reactor
     Function Talk() As Boolean
         Try
             'Figuring our if this device is connected correctly
-            Dim Test As Boolean
-            Test = (Discover_Baud_Rate(ALDAVO1))
-            If CBool(Test.ToString) Then
+            If Discover_Baud_Rate(ALDAVO1) Then
                 Status1.Text = "Connected to Controller"
                 ' End terminates the whole application when the compatibility check fails.
-                If Not CBool(Test_Compatibility(ALDAVO1).ToString) Then
+                If Not Test_Compatibility(ALDAVO1) Then
                     End
                 End If
                 Retry.Visible = False

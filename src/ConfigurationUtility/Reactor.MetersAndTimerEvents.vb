@@ -7,9 +7,6 @@ Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
 
-Imports NCDComponent
-Imports NCDLib
-Imports NCDLib.Stream
 Imports System.Collections.Generic
 Imports System.Xml
 Imports System.Xml.Serialization
@@ -423,9 +420,9 @@ Partial Public Class Reactor
         ev.Frame(2) = 48
         ev.Frame(3) = 17
         ev.Frame(4) = 3
-        ' Byte 9 is the event type: 9 for the Fall entries and 8 for the Spring ones.
+        ' Byte 9 is the event type: DST_BACKWARD for the Fall entries and DST_FORWARD for the Spring ones.
         ' DSTClear_Click finds and removes these entries by this byte alone.
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         ' Each entry is inserted at index 0, newest first, so the finished block ends up oldest
         ' first, from 2009 Fall through 2030 Fall, ahead of any events already in the list.
         timerEvents.Insert(0, ev)
@@ -434,7 +431,7 @@ Partial Public Class Reactor
         ev.Frame(2) = 48
         ev.Frame(3) = 3
         ev.Frame(4) = 16
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -442,28 +439,28 @@ Partial Public Class Reactor
         ev.Frame(2) = 41
         ev.Frame(3) = 17
         ev.Frame(4) = 4
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2029 Spring"
         ev.Frame(2) = 41
         ev.Frame(3) = 3
         ev.Frame(4) = 17
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2028 Fall"
         ev.Frame(2) = 40
         ev.Frame(3) = 17
         ev.Frame(4) = 5
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2028 Spring"
         ev.Frame(2) = 40
         ev.Frame(3) = 3
         ev.Frame(4) = 18
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -471,14 +468,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 39
         ev.Frame(3) = 17
         ev.Frame(4) = 7
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2027 Spring"
         ev.Frame(2) = 39
         ev.Frame(3) = 3
         ev.Frame(4) = 20
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -486,28 +483,28 @@ Partial Public Class Reactor
         ev.Frame(2) = 38
         ev.Frame(3) = 17
         ev.Frame(4) = 1
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2026 Spring"
         ev.Frame(2) = 38
         ev.Frame(3) = 3
         ev.Frame(4) = 8
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2025 Fall"
         ev.Frame(2) = 37
         ev.Frame(3) = 17
         ev.Frame(4) = 2
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2025 Spring"
         ev.Frame(2) = 37
         ev.Frame(3) = 3
         ev.Frame(4) = 9
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -515,14 +512,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 36
         ev.Frame(3) = 17
         ev.Frame(4) = 3
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2024 Spring"
         ev.Frame(2) = 36
         ev.Frame(3) = 3
         ev.Frame(4) = 16
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -530,14 +527,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 35
         ev.Frame(3) = 17
         ev.Frame(4) = 5
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2023 Spring"
         ev.Frame(2) = 35
         ev.Frame(3) = 3
         ev.Frame(4) = 18
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -545,14 +542,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 34
         ev.Frame(3) = 17
         ev.Frame(4) = 6
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2022 Spring"
         ev.Frame(2) = 34
         ev.Frame(3) = 3
         ev.Frame(4) = 19
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -560,14 +557,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 33
         ev.Frame(3) = 17
         ev.Frame(4) = 7
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2021 Spring"
         ev.Frame(2) = 33
         ev.Frame(3) = 3
         ev.Frame(4) = 20
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -575,14 +572,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 32
         ev.Frame(3) = 17
         ev.Frame(4) = 1
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2020 Spring"
         ev.Frame(2) = 32
         ev.Frame(3) = 3
         ev.Frame(4) = 8
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -590,14 +587,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 25
         ev.Frame(3) = 17
         ev.Frame(4) = 3
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2019 Spring"
         ev.Frame(2) = 25
         ev.Frame(3) = 3
         ev.Frame(4) = 16
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -605,14 +602,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 24
         ev.Frame(3) = 17
         ev.Frame(4) = 4
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2018 Spring"
         ev.Frame(2) = 24
         ev.Frame(3) = 3
         ev.Frame(4) = 17
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -620,14 +617,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 23
         ev.Frame(3) = 17
         ev.Frame(4) = 5
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2017 Spring"
         ev.Frame(2) = 23
         ev.Frame(3) = 3
         ev.Frame(4) = 18
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -635,14 +632,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 22
         ev.Frame(3) = 17
         ev.Frame(4) = 6
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2016 Spring"
         ev.Frame(2) = 22
         ev.Frame(3) = 3
         ev.Frame(4) = 19
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -650,14 +647,14 @@ Partial Public Class Reactor
         ev.Frame(2) = 21
         ev.Frame(3) = 17
         ev.Frame(4) = 1
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2015 Spring"
         ev.Frame(2) = 21
         ev.Frame(3) = 3
         ev.Frame(4) = 8
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
 
@@ -665,77 +662,77 @@ Partial Public Class Reactor
         ev.Frame(2) = 20
         ev.Frame(3) = 17
         ev.Frame(4) = 2
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2014 Spring"
         ev.Frame(2) = 20
         ev.Frame(3) = 3
         ev.Frame(4) = 9
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2013 Fall"
         ev.Frame(2) = 19
         ev.Frame(3) = 17
         ev.Frame(4) = 3
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2013 Spring"
         ev.Frame(2) = 19
         ev.Frame(3) = 3
         ev.Frame(4) = 16
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2012 Fall"
         ev.Frame(2) = 18
         ev.Frame(3) = 17
         ev.Frame(4) = 4
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2012 Spring"
         ev.Frame(2) = 18
         ev.Frame(3) = 3
         ev.Frame(4) = 17
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2011 Fall"
         ev.Frame(2) = 17
         ev.Frame(3) = 17
         ev.Frame(4) = 6
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2011 Spring"
         ev.Frame(2) = 17
         ev.Frame(3) = 3
         ev.Frame(4) = 19
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2010 Fall"
         ev.Frame(2) = 16
         ev.Frame(3) = 17
         ev.Frame(4) = 7
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2010 Spring"
         ev.Frame(2) = 16
         ev.Frame(3) = 3
         ev.Frame(4) = 20
-        ev.Frame(9) = 8
+        ev.Frame(9) = DST_FORWARD
         timerEvents.Insert(0, ev)
 
         ev.Description = "DST Event 2009 Fall"
         ev.Frame(2) = 9
         ev.Frame(3) = 17
         ev.Frame(4) = 1
-        ev.Frame(9) = 9 ' event #
+        ev.Frame(9) = DST_BACKWARD
         timerEvents.Insert(0, ev)
 
 
@@ -768,7 +765,7 @@ Partial Public Class Reactor
             eventtype = timerEvents.GetFrame(i).Frame(9)
             ' Any event with type 8 or 9 is removed, including one the user created by hand with
             ' either type.
-            If (eventtype = 9 Or eventtype = 8) Then
+            If (eventtype = DST_BACKWARD Or eventtype = DST_FORWARD) Then
                 timerEvents.DeleteFrame(i)
             End If
         Next

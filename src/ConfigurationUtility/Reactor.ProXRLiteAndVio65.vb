@@ -1,6 +1,4 @@
 Imports System.Threading
-Imports ALDAVOReader
-Imports ALDAVOComponent
 
 Namespace ConfigurationUtility
 Partial Public Class Reactor
@@ -223,19 +221,19 @@ Partial Public Class Reactor
         Dim i As Integer
         Dim b As Byte
         Dim ls As String, ls2 As String
-        Dim i2 As Integer
+        Dim status As Integer
         Try
             Thread.Sleep(30)
 
             ALDAVO1.Purge()
             WriteBytes(2, &HFE, &H7C, scrollSetBank.Value)
-            i2 = ALDAVO1.ReadByte()
-            If (i2 > -1) Then
+            status = ALDAVO1.ReadByte()
+            If (status > -1) Then
                 For i = 0 To 7
                     ' The all-relays query answers with one byte, where bit i holds relay i+1. A
                     ' reply of 5 (binary 00000101) means relays 1 and 3 are on and the rest are
                     ' off.
-                    b = ALDAVOLib.Math.GetBit(i2, i)
+                    b = ALDAVOLib.Math.GetBit(status, i)
                     ls = "Off"
                     ls2 = "On"
                     If (b > 0) Then
@@ -310,10 +308,10 @@ Partial Public Class Reactor
             ' &H40 followed by &H7C returns one byte of control modes, with bit i for relay i+1. A
             ' set bit means COMPUTER.
             WriteBytes(2, &H40, &H7C, scrollSetBank.Value)
-            Dim id As Integer = ALDAVO1.ReadByte()
-            If (id > -1) Then
+            Dim status As Integer = ALDAVO1.ReadByte()
+            If (status > -1) Then
                 For i = 0 To 7
-                    b = ALDAVOLib.Math.GetBit(id, i)
+                    b = ALDAVOLib.Math.GetBit(status, i)
                     ls = "DEVICE"
                     If (b > 0) Then
                         ls = "COMPUTER"
@@ -388,7 +386,7 @@ Partial Public Class Reactor
         If ALDAVO1.IsOpen Then
             ALDAVO1.Purge()
             ALDAVO1.WriteByte(254)
-            Dim d10BitResult As Integer = -1
+            Dim reading As Integer = -1
             If RadioButton10Bits.Checked Then
                 ' After the 254 prefix, the 10-bit read command is 158 plus the meter ID. The
                 ' 8-bit read command is 150 plus the ID.
@@ -400,26 +398,26 @@ Partial Public Class Reactor
                     ' The high byte comes first, so the 10-bit reading runs from 0 to 1023. The
                     ' meter needle is scaled to 0 to 255. For example, h = 2 and l = 0 give 512,
                     ' which shows as Round(127.6) = 128 on the needle and as 5.005 V on the label.
-                    d10BitResult = h * 256 + l
-                    obj.LevelValue = Math.Round(d10BitResult / 1023.0 * 255)
+                    reading = h * 256 + l
+                    obj.LevelValue = Math.Round(reading / 1023.0 * 255)
                     If RadioButtonADVoltage.Checked Then
-                        obj.LabelValue = d10BitResult * 10 / 1023.0
+                        obj.LabelValue = reading * 10 / 1023.0
                     Else
-                        obj.LabelValue = d10BitResult
+                        obj.LabelValue = reading
                     End If
                 End If
             Else
                 ALDAVO1.WriteByte(150 + obj.ID)
-                d10BitResult = ALDAVO1.ReadByte()
+                reading = ALDAVO1.ReadByte()
                 ' Without a reply the meter keeps its last value, as in 10-bit mode.
-                If d10BitResult <> -1 Then
-                    obj.LevelValue = d10BitResult
+                If reading <> -1 Then
+                    obj.LevelValue = reading
                     If RadioButtonADVoltage.Checked Then
                         ' An 8-bit reading from 0 to 255 maps to 0 to 10 V, so 128 shows as about
                         ' 5.02 V.
-                        obj.LabelValue = d10BitResult * 10 / 255
+                        obj.LabelValue = reading * 10 / 255
                     Else
-                        obj.LabelValue = d10BitResult
+                        obj.LabelValue = reading
                     End If
                 End If
             End If
@@ -529,7 +527,7 @@ Partial Public Class Reactor
     End Sub
 #End Region
 
-#Region "COMPASATION Dialog"
+#Region "Compensation Dialog"
     Private Sub btnTimeCompensation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimeCompensation.Click
         Dim dlg As frmCompensation = New frmCompensation
         dlg.ALDAVO1 = ALDAVO1

@@ -167,26 +167,24 @@ Partial Public Class Reactor
         SaveBar.Maximum = timerEvents.Count
         SaveBar.Value = 0
 
-        Dim n As Integer = timerEvents.Count
-
         ' Block 0 holds only the event count as a 16-bit value, low byte first, padded to 16
         ' bytes. Event i is written to block i + 1, so the board reads the count before the
         ' events.
-        Dim countFrameData As Byte() = New [Byte](15) {}
+        Dim countFrameData(15) As Byte
         countFrameData(0) = ALDAVOLib.Math.GetLSB(CType(timerEvents.Count, UInt16))
         countFrameData(1) = ALDAVOLib.Math.GetMSB(CType(timerEvents.Count, UInt16))
         Call EEPROMIO.To_EEPROM_Chip(ALDAVO1, 0, countFrameData)
 
         Dim i As Integer = 0
 
-        Dim frame As FrameData = New FrameData()
+        Dim frame As FrameData
         While (i < timerEvents.Count)
             frame = DirectCast(timerEvents.frames(i), FrameData)
 
             EEPROMIO.To_EEPROM_Chip(ALDAVO1, (i + 1), frame.Frame)
             SaveBar.Value = i
             SaveBar.Refresh()
-            timerPage_DebugFrame((frame.Frame))
+            timerPage_DebugFrame(frame.Frame)
             i = (i + 1)
         End While
 
@@ -292,7 +290,7 @@ Partial Public Class Reactor
         ' min and 12 h become &H45, &H30 and &H12, which add 69 + 48 + 18 = 135 to the sum.
         ALDAVO1.Purge()
 
-        Dim Checksum As Integer = Nothing
+        Dim Checksum As Integer = 0
         ' CByte throws OverflowException for values outside 0 to 255, such as a year before 2000.
         ' The caller catches it and says so, so nothing is sent.
         Dim dataSec As Byte = ALDAVOLib.Math.ConvertToBCD(CByte(second))
@@ -312,7 +310,7 @@ Partial Public Class Reactor
         Checksum = Checksum + dataYear
         Checksum = Checksum Mod 256
 
-        WriteBytes(1, New [Byte]() {&H41, &H64, dataSec, datamin, datahour, dataDayOfMonth, dataMonth, dataDayOfWeek, dataYear, CType(Checksum, Byte)})
+        WriteBytes(1, New Byte() {&H41, &H64, dataSec, datamin, datahour, dataDayOfMonth, dataMonth, dataDayOfWeek, dataYear, CType(Checksum, Byte)})
 
         Thread.Sleep(500)
 
@@ -321,7 +319,7 @@ Partial Public Class Reactor
             If ALDAVO1.UsingComPort = False Then
                 Thread.Sleep(1000)
             End If
-            WriteBytes(1, New [Byte]() {&H40, &HF6})
+            WriteBytes(1, New Byte() {&H40, &HF6})
         End If
 
         SaveBar.Visible = False
@@ -336,8 +334,7 @@ Partial Public Class Reactor
     ''' board returned a time that is not a valid date.
     ''' </summary>
     Private Sub CheckTaraListTime()
-        If UpdateCurrentTimeFromChip() Then
-        Else
+        If Not UpdateCurrentTimeFromChip() Then
             Dim result = MessageBox.Show("The time of the chip is not correct! Do you want to set it with current time of the computer?", "Error", MessageBoxButtons.YesNoCancel)
             If (result = Windows.Forms.DialogResult.Yes) Then
                 SyncWithPCTime()
@@ -346,9 +343,9 @@ Partial Public Class Reactor
     End Sub
 
     Private Function UpdateCurrentTimeFromChip() As Boolean
-        Dim result As Boolean = Nothing
+        Dim result As Boolean
         If (Not ALDAVO1.IsOpen) Then
-            Return Nothing
+            Return False
         End If
         ' The reply is read as seven BCD bytes in this order: second, minute, hour, day of month,
         ' month, weekday, two-digit year. An eighth byte follows and is only checked to be
@@ -359,12 +356,12 @@ Partial Public Class Reactor
         ALDAVO1.WriteByte(&H63)
         Try
             Dim readbytes As Integer = ALDAVO1.ReadByte()
-            Dim _hour As Integer = Nothing
-            Dim _min As Integer = Nothing
-            Dim _sec As Integer = Nothing
-            Dim _day As Integer = Nothing
-            Dim _month As Integer = Nothing
-            Dim _year As Integer = Nothing
+            Dim _hour As Integer
+            Dim _min As Integer
+            Dim _sec As Integer
+            Dim _day As Integer
+            Dim _month As Integer
+            Dim _year As Integer
             If readbytes <> -1 Then
                 _sec = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes))
                 lbSetTimeSecond.Text = _sec.ToString()
@@ -375,7 +372,7 @@ Partial Public Class Reactor
 
             readbytes = ALDAVO1.ReadByte()
             If readbytes <> -1 Then
-                _min = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes)).ToString()
+                _min = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes))
                 lbSetTimeMinute.Text = _min.ToString()
             Else
                 Throw New Exception()
@@ -383,7 +380,7 @@ Partial Public Class Reactor
 
             readbytes = ALDAVO1.ReadByte()
             If readbytes <> -1 Then
-                _hour = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes)).ToString()
+                _hour = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes))
                 lbSetTimeHour.Text = _hour.ToString()
             Else
                 Throw New Exception()
@@ -391,7 +388,7 @@ Partial Public Class Reactor
 
             readbytes = ALDAVO1.ReadByte()
             If readbytes <> -1 Then
-                _day = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes)).ToString()
+                _day = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes))
                 lbSetTimeDayOfMonth.Text = _day.ToString()
             Else
                 Throw New Exception()
@@ -415,7 +412,7 @@ Partial Public Class Reactor
             readbytes = ALDAVO1.ReadByte()
             If readbytes <> -1 Then
                 ' The board keeps only two digits of the year; 2000 is added to get the full year.
-                _year = (ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes)) + 2000).ToString
+                _year = ALDAVOLib.Math.ConvertFromBCD(CByte(readbytes)) + 2000
                 lbSetTimeYear.Text = _year.ToString
 
 
@@ -430,8 +427,8 @@ Partial Public Class Reactor
             ' The Date constructor throws an ArgumentException subtype for an impossible time,
             ' such as month 0 or day 31 in a 30-day month. That returns False, and
             ' CheckTaraListTime then offers to sync with the PC.
-            Dim xx = New Date(_year, _month, _day, _hour, _min, _sec)
-            lbCurrentTime.Text = xx.ToLongTimeString()
+            Dim chipTime = New Date(_year, _month, _day, _hour, _min, _sec)
+            lbCurrentTime.Text = chipTime.ToLongTimeString()
 
             Return True
         Catch ex As ArgumentException
@@ -472,9 +469,7 @@ Partial Public Class Reactor
 
         ' One second is added to cover the time needed to send; at 59 it carries into the minute.
         Dim dt = System.DateTime.Now().AddSeconds(1)
-        Dim tmpSec As Integer = dt.Second
-
-        txtSecond.Text = tmpSec.ToString()
+        txtSecond.Text = dt.Second.ToString()
         txtMinute.Text = dt.Minute.ToString()
         txtHour.Text = dt.Hour.ToString()
         txtDay.Text = dt.Day.ToString()
@@ -506,7 +501,7 @@ Partial Public Class Reactor
         End If
     End Sub
     Private Sub RefreshTimerPageControls()
-        Dim enabled As Boolean = Nothing
+        Dim enabled As Boolean
 
         Dim itemSelected As Boolean = False
         If (lstTimerEvent.SelectedIndices.Count = 1) Then
@@ -545,8 +540,8 @@ Partial Public Class Reactor
         btnClearEvents.Enabled = lstTimerEvent.Items.Count > 0
         ' For events 8 and 9, bank and relay are hidden and the time is forced to hour index 2,
         ' minute 0 and second 0. Events 2 and 3 hide only the relay.
-        Dim target As Boolean = cmbEvent.SelectedIndex = 9 Or cmbEvent.SelectedIndex = 8
-        Dim j As Boolean = (cmbEvent.SelectedIndex = 2 Or cmbEvent.SelectedIndex = 3)
+        Dim dstEvent As Boolean = cmbEvent.SelectedIndex = DST_BACKWARD Or cmbEvent.SelectedIndex = DST_FORWARD
+        Dim allRelaysEvent As Boolean = (cmbEvent.SelectedIndex = 2 Or cmbEvent.SelectedIndex = 3)
 
         enabled = chkEventActive.Checked And itemSelected
 
@@ -561,26 +556,26 @@ Partial Public Class Reactor
         cmbMonth.Enabled = chkMonth.Checked And enabled
         cmbDay.Enabled = chkDay.Checked And enabled
         cmbWeekday.Enabled = chkWeekday.Checked And enabled
-        cmbHour.Enabled = chkHour.Checked And enabled And Not target
-        cmbMinute.Enabled = chkMinute.Checked And enabled And Not target
-        cmbSecond.Enabled = chkSecond.Checked And enabled And Not target
+        cmbHour.Enabled = chkHour.Checked And enabled And Not dstEvent
+        cmbMinute.Enabled = chkMinute.Checked And enabled And Not dstEvent
+        cmbSecond.Enabled = chkSecond.Checked And enabled And Not dstEvent
 
-        Me.chkHour.Enabled = Nothing
-        Me.chkMinute.Enabled = Nothing
-        Me.chkSecond.Enabled = Nothing
+        Me.chkHour.Enabled = False
+        Me.chkMinute.Enabled = False
+        Me.chkSecond.Enabled = False
 
         ' Event, bank and relay can be chosen only once at least one time field is checked.
         cmbEvent.Enabled = enabled And issettime
         cmbBank.Enabled = enabled And issettime
 
-        cmbRelay.Enabled = enabled And issettime And Not j And Not target
+        cmbRelay.Enabled = enabled And issettime And Not allRelaysEvent And Not dstEvent
 
-        lbSelectBank.Visible = Not target
-        lbSelectRelay.Visible = Not target And Not j
-        cmbBank.Visible = Not target
-        cmbRelay.Visible = Not target And Not j
+        lbSelectBank.Visible = Not dstEvent
+        lbSelectRelay.Visible = Not dstEvent And Not allRelaysEvent
+        cmbBank.Visible = Not dstEvent
+        cmbRelay.Visible = Not dstEvent And Not allRelaysEvent
 
-        If target Then
+        If dstEvent Then
             cmbHour.SelectedIndex = 2
             cmbMinute.SelectedIndex = 0
             cmbSecond.SelectedIndex = 0
@@ -655,7 +650,7 @@ Partial Public Class Reactor
         Config.TabPages.Remove(RelayTimerConfig)
         Config.TabPages.Remove(VIO65)
         Config.TabPages.Remove(ProXRCommandSet)
-        groupSelectTimerEvent.Enabled = Nothing
+        groupSelectTimerEvent.Enabled = False
 
         ' These defaults are shown in the connection dialog. If the dialog is cancelled, they are
         ' used as they are.
@@ -696,21 +691,21 @@ Partial Public Class Reactor
         If SetHardware.SelectedIndex = 1 Then
             Config.TabPages.Add(RelayTimerConfig)
             Config.TabPages.Add(ProXRCommandSet)
-            LoadEEPROM.Visible = Nothing
-            SaveEEPROM.Visible = Nothing
-            LoadEEPROMfromChip.Visible = Nothing
-            SaveEEPROMtoChip.Visible = Nothing
-            SetNew.Visible = Nothing
+            LoadEEPROM.Visible = False
+            SaveEEPROM.Visible = False
+            LoadEEPROMfromChip.Visible = False
+            SaveEEPROMtoChip.Visible = False
+            SetNew.Visible = False
             Config.SelectTab(RelayTimerConfig)
             Refresh()
             Dim filename As String = GetConfigFilename()
             LoadTimerEvents(filename)
         ElseIf SetHardware.SelectedIndex = 5 Then
-            LoadEEPROM.Visible = Nothing
-            SaveEEPROM.Visible = Nothing
-            LoadEEPROMfromChip.Visible = Nothing
-            SaveEEPROMtoChip.Visible = Nothing
-            SetNew.Visible = Nothing
+            LoadEEPROM.Visible = False
+            SaveEEPROM.Visible = False
+            LoadEEPROMfromChip.Visible = False
+            SaveEEPROMtoChip.Visible = False
+            SetNew.Visible = False
             Config.TabPages.Add(VIO65)
             Config.SelectTab(VIO65)
         Else
