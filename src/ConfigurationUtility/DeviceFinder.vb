@@ -26,7 +26,7 @@ Public Class ProXRDeviceInfo
     ''' <summary>
     ''' Order is IP, MAC, info, firmware, the same as ToString; the port is left out.
     ''' </summary>
-    Public Function GetDescripation() As String()
+    Public Function GetDescription() As String()
         Dim info(3) As String
         info(0) = IP
         info(1) = Mac
@@ -104,7 +104,7 @@ Public Class ProXRDeviceInfo
         Return ret
     End Function
 
-    Public Function ToString() As String
+    Public Overrides Function ToString() As String
         Dim info As String
 
         info = IP & "," & Mac & "," & DeviceInfo & "," & FirmwareVersion
@@ -188,24 +188,24 @@ Public Class WiflyDiscovery
                 If bytesReceived = 120 And Not (OnGetIpAndMac Is Nothing) Then
                     Dim retProXR = New ProXRDeviceInfo()
                     retProXR.IP = ListenEndPoint.Address.ToString()
-                    Dim temBytes(0 To 25) As Byte
-                    Dim tempStr As String
-                    Array.Copy(mDataBuffer, 32, temBytes, 0, 26)
+                    Dim versionBytes(0 To 25) As Byte
+                    Dim version As String
+                    Array.Copy(mDataBuffer, 32, versionBytes, 0, 26)
 
-                    tempStr = System.Text.Encoding.UTF7.GetString(temBytes)
+                    version = System.Text.Encoding.UTF7.GetString(versionBytes)
 
                     Dim tempPort As Integer
 
                     tempPort = mDataBuffer(8)
                     ' Big-endian port from bytes 8 and 9, e.g. 8 and 53 give 8*256+53 = 2101.
                     retProXR.Port = tempPort * 256 + mDataBuffer(9)
-                    Dim temBytesInfo(0 To 31) As Byte
-                    Array.Copy(mDataBuffer, 60, temBytesInfo, 0, 32)
-                    retProXR.DeviceInfo = System.Text.Encoding.UTF7.GetString(temBytesInfo)
+                    Dim infoBytes(0 To 31) As Byte
+                    Array.Copy(mDataBuffer, 60, infoBytes, 0, 32)
+                    retProXR.DeviceInfo = System.Text.Encoding.UTF7.GetString(infoBytes)
 
                     ' Bytes 110 to 115 become twelve uppercase hex digits with no separators.
                     retProXR.Mac = String.Format("{0:X2}{1:X2}{2:X2}{3:X2}{4:X2}{5:X2}", mDataBuffer(110), mDataBuffer(111), mDataBuffer(112), mDataBuffer(113), mDataBuffer(114), mDataBuffer(115))
-                    retProXR.FirmwareVersion = tempStr
+                    retProXR.FirmwareVersion = version
                     OnGetIpAndMac.Invoke(retProXR)
                 End If
 
@@ -293,7 +293,6 @@ Public Class UDPNetwork
                 Threading.Thread.Sleep(2000)
 
                 Dim bytesReceived As Integer = 0
-                Dim preAv As Integer = AcceptSocket.Available
                 Dim CheckTime As DateTime = DateTime.Now.AddSeconds(15)
                 Dim av As Integer = AcceptSocket.Available
 
@@ -310,8 +309,6 @@ Public Class UDPNetwork
                 End While
 
                 If (av > 0) Then
-
-                    Dim temp As Integer = 0
 
                     ' Drains every queued datagram, waiting up to 500 microseconds for each.
                     While AcceptSocket.Poll(500, SelectMode.SelectRead)

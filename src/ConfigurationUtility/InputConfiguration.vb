@@ -59,19 +59,19 @@ Public Class InputConfiguration
     ''' that nested call return at once.
     ''' </summary>
     Private minFire As Boolean = False
-    Private MaxFire As Boolean = False
+    Private maxFire As Boolean = False
     Private Sub MIN_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MIN.ValueChanged
-        If MaxFire Then
-            MaxFire = False
+        If maxFire Then
+            maxFire = False
             Exit Sub
         End If
         minFire = True
 
-        Dim m As Integer = Convert.ToInt32(MIN.Value)
-        Dim M1 As Integer = Convert.ToInt32(MAX.Value)
+        Dim minValue As Integer = Convert.ToInt32(MIN.Value)
+        Dim maxValue As Integer = Convert.ToInt32(MAX.Value)
         ' Keeps MAX at least 2 above MIN: MIN 199 with MAX 200 moves MAX to 201. MIN stops at 253,
         ' so MIN + 2 fits MAX's 255.
-        If (M1 - m) < 2 Then
+        If (maxValue - minValue) < 2 Then
             MAX.Value = MIN.Value + 2
         End If
         minFire = False
@@ -82,15 +82,15 @@ Public Class InputConfiguration
             minFire = False
             Exit Sub
         End If
-        MaxFire = True
-        Dim m As Integer = Convert.ToInt32(MAX.Value)
-        Dim M1 As Integer = Convert.ToInt32(MIN.Value)
+        maxFire = True
+        Dim maxValue As Integer = Convert.ToInt32(MAX.Value)
+        Dim minValue As Integer = Convert.ToInt32(MIN.Value)
         ' Same gap from above: MAX 129 with MIN 128 moves MIN to 127. MAX's floor of 2 keeps MAX -
         ' 2 at 0 or more.
-        If (m - M1) < 2 Then
+        If (maxValue - minValue) < 2 Then
             MIN.Value = MAX.Value - 2
         End If
-        MaxFire = False
+        maxFire = False
     End Sub
 
     Private Sub Triggers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Triggers.SelectedIndexChanged

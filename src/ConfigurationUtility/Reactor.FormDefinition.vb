@@ -1,5 +1,3 @@
-Imports System.IO, System.Xml, System.Text, UPnPLib, ALDAVOComponent
-
 Namespace ConfigurationUtility
 Partial Public Class Reactor
     Inherits System.Windows.Forms.Form

@@ -86,9 +86,9 @@ Public Class frmCompensation
         ' The device is signalled only after the block write returns, with a 1 ms pause before
         ' each byte.
         Threading.Thread.Sleep(1)
-        Me.ALDAVO1.WriteByte(CByte(64))
+        Me.ALDAVO1.WriteByte(64)
         Threading.Thread.Sleep(1)
-        Me.ALDAVO1.WriteByte(CByte(246))
+        Me.ALDAVO1.WriteByte(246)
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
@@ -102,8 +102,8 @@ Public Class frmCompensation
 
     Private Function timerPage_GetBit(ByVal _byte As Byte, ByVal _pos As Byte) As Boolean
         Dim res As Boolean
-        Dim getit As Byte = ALDAVOLib.Math.GetBit(_byte, _pos)
-        If getit Then
+        Dim bit As Byte = ALDAVOLib.Math.GetBit(_byte, _pos)
+        If bit Then
             res = True
         Else
             res = False

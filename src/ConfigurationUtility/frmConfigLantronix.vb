@@ -119,10 +119,10 @@ Public Class frmConfigLantronix
         Thread.Sleep(1000)
         SendCommand("")              'keep the Set up same as before?
         SendCommand2("y")            'Do you wanna change IP address setup?
-        SendCommand(CStr(8))             'ip set ip address [8]
-        SendCommand(CStr(8))             'ip set default gateway [8]
-        SendCommand(CStr(8))
-        SendCommand(CStr(8))
+        SendCommand("8")             'ip set ip address [8]
+        SendCommand("8")             'ip set default gateway [8]
+        SendCommand("8")
+        SendCommand("8")
         SendCommand2("n")
         SendCommand2("y")            'change the advance config ?
         SendCommand("link.example:13000")                'channel 1 [14000]
@@ -191,10 +191,10 @@ Public Class frmConfigLantronix
         SendCommand("0")
         ' extend command  1= rx buffer, 2 = QOS , 3 = TCP Keepalive, 4 = Telnet com port control, 5= Lantronix Address , 6 = Lantronix UDP , 7= Validate array
         SendCommand2("y")            'Do you wanna change IP address setup?
-        SendCommand(CStr(8))             'ip set ip address [8]
-        SendCommand(CStr(8))             'ip set default gateway [8]
-        SendCommand(CStr(8))
-        SendCommand(CStr(8))
+        SendCommand("8")             'ip set ip address [8]
+        SendCommand("8")             'ip set default gateway [8]
+        SendCommand("8")
+        SendCommand("8")
         SendCommand2("N")
         SendCommand("yALDAVO-Ethernet")
         SendCommand2("y")            'change the advance config ?
@@ -274,10 +274,10 @@ Public Class frmConfigLantronix
         Thread.Sleep(1000)
         SendCommand("")              'keep the Set up same as before?
         SendCommand2("y")            'Do you wanna change IP address setup?
-        SendCommand(CStr(8))             'ip set ip address [8]
-        SendCommand(CStr(8))             'ip set default gateway [8]
-        SendCommand(CStr(8))
-        SendCommand(CStr(8))
+        SendCommand("8")             'ip set ip address [8]
+        SendCommand("8")             'ip set default gateway [8]
+        SendCommand("8")
+        SendCommand("8")
         SendCommand2("N")
         SendCommand2("y")            'change the advance config ?
         SendCommand("link.example:13000")                'channel 1 [14000]
@@ -347,10 +347,10 @@ Public Class frmConfigLantronix
         SendCommand("0")
         ' extend command  1= rx buffer, 2 = QOS , 3 = TCP Keepalive, 4 = Telnet com port control, 5= Lantronix Address , 6 = Lantronix UDP , 7= Validate array
         SendCommand2("y")            'Do you wanna change IP address setup?
-        SendCommand(CStr(8))             'ip set ip address [8]
-        SendCommand(CStr(8))             'ip set default gateway [8]
-        SendCommand(CStr(8))
-        SendCommand(CStr(8))
+        SendCommand("8")             'ip set ip address [8]
+        SendCommand("8")             'ip set default gateway [8]
+        SendCommand("8")
+        SendCommand("8")
         SendCommand2("N")
         SendCommand("yALDAVO-Ethernet")
         ' Extra keystroke needed by this firmware's menu; the 04R DHCP sequence has no equivalent.

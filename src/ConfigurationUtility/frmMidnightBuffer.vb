@@ -69,13 +69,13 @@ Public Class frmMidnightBuffer
     ''' are 1-based and array slots 0-based, so bank 32 is slot 31.
     ''' </summary>
     Private Sub RefreshPage()
-        TimeRelayState((Me.previousBankId - 1)) = Me.GetTimeRelayState
-        ProXRRelayStatus((Me.previousBankId - 1)) = Me.GetProXRRelayState
-        TimerProXRControl((Me.previousBankId - 1)) = Me.GetTimerProXRControl
+        TimeRelayState(Me.previousBankId - 1) = Me.GetTimeRelayState
+        ProXRRelayStatus(Me.previousBankId - 1) = Me.GetProXRRelayState
+        TimerProXRControl(Me.previousBankId - 1) = Me.GetTimerProXRControl
         Me.previousBankId = Me.scrollSetBank.Value
-        Me.SetTimeRelayState(Me.TimeRelayState((Me.previousBankId - 1)))
-        Me.SetProXRRelayState(Me.ProXRRelayStatus((Me.previousBankId - 1)))
-        Me.SetTimerProXRControl(Me.TimerProXRControl((Me.previousBankId - 1)))
+        Me.SetTimeRelayState(Me.TimeRelayState(Me.previousBankId - 1))
+        Me.SetProXRRelayState(Me.ProXRRelayStatus(Me.previousBankId - 1))
+        Me.SetTimerProXRControl(Me.TimerProXRControl(Me.previousBankId - 1))
     End Sub
 
     ''' <summary>
@@ -87,14 +87,14 @@ Public Class frmMidnightBuffer
         If Not ALDAVO1.IsOpen Then Exit Sub
         Dim block0() As Byte
         Dim block1() As Byte
-        Dim blcok2() As Byte
+        Dim block2() As Byte
         Dim block3() As Byte
         Dim block4() As Byte
         Dim block5() As Byte
 
         block0 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 0)
         block1 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 1)
-        blcok2 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 2)
+        block2 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 2)
         block3 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 3)
         block4 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 4)
         block5 = ALDAVOLib.EEPROMIO.ReadBlock(ALDAVO1, 5)
@@ -104,7 +104,7 @@ Public Class frmMidnightBuffer
             Array.Copy(block0, Me.TimeRelayState, 16)
             Array.Copy(block1, 0, Me.TimeRelayState, 16, 16)
 
-            Array.Copy(blcok2, Me.ProXRRelayStatus, 16)
+            Array.Copy(block2, Me.ProXRRelayStatus, 16)
             Array.Copy(block3, 0, Me.ProXRRelayStatus, 16, 16)
 
             Array.Copy(block4, Me.TimerProXRControl, 16)
@@ -138,9 +138,9 @@ Public Class frmMidnightBuffer
     ''' page are kept. The arrays are updated even when the port is closed and nothing is written.
     ''' </summary>
     Private Sub SaveToChip()
-        Me.TimeRelayState((Me.scrollSetBank.Value - 1)) = Me.GetTimeRelayState
-        Me.ProXRRelayStatus((Me.scrollSetBank.Value - 1)) = Me.GetProXRRelayState
-        Me.TimerProXRControl((Me.scrollSetBank.Value - 1)) = Me.GetTimerProXRControl
+        Me.TimeRelayState(Me.scrollSetBank.Value - 1) = Me.GetTimeRelayState
+        Me.ProXRRelayStatus(Me.scrollSetBank.Value - 1) = Me.GetProXRRelayState
+        Me.TimerProXRControl(Me.scrollSetBank.Value - 1) = Me.GetTimerProXRControl
         DumpData()
 
         If Not ALDAVO1.IsOpen Then Exit Sub

@@ -113,7 +113,7 @@ Public Class frmSelectConnection
     End Sub
 
     Private Sub AppendToListView(ByVal info As ProXRDeviceInfo)
-        Dim item = New ListViewItem(info.GetDescripation)
+        Dim item = New ListViewItem(info.GetDescription)
         listViewDevices.Items.Add(item)
         rdProXRServer.Enabled = True
         listViewDevices.Enabled = True
@@ -124,9 +124,9 @@ Public Class frmSelectConnection
     ''' after.
     ''' </summary>
     Private Sub UpdateListView(ByVal id As Integer, ByVal info As ProXRDeviceInfo)
-        Dim isSeleted As Boolean = listViewDevices.Items(id).Selected
-        listViewDevices.Items.Item(id) = New ListViewItem(info.GetDescripation)
-        listViewDevices.Items(id).Selected = isSeleted
+        Dim isSelected As Boolean = listViewDevices.Items(id).Selected
+        listViewDevices.Items.Item(id) = New ListViewItem(info.GetDescription)
+        listViewDevices.Items(id).Selected = isSelected
     End Sub
 
     Private Sub listViewDevices_DoubleClick(sender As Object, e As EventArgs) Handles listViewDevices.DoubleClick
@@ -439,7 +439,7 @@ Public Class frmSelectConnection
 
         Dim num As Integer = params(0)
         subParams = ""
-        For num2 As Integer = 1 To CInt(UBound(params))
+        For num2 As Integer = 1 To UBound(params)
             subParams = subParams & params(num2) & ","
         Next
         commParams = param + ":" + CStr(num) + ":" + subParams

@@ -17,7 +17,7 @@ Public Class frmSelectZigBee
         Public PARENT_NETWORK_ADDRESS As String
         Public DEVICE_TYPE As String
         Public STATUS As String
-        Public PROFILe_ID As String
+        Public PROFILE_ID As String
         Public MANUFACTURER_ID As String
     End Class
 
@@ -144,7 +144,7 @@ Public Class frmSelectZigBee
         zbinfo.PARENT_NETWORK_ADDRESS = ""
         zbinfo.DEVICE_TYPE = ""
         zbinfo.STATUS = ""
-        zbinfo.PROFILe_ID = ""
+        zbinfo.PROFILE_ID = ""
         zbinfo.MANUFACTURER_ID = ""
 
         Return zbinfo
@@ -205,7 +205,7 @@ Public Class frmSelectZigBee
         If line.timeout = False Then
             line = ReadLine(1000)
 
-            zbinfo.PROFILe_ID = line.content
+            zbinfo.PROFILE_ID = line.content
 
         End If
         If line.timeout = False Then

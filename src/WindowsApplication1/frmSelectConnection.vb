@@ -80,7 +80,7 @@ Public Class frmSelectConnection
     End Sub
 
     Private Sub AppendToListView(ByVal info As ProXRDeviceInfo)
-        Dim newItem As New ListViewItem(info.GetDescripation)
+        Dim newItem As New ListViewItem(info.GetDescription)
         Me.listViewDevices.Items.Add(newItem)
         rdProXRServer.Enabled = True
         Me.listViewDevices.Enabled = True
@@ -89,7 +89,7 @@ Public Class frmSelectConnection
     Private Sub UpdateListView(ByVal id As Integer, ByVal info As ProXRDeviceInfo)
         ' Replacing the item drops its selection, so it is saved and restored.
         Dim bSelected As Boolean = listViewDevices.Items(id).Selected
-        listViewDevices.Items(id) = New ListViewItem(info.GetDescripation)
+        listViewDevices.Items(id) = New ListViewItem(info.GetDescription)
         listViewDevices.Items(id).Selected = bSelected
     End Sub
 
@@ -147,7 +147,7 @@ Public Class frmSelectConnection
     Private Sub cmbPortName_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cmbPortName.DrawItem
         e.DrawBackground()
         ' The edit area with no item selected is drawn with index -1 and gets no text.
-        If e.Index >= 0 Then e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, System.Drawing.Brushes.Black, CType(e.Bounds, System.Drawing.RectangleF))
+        If e.Index >= 0 Then e.Graphics.DrawString(mSerialPortInfos(e.Index).FriendName, e.Font, System.Drawing.Brushes.Black, e.Bounds)
         e.DrawFocusRectangle()
     End Sub
 
